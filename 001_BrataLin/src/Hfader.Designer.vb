@@ -1,0 +1,50 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Hfader
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents Knob As System.Windows.Forms.PictureBox
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Hfader))
+        Me.Knob = New System.Windows.Forms.PictureBox
+        CType(Me.Knob, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Knob
+        '
+        Me.Knob.BackgroundImage = CType(resources.GetObject("Knob.BackgroundImage"), System.Drawing.Image)
+        Me.Knob.Location = New System.Drawing.Point(184, 4)
+        Me.Knob.Name = "Knob"
+        Me.Knob.Size = New System.Drawing.Size(33, 16)
+        Me.Knob.TabIndex = 0
+        Me.Knob.TabStop = False
+        '
+        'Hfader
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.Controls.Add(Me.Knob)
+        Me.DoubleBuffered = True
+        Me.Name = "Hfader"
+        Me.Size = New System.Drawing.Size(540, 22)
+        CType(Me.Knob, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

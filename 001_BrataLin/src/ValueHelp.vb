@@ -1,0 +1,3 @@
+Public Class ValueHelp
+
+End Class
