@@ -786,7 +786,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
     End Sub
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
-        Dim TmpForm As New Link
+        Dim TmpForm As New NewLink
         TmpForm.MdiParent = Me
         TmpForm.Show()
     End Sub
@@ -1466,7 +1466,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
     End Sub
 
     Private Sub MenuItem43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem43.Click
-
+        BaudRate.Show()
     End Sub
 
     Private Sub MenuItem44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem44.Click

@@ -28,14 +28,14 @@ Public Class GainMatrix
 
         'sets faders and text boxes to correct index
 
-        Fader1.index = 1
-        Fader2.index = 2
-        Fader3.index = 3
-        Fader4.index = 4
-        Fader5.index = 5
-        Fader6.index = 6
-        Fader7.index = 7
-        Fader8.index = 8
+        Fader1.Index(1) = 1
+        Fader2.Index(2) = 2
+        Fader3.Index(3) = 3
+        Fader4.Index(4) = 4
+        Fader5.Index(5) = 5
+        Fader6.Index(6) = 6
+        Fader7.Index(7) = 7
+        Fader8.Index(8) = 8
         ' 220 corresponds to +15 dB under the raw-to-dB formula, the top mark of the grid.
         Fader1.Tag = 220
         Fader2.Tag = 220

@@ -409,6 +409,20 @@ Partial Module Module1
         Public strXmlFolderWindowChild() As String
         Public strXmlFolderModule() As String
 
+        ' The element paths that the XML loaders match, as the savers write them.
+        Public Sub New()
+            strXmlFolderFormat = New String() {strRoot, strFormat}
+            strXmlFolderVersion = New String() {strRoot, strVersion}
+            strXmlFolderSys = New String() {strRoot, strSys}
+            strXmlFolderAudio = New String() {strRoot, strAudio}
+            strXmlFolderAudioIn = New String() {strRoot, strAudio, strIn}
+            strXmlFolderAudioOut = New String() {strRoot, strAudio, strOut}
+            strXmlFolderWindow = New String() {strRoot, strChild, strWindow}
+            strXmlFolderWindowOwn = New String() {strRoot, strChild, strWindow, strOwn}
+            strXmlFolderWindowChild = New String() {strRoot, strChild, strWindow, strChild}
+            strXmlFolderModule = New String() {strRoot, strModule}
+        End Sub
+
         '**********
         'Compiling
         '**********

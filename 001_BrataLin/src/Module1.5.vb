@@ -371,7 +371,7 @@ errRxControl:
 			
 			' The arrays were used as scratch space while parsing and now hold the last program
 			' read. They are reset, and SyncSent then marks the result as already sent.
-			DatDefault(m_nDev)
+			PCFileNew(m_nDev)
 			SyncSent(m_nDev)
 			
 		End If

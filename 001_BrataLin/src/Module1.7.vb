@@ -322,6 +322,9 @@ DumpError:
         Form1.StatPanel.Visible = True
     End Sub
 
+    ' Counts the receive events.
+    Private f As Integer
+
     ''' <summary>
     ''' Raised on the port's worker thread, not the UI thread. While ComCheck is True the event
     ''' returns without reading, so the bytes stay in the port buffer for the next event.

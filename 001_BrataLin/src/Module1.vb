@@ -58,6 +58,15 @@ Partial Module Module1
     ''' </summary>
     Public Const nSamplingRate As Integer = 48000
 
+    ' Graph channels 0 to 7.
+    Public Const nGraphChMax As Integer = 7
+
+    ' Slots of the target list built by SetTarget: link, device, IO (card), channel, aux (cluster).
+    Public Const idxDEVICE As Integer = 1
+    Public Const idxCARD As Integer = 2
+    Public Const idxCHANNEL As Integer = 3
+    Public Const idxCLUSTER As Integer = 4
+
     ' Setup Item Number
     Public Const nSetupItemMax As Integer = 300
 
@@ -97,6 +106,11 @@ Partial Module Module1
     Public Const nDatXSlopeMax As Integer = 7
     Public Const nDatFIRXSlopeMax As Integer = 23
     Public Const nDatXSlopeNull As Integer = 3
+    ' Crossover types, indexes of strXType.
+    Public Enum XTYPE
+        XTYPE_LR = 2
+        XTYPE_FIR = 4
+    End Enum
 
     Public Const nDatFBXTypeMax As Integer = 1 'Added v4.09
     Public Const nDatFBXLevelMax As Integer = 84
@@ -421,6 +435,10 @@ Partial Module Module1
     Public m_strLCD As String
     ' Com
     Public m_nComType As Integer ' 0=RS232,1=Network
+    Public Enum eComType
+        COMPORT = 0
+        ETHERNET = 1
+    End Enum
 
     Public Const strWnd As String = "Rect_Window"
     Public Const strID As String = "Str_ID"

@@ -194,4 +194,9 @@ Public Class NewLink
     Private Sub comboBoxLink_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxLink.SelectedIndexChanged
         Redraw()
     End Sub
+
+    ' The edits live only in this form's arrays until OK, so closing drops them.
+    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
+        Me.Close()
+    End Sub
 End Class

@@ -242,22 +242,22 @@ Public Class NewMixer
 
         ' Index is the number each strip passes to its events: 1 to 8 for inputs and 9 to 16 for
         ' outputs.
-        MixerStrip1.Index = 1
-        MixerStrip2.Index = 2
-        MixerStrip3.Index = 3
-        MixerStrip4.Index = 4
-        MixerStrip5.Index = 5
-        MixerStrip6.Index = 6
-        MixerStrip7.Index = 7
-        MixerStrip8.Index = 8
-        MixerOutStrip1.Index = 9
-        MixerOutStrip2.Index = 10
-        MixerOutStrip3.Index = 11
-        MixerOutStrip4.Index = 12
-        MixerOutStrip5.Index = 13
-        MixerOutStrip6.Index = 14
-        MixerOutStrip7.Index = 15
-        MixerOutStrip8.Index = 16
+        MixerStrip1.Index(1) = 1
+        MixerStrip2.Index(2) = 2
+        MixerStrip3.Index(3) = 3
+        MixerStrip4.Index(4) = 4
+        MixerStrip5.Index(5) = 5
+        MixerStrip6.Index(6) = 6
+        MixerStrip7.Index(7) = 7
+        MixerStrip8.Index(8) = 8
+        MixerOutStrip1.Index(9) = 9
+        MixerOutStrip2.Index(10) = 10
+        MixerOutStrip3.Index(11) = 11
+        MixerOutStrip4.Index(12) = 12
+        MixerOutStrip5.Index(13) = 13
+        MixerOutStrip6.Index(14) = 14
+        MixerOutStrip7.Index(15) = 15
+        MixerOutStrip8.Index(16) = 16
 
         'level
         MixerStrip1.SetValue = 100
@@ -294,14 +294,14 @@ Public Class NewMixer
             MixerOutStrip3.Left = MixerOutStrip2.Left + MixerOutStrip1.Width
             MixerOutStrip4.Left = MixerOutStrip3.Left + MixerOutStrip1.Width
             'Change out meter count
-            MixerStrip1.SetOutChanView = 4
-            MixerStrip2.SetOutChanView = 4
+            MixerStrip1.SetOutChanView(4) = 4
+            MixerStrip2.SetOutChanView(4) = 4
 
             'Change Input Meter Counts
-            MixerOutStrip1.SetOutChanView = 2
-            MixerOutStrip2.SetOutChanView = 2
-            MixerOutStrip3.SetOutChanView = 2
-            MixerOutStrip4.SetOutChanView = 2
+            MixerOutStrip1.SetOutChanView(2) = 2
+            MixerOutStrip2.SetOutChanView(2) = 2
+            MixerOutStrip3.SetOutChanView(2) = 2
+            MixerOutStrip4.SetOutChanView(2) = 2
 
 
             Label1.Left = MixerStrip2.Left + MixerStrip2.Width
@@ -327,19 +327,19 @@ Public Class NewMixer
             MixerOutStrip6.Left = MixerOutStrip5.Left + MixerOutStrip1.Width
 
             'Change out meter count
-            MixerStrip1.SetOutChanView = 6
-            MixerStrip2.SetOutChanView = 6
-            MixerStrip3.SetOutChanView = 6
+            MixerStrip1.SetOutChanView(6) = 6
+            MixerStrip2.SetOutChanView(6) = 6
+            MixerStrip3.SetOutChanView(6) = 6
 
             'Change Input Meter Counts
-            MixerOutStrip1.SetOutChanView = 3
-            MixerOutStrip2.SetOutChanView = 3
-            MixerOutStrip3.SetOutChanView = 3
-            MixerOutStrip4.SetOutChanView = 3
-            MixerOutStrip5.SetOutChanView = 3
-            MixerOutStrip6.SetOutChanView = 3
-            MixerOutStrip7.SetOutChanView = 3
-            MixerOutStrip8.SetOutChanView = 3
+            MixerOutStrip1.SetOutChanView(3) = 3
+            MixerOutStrip2.SetOutChanView(3) = 3
+            MixerOutStrip3.SetOutChanView(3) = 3
+            MixerOutStrip4.SetOutChanView(3) = 3
+            MixerOutStrip5.SetOutChanView(3) = 3
+            MixerOutStrip6.SetOutChanView(3) = 3
+            MixerOutStrip7.SetOutChanView(3) = 3
+            MixerOutStrip8.SetOutChanView(3) = 3
 
             Label1.Left = MixerStrip3.Left + MixerStrip2.Width
             Label4.Left = Label1.Left
@@ -367,14 +367,14 @@ Public Class NewMixer
             MixerOutStrip8.Left = MixerOutStrip7.Left + MixerOutStrip1.Width
 
             'Change out meter count
-            MixerOutStrip1.SetOutChanView = 4
-            MixerOutStrip2.SetOutChanView = 4
-            MixerOutStrip3.SetOutChanView = 4
-            MixerOutStrip4.SetOutChanView = 4
-            MixerOutStrip5.SetOutChanView = 4
-            MixerOutStrip6.SetOutChanView = 4
-            MixerOutStrip7.SetOutChanView = 4
-            MixerOutStrip8.SetOutChanView = 4
+            MixerOutStrip1.SetOutChanView(4) = 4
+            MixerOutStrip2.SetOutChanView(4) = 4
+            MixerOutStrip3.SetOutChanView(4) = 4
+            MixerOutStrip4.SetOutChanView(4) = 4
+            MixerOutStrip5.SetOutChanView(4) = 4
+            MixerOutStrip6.SetOutChanView(4) = 4
+            MixerOutStrip7.SetOutChanView(4) = 4
+            MixerOutStrip8.SetOutChanView(4) = 4
 
             Label1.Left = MixerStrip4.Left + MixerStrip2.Width
             Label4.Left = Label1.Left
@@ -1559,17 +1559,17 @@ MTERR:
                 MixerStrip6.Visible = False
                 MixerStrip7.Visible = False
                 MixerStrip8.Visible = False
-                MixerOutStrip1.SetOutChanView = 2
-                MixerOutStrip2.SetOutChanView = 2
-                MixerOutStrip3.SetOutChanView = 2
-                MixerOutStrip4.SetOutChanView = 2
+                MixerOutStrip1.SetOutChanView(2) = 2
+                MixerOutStrip2.SetOutChanView(2) = 2
+                MixerOutStrip3.SetOutChanView(2) = 2
+                MixerOutStrip4.SetOutChanView(2) = 2
                 MixerOutStrip5.Visible = False
                 MixerOutStrip6.Visible = False
                 MixerOutStrip7.Visible = False
                 MixerOutStrip8.Visible = False
 
-                MixerStrip1.SetOutChanView = 4
-                MixerStrip2.SetOutChanView = 4
+                MixerStrip1.SetOutChanView(4) = 4
+                MixerStrip2.SetOutChanView(4) = 4
                 MixerOutStrip1.Left = MixerStrip3.Left + InOutSpace + MixerStrip3.Width + 200
                 MixerOutStrip2.Left = MixerOutStrip1.Left + MixerOutStrip1.Width
                 MixerOutStrip3.Left = MixerOutStrip2.Left + MixerOutStrip1.Width
@@ -1585,21 +1585,21 @@ MTERR:
                 MixerStrip6.Visible = False
                 MixerStrip7.Visible = False
                 MixerStrip8.Visible = False
-                MixerOutStrip1.SetOutChanView = 3
-                MixerOutStrip2.SetOutChanView = 3
-                MixerOutStrip3.SetOutChanView = 3
-                MixerOutStrip4.SetOutChanView = 3
-                MixerOutStrip5.SetOutChanView = 3
-                MixerOutStrip6.SetOutChanView = 3
+                MixerOutStrip1.SetOutChanView(3) = 3
+                MixerOutStrip2.SetOutChanView(3) = 3
+                MixerOutStrip3.SetOutChanView(3) = 3
+                MixerOutStrip4.SetOutChanView(3) = 3
+                MixerOutStrip5.SetOutChanView(3) = 3
+                MixerOutStrip6.SetOutChanView(3) = 3
 
                 MixerOutStrip5.Visible = True
                 MixerOutStrip6.Visible = True
                 MixerOutStrip7.Visible = False
                 MixerOutStrip8.Visible = False
 
-                MixerStrip1.SetOutChanView = 6
-                MixerStrip2.SetOutChanView = 6
-                MixerStrip3.SetOutChanView = 6
+                MixerStrip1.SetOutChanView(6) = 6
+                MixerStrip2.SetOutChanView(6) = 6
+                MixerStrip3.SetOutChanView(6) = 6
                 MixerOutStrip1.Left = MixerStrip4.Left + InOutSpace + MixerOutStrip1.Width + 150
                 MixerOutStrip2.Left = MixerOutStrip1.Left + MixerOutStrip1.Width
                 MixerOutStrip3.Left = MixerOutStrip2.Left + MixerOutStrip1.Width
@@ -1617,22 +1617,22 @@ MTERR:
                 MixerStrip6.Visible = False
                 MixerStrip7.Visible = False
                 MixerStrip8.Visible = False
-                MixerOutStrip1.SetOutChanView = 4
-                MixerOutStrip2.SetOutChanView = 4
-                MixerOutStrip3.SetOutChanView = 4
-                MixerOutStrip4.SetOutChanView = 4
-                MixerOutStrip5.SetOutChanView = 4
-                MixerOutStrip6.SetOutChanView = 4
-                MixerOutStrip7.SetOutChanView = 4
-                MixerOutStrip8.SetOutChanView = 4
-                MixerStrip1.SetOutChanView = 8
-                MixerStrip2.SetOutChanView = 8
-                MixerStrip3.SetOutChanView = 8
-                MixerStrip4.SetOutChanView = 8
-                MixerStrip5.SetOutChanView = 8
-                MixerStrip6.SetOutChanView = 8
-                MixerStrip7.SetOutChanView = 8
-                MixerStrip8.SetOutChanView = 8
+                MixerOutStrip1.SetOutChanView(4) = 4
+                MixerOutStrip2.SetOutChanView(4) = 4
+                MixerOutStrip3.SetOutChanView(4) = 4
+                MixerOutStrip4.SetOutChanView(4) = 4
+                MixerOutStrip5.SetOutChanView(4) = 4
+                MixerOutStrip6.SetOutChanView(4) = 4
+                MixerOutStrip7.SetOutChanView(4) = 4
+                MixerOutStrip8.SetOutChanView(4) = 4
+                MixerStrip1.SetOutChanView(8) = 8
+                MixerStrip2.SetOutChanView(8) = 8
+                MixerStrip3.SetOutChanView(8) = 8
+                MixerStrip4.SetOutChanView(8) = 8
+                MixerStrip5.SetOutChanView(8) = 8
+                MixerStrip6.SetOutChanView(8) = 8
+                MixerStrip7.SetOutChanView(8) = 8
+                MixerStrip8.SetOutChanView(8) = 8
                 MixerOutStrip1.Left = MixerStrip4.Left + InOutSpace + MixerOutStrip1.Width + 100
                 MixerOutStrip2.Left = MixerOutStrip1.Left + MixerOutStrip1.Width
                 MixerOutStrip3.Left = MixerOutStrip2.Left + MixerOutStrip1.Width
@@ -1654,23 +1654,23 @@ MTERR:
             MixerStrip7.Visible = True
             MixerStrip8.Visible = True
 
-            MixerOutStrip1.SetOutChanView = 8
-            MixerOutStrip2.SetOutChanView = 8
-            MixerOutStrip3.SetOutChanView = 8
-            MixerOutStrip4.SetOutChanView = 8
-            MixerOutStrip5.SetOutChanView = 8
-            MixerOutStrip6.SetOutChanView = 8
-            MixerOutStrip7.SetOutChanView = 8
-            MixerOutStrip8.SetOutChanView = 8
+            MixerOutStrip1.SetOutChanView(8) = 8
+            MixerOutStrip2.SetOutChanView(8) = 8
+            MixerOutStrip3.SetOutChanView(8) = 8
+            MixerOutStrip4.SetOutChanView(8) = 8
+            MixerOutStrip5.SetOutChanView(8) = 8
+            MixerOutStrip6.SetOutChanView(8) = 8
+            MixerOutStrip7.SetOutChanView(8) = 8
+            MixerOutStrip8.SetOutChanView(8) = 8
 
-            MixerStrip1.SetOutChanView = 8
-            MixerStrip2.SetOutChanView = 8
-            MixerStrip3.SetOutChanView = 8
-            MixerStrip4.SetOutChanView = 8
-            MixerStrip5.SetOutChanView = 8
-            MixerStrip6.SetOutChanView = 8
-            MixerStrip7.SetOutChanView = 8
-            MixerStrip8.SetOutChanView = 8
+            MixerStrip1.SetOutChanView(8) = 8
+            MixerStrip2.SetOutChanView(8) = 8
+            MixerStrip3.SetOutChanView(8) = 8
+            MixerStrip4.SetOutChanView(8) = 8
+            MixerStrip5.SetOutChanView(8) = 8
+            MixerStrip6.SetOutChanView(8) = 8
+            MixerStrip7.SetOutChanView(8) = 8
+            MixerStrip8.SetOutChanView(8) = 8
 
             MixerOutStrip1.Left = MixerStrip8.Left + InOutSpace + MixerOutStrip1.Width + 50
             MixerOutStrip2.Left = MixerOutStrip1.Left + MixerOutStrip1.Width

@@ -196,8 +196,8 @@ Partial Public Class Plot
         temp(3) = nCh
         If ActiveCell >= 40 Then
             If ActiveCell < 42 Then
-                Hfader2.it_SetMin(0)
-                Hfader2.it_SetMax(232)
+                Hfader2.SetMin(0) = 0
+                Hfader2.SetMax(232) = 232
                 xmax.Text = 20000
                 xmin.Text = 20
                 tempText = CellObj.text
@@ -205,10 +205,10 @@ Partial Public Class Plot
                     ' Val reads only the leading number, so a trailing "Hz" in the cell is
                     ' ignored. For example, 1000 Hz gives log10(50) * 232 / 3 + 1, about 132.
                     myval = (System.Math.Log10(Val(tempText) / 20)) * 232 / System.Math.Log10(1000) + 1
-                    Hfader2.it_SetFaderValue(myval, myval)
+                    Hfader2.SetValue(myval) = myval
                 Else
                     'Shelving is off... Put fader to Zero
-                    Hfader2.it_SetFaderValue(0, 0)
+                    Hfader2.SetValue(0) = 0
                 End If
             ElseIf ActiveCell < 52 Then
                 ' X RATIO shelving
@@ -216,8 +216,8 @@ Partial Public Class Plot
                 temp(4) = ActiveCell - 50
                 myval = DatGet(strTemp, temp)
                 If myval = 2 Then
-                    Hfader2.it_SetMin(0)
-                    Hfader2.it_SetMax(3)
+                    Hfader2.SetMin(0) = 0
+                    Hfader2.SetMax(3) = 3
                     xmax.Text = 48
                     xmin.Text = 12
                     tempText = CellObj.text
@@ -225,15 +225,15 @@ Partial Public Class Plot
                     tempText = CDbl(tempText) / 12 - 1
 
                 Else
-                    Hfader2.it_SetMin(0)
-                    Hfader2.it_SetMax(7)
+                    Hfader2.SetMin(0) = 0
+                    Hfader2.SetMax(7) = 7
                     xmax.Text = 48
                     xmin.Text = 6
                     tempText = CellObj.text
                     ' Other types hold 6 to 48, so 18 gives position 2.
                     tempText = CDbl(tempText) / 6 - 1
                 End If
-                Hfader2.it_SetFaderValue(tempText, tempText)
+                Hfader2.SetValue(tempText) = tempText
             End If
         End If
     End Sub

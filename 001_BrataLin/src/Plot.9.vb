@@ -289,7 +289,7 @@ Partial Public Class Plot
            Level = (nNullY - e.Y + ptMouseDiff.Y) / rectPlot.Height * (nMaxLevel - nMinLevel)
            If Level < -30 Then Level = -30
            If Level > 15 Then Level = 15
-           DatSet(EQStr("L"), hEQBand, Level * 4 + 120)
+           DatSet(EQStr("L"), hEQBand, CInt(Level * 4 + 120))
 
            If bGraphicEQ = False Then
                UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or &H100&

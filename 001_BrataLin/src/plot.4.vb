@@ -576,7 +576,7 @@ errorhandler:
 
             m_lParameters(4) = ActiveCell - 1
             ' value of control as sent in bpc
-            DatSet(67, m_lParameters, Val(sender.text) - 20) ' Frequency
+            DatSet(67, m_lParameters, CInt(Val(sender.text) - 20)) ' Frequency
             UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or 1024
 
         End If

@@ -1,0 +1,3 @@
+Public Class DevNumHelp
+
+End Class

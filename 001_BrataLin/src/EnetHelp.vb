@@ -1,0 +1,3 @@
+Public Class EnetHelp
+
+End Class
