@@ -10,6 +10,15 @@ Public Module App
     ' Starts in design mode with DemoNav's model button (1 NAV240 ... 5 NAV8802); once only.
     Public Sub StartDesign(Optional ByVal nModel As Integer = 5)
         If Main().Visible Then Return
+        ' The program reads its startup files next to its executable, here the test host's, and
+        ' Startup.xst from the current folder, which the first start offers to create.
+        For Each strFile In IO.Directory.GetFiles(Environment.CurrentDirectory, "NStartup*")
+            IO.File.Copy(strFile, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(strFile)), True)
+        Next
+        If Not IO.File.Exists("Startup.xst") Then
+            InitSetup()
+            SaveSetupFile("Startup.xst")
+        End If
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler answer.Tick, Sub()
                                     Dim w As Welcome = OpenForm(Of Welcome)()
