@@ -4,7 +4,12 @@
 ''' </summary>
 Public Module App
     Public Function Main() As Form1
-        Return BrataLin.My.MyProject.Forms.Form1
+        Return Forms.Form1
+    End Function
+
+    ' The program's default form instances, as its modules reach them.
+    Friend Function Forms() As BrataLin.My.MyProject.MyForms
+        Return BrataLin.My.MyProject.Forms
     End Function
 
     ' Starts in design mode with DemoNav's model button (1 NAV240 ... 5 NAV8802); once only.

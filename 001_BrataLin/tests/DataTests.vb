@@ -13,3 +13,59 @@ Public Class DataTests
         Assert.Equal("EQF0", d.GetParamName("Int_EQF0"))
     End Sub
 End Class
+
+Public Class SettingsFileTests
+    Private Shared Function Target(ByVal nIO As Integer, ByVal nCh As Integer, ByVal nAux As Integer) As ArrayList
+        Return SetTarget(-1, 0, nIO, nCh, nAux)
+    End Function
+
+    ' File > Save Settings writes the device's values, and Open brings them back; ProgramUpload and
+    ' ProgramDump are the program's own ways past the file dialogs.
+    <Fact>
+    Public Sub SavedSettingsOpenAgainWithTheirValues()
+        Run(Sub()
+                StartDesign()
+                DatSet("Int_LVL0", SetTarget(-1, 0, 0, 2, 0), 100)
+                DatSet("Int_EQF0", SetTarget(-1, 0, 1, 0, 1), 700)
+                ProgramUpload = True : DumpString = "SavedTest"
+                XmlDatSave(0)
+                ProgramUpload = False
+                DatSet("Int_LVL0", SetTarget(-1, 0, 0, 2, 0), 5)
+                DatSet("Int_EQF0", SetTarget(-1, 0, 1, 0, 1), 6)
+                ProgramDump = True : FullName = IO.Path.Combine(Application.StartupPath, "SavedTest.ndat")
+                Dim bOK As Boolean = XmlDatOpen(0, False)
+                ProgramDump = False
+                Assert.True(bOK)
+                Assert.Equal(100, DatGet("Int_LVL0", Target(0, 2, 0)))
+                Assert.Equal(700, DatGet("Int_EQF0", Target(1, 0, 1)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNotASettingsFileIsRejected()
+        Run(Sub()
+                StartDesign()
+                IO.File.WriteAllText("notes.ndat", "<Root><Format>NConfig</Format><Version>1.00</Version></Root>")
+                ProgramDump = True : FullName = "notes.ndat"
+                Dim bOK As Boolean = XmlDatOpen(0, False)
+                ProgramDump = False
+                Assert.False(bOK)
+                Assert.Equal(1, TakeBoxes())
+            End Sub)
+    End Sub
+
+    ' Exit saves the configuration and the layout, and the next start reads them back.
+    <Fact>
+    Public Sub TheConfigurationSavedOnExitIsReadAtTheNextStart()
+        Run(Sub()
+                StartDesign()
+                Config.SetParamStr("Str_LinkName", "Stage", 3)
+                XmlConfigSave(True)
+                XmlCADSave(True)
+                Config.Init()
+                Assert.True(XmlConfigOpen(True))
+                Assert.True(XmlCADOpen(True))
+                Assert.Equal("Stage", Config.GetParamStr("Str_LinkName", 3))
+            End Sub)
+    End Sub
+End Class

@@ -7,7 +7,7 @@ Public Class StartTests
                 Assert.True(WaitFor(Function() Mixerfrm.Visible Or Matrixfrm.Visible))
                 Assert.Equal("NAV8802", m_strProductName(m_nDev))
                 Assert.Equal(8, InChCount(0))
-                Assert.Equal(160, DatGet("Int_LVL0", SetTarget(-1, 0, 0, 2, 0)))
+                Assert.Equal(160, DatGet("Int_LVL0", SetTarget(-1, 3, 0, 2, 0)))
             End Sub)
     End Sub
 End Class

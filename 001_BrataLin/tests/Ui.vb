@@ -45,11 +45,17 @@ Public Module Ui
     Private Sub CloseBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                boxes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                boxes.Add(f.Text)
                 f.Close()
             End If
         Next
     End Sub
+
+    ' The message boxes that came up in this piece of work, which then fail it no more.
+    Public Function TakeBoxes() As Integer
+        TakeBoxes = boxes.Count
+        boxes.Clear()
+    End Function
 
     ' Lets the program's timers and queued events run for a while.
     Public Sub Wait(ByVal ms As Integer)
