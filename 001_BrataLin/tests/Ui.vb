@@ -12,11 +12,13 @@ Public Module Ui
     Private boxes As New List(Of String)
 
     Public Sub Run(ByVal work As Action)
-        If uiThread Is Nothing Then
-            uiThread = New Thread(AddressOf Pump) With {.IsBackground = True}
-            uiThread.SetApartmentState(ApartmentState.STA)
-            uiThread.Start()
-        End If
+        SyncLock queue
+            If uiThread Is Nothing Then
+                uiThread = New Thread(AddressOf Pump) With {.IsBackground = True}
+                uiThread.SetApartmentState(ApartmentState.STA)
+                uiThread.Start()
+            End If
+        End SyncLock
         Dim err As Exception = Nothing
         Dim done As New ManualResetEvent(False)
         queue.Add(Sub()
