@@ -428,7 +428,7 @@ Partial Module Module1
         nArrayIdx = Dat(nDev, nIO, nCh).GetParamInt(strTitle, nAux)
         nPort = ModIdx(strMod)
         
-        If nPort >= 0 And nArrayIdx < DatMax(strMod) Then
+        If nPort >= 0 And nArrayIdx < ModDatMax(strMod) Then
             If Modu(nPort).GetParamInt("Int_Sampling") = 1 And Config.GetParamInt("Int_SamplingRate") = 1 Then
                 dMin1 = Modu(nPort).GetParamDbl("Dbl_DataMin1_96")
                 dMax1 = Modu(nPort).GetParamDbl("Dbl_DataMax1_96")

@@ -254,7 +254,8 @@ Partial Public Class Plot
         Dim datatemp() As Byte = New Byte(6) {}
         Dim newString As String
         If Not EQopen Then Exit Sub
-        If bTimeOut Then Exit Sub
+        ' Waits for PlotTimer's first tick after Load; bTimeOut is PlotBox_MouseMove's own throttle.
+        If Not m_bTimeOut Then Exit Sub
         data = 0
         Updated = False
         UpdateWord = UpdatePlot(m_nDev)

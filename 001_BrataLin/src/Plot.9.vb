@@ -256,6 +256,115 @@ Partial Public Class Plot
 
 #End Region ' plot
 
+   Private Sub PlotBox_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PlotBox.Paint
+       Dim g As Graphics = e.Graphics
+       Dim EQIdx As ArrayList
+       Dim i, n, dB, nStep As Integer
+       Dim dScale, y As Double
+       Dim pts() As PointF
+
+       ' rectPlot (Plot_Resize) spans 20 Hz to 20 kHz, three decades of nWidthOct pixels, and
+       ' EQPlotMax down to EQPlotMin; nNullY is the 0 dB row. PlotBox_MouseMove inverts these.
+       nWidthOct = rectPlot.Width / 3
+       dScale = rectPlot.Height / (EQPlotMax - EQPlotMin)
+       nNullY = rectPlot.Top + EQPlotMax * dScale
+
+       nStep = (EQPlotMax - EQPlotMin) \ 6
+       For dB = (EQPlotMin \ nStep) * nStep To EQPlotMax Step nStep
+           y = nNullY - dB * dScale
+           g.DrawLine(Pens.DimGray, rectPlot.Left, CSng(y), rectPlot.Right, CSng(y))
+           g.DrawString(dB & " dB", Font, Brushes.White, 0, CSng(y - 6))
+       Next
+       For Each n In New Integer() {20, 50, 100, 200, 500, 1000, 2000, 5000, 10000, 20000}
+           i = rectPlot.Left + nWidthOct * Log10(n / 20)
+           g.DrawLine(Pens.DimGray, i, rectPlot.Top, i, rectPlot.Bottom)
+           g.DrawString(IIf(n < 1000, n, n / 1000 & "k"), Font, Brushes.White, i - 8, rectPlot.Bottom)
+       Next
+
+       ' Each viewed channel in its colour. Only the edited channel is recalculated every time,
+       ' the others once into ViewPlot.
+       For n = 0 To 7
+           If bGraphPlotCh(n) Then
+               If n = nCh Or nPlotMagViewCalc(n) = False Then
+                   GetEQPlot(n)
+                   For i = 0 To Math.Min(nPlotMag.Count, 1001) - 1
+                       ViewPlot(n, i) = nPlotMag(i)
+                   Next
+                   nPlotMagViewCalc(n) = True
+               End If
+               ReDim pts(rectPlot.Width - 1)
+               For i = 0 To rectPlot.Width - 1
+                   pts(i) = New PointF(rectPlot.Left + i, Math.Max(rectPlot.Top, Math.Min(rectPlot.Bottom, nNullY - ViewPlot(n, i) * dScale)))
+               Next
+               g.DrawLines(New Pen(ColorArray(n)), pts)
+           End If
+       Next
+
+       ' The feedback filters of an input alone, dashed: Cal_FBX_SFR reads them from Filt_*.
+       If nIO = 0 Then
+           Curve_Bypass_FBX(nCh) = DatGet("Int_FBYP", SetTarget(-1, m_nDev, 0, nCh, 0))
+           For i = 0 To 7
+               EQIdx = SetTarget(-1, m_nDev, 0, nCh, i)
+               Filt_Freq(nCh, i) = DatGet("Int_FFRQ", EQIdx)
+               Filt_Width(nCh, i) = DatGet("Int_FBNW", EQIdx)
+               Filt_Depth(nCh, i) = DatGet("Int_FLVL", EQIdx)
+               Filt_Type(nCh, i) = IIf(DatGet("Int_FTYP", EQIdx) = 2, "P", "")
+           Next
+           Cal_FBX_SFR(nCh)
+           ReDim pts(nGraphHeightMin)
+           For i = 0 To nGraphHeightMin
+               ' Point i is 20 * 2^(i/20) Hz.
+               pts(i) = New PointF(rectPlot.Left + nWidthOct * i * Log10(2) / 20, Math.Max(rectPlot.Top, Math.Min(rectPlot.Bottom, nNullY - Total_GH(nCh, i) * dScale)))
+           Next
+           g.DrawLines(New Pen(ColorArray(nCh)) With {.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash}, pts)
+       End If
+
+       ' Handles of the edited channel: a band at its frequency and level, a crossover at its
+       ' frequency and -3 dB, where GetEQPlot's curve passes.
+       For i = 0 To 7
+           EQIdx = SetTarget(-1, m_nDev, nIO, nCh, i)
+           m_cPtEQCtl(i) = New Point(rectPlot.Left + nWidthOct * Log10(DatGetUsr(EQStr("F"), EQIdx) / 20), nNullY - DatGetUsr(EQStr("L"), EQIdx) * dScale)
+           rectEQCtl(i) = New Rectangle(m_cPtEQCtl(i).X - 4, m_cPtEQCtl(i).Y - 4, 8, 8)
+           g.DrawRectangle(Pens.White, rectEQCtl(i))
+           g.DrawString(i + 1, Font, Brushes.White, rectEQCtl(i).Right, rectEQCtl(i).Top - 12)
+       Next
+       If IsDatExist("Int_XRT0", m_nDev, nIO, nCh) Then
+           For i = 0 To 1
+               m_cPtXOverCtl(i) = New Point(rectPlot.Left + nWidthOct * Log10((DatGet("Int_XRF0", SetTarget(-1, m_nDev, nIO, nCh, i)) + 20) / 20), nNullY + 3 * dScale)
+               rectXCtl(i) = New Rectangle(m_cPtXOverCtl(i).X - 4, m_cPtXOverCtl(i).Y - 4, 8, 8)
+               g.FillRectangle(Brushes.White, rectXCtl(i))
+           Next
+       End If
+   End Sub
+
+   ''' <summary>
+   ''' The left button on a handle drags its frequency (and a band's level), the right button its
+   ''' width or slope; PlotBox_MouseMove does the work and PlotBox_MouseUp ends it.
+   ''' </summary>
+   Private Sub PlotBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PlotBox.MouseDown
+       Dim i As Integer
+
+       For i = 0 To 7
+           If rectEQCtl(i).Contains(e.Location) Then
+               nEQCtlNum = i
+               ptMouseDiff = New Point(e.X - m_cPtEQCtl(i).X, e.Y - m_cPtEQCtl(i).Y)
+               bEQShelf = DatGet(EQStr("T"), SetTarget(-1, m_nDev, nIO, nCh, i)) <> 0
+               bEQCtlFreq = e.Button = MouseButtons.Left
+               bEQCtlBand = Not bEQCtlFreq
+               Exit Sub
+           End If
+       Next
+       For i = 0 To 1
+           If rectXCtl(i).Contains(e.Location) Then
+               nXCtlNum = i
+               ptMouseDiff = New Point(e.X - m_cPtXOverCtl(i).X, e.Y - m_cPtXOverCtl(i).Y)
+               bXCtlFreq = e.Button = MouseButtons.Left
+               bXCtlSlope = Not bXCtlFreq
+               Exit Sub
+           End If
+       Next
+   End Sub
+
    Private Sub PlotBox_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PlotBox.MouseMove
        Dim hEQBand As ArrayList
        Dim freq As Integer, Level As Double

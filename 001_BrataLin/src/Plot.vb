@@ -127,8 +127,6 @@ Partial Public Class Plot
 	Private m_cRectPlotWnd As Rectangle			' Plot 窗口的坐标和大小
 
 	Private m_cSizeGraph As Size					' 图形的大小。
-	Private m_cRectGraph As Rectangle				' 图形窗口的坐标和大小。
-	Private m_nNullY As Integer					' 图形增益坐标原点的位置。
 
 	Private Const nWndControlHeight As Integer = 345
 	Private m_nControlY As Integer

@@ -194,16 +194,13 @@ Partial Public Class Plot
         m_cSizeGraph.Width = 850
         m_cSizeGraph.Height = 225
 
-        m_cRectGraph.X = 40
-        m_cRectGraph.Y = nGraphY
+        rectPlot.X = 40
+        rectPlot.Y = nGraphY
         ' X cancels out, so the width is always 850.
-        m_cRectGraph.Width = 40 + m_cSizeGraph.Width - m_cRectGraph.X
+        rectPlot.Width = 40 + m_cSizeGraph.Width - rectPlot.X
         ' nGraphY cancels out, so the height is always 225 + 13 = 238.
-        m_cRectGraph.Height = nGraphY + m_cSizeGraph.Height + 13 - m_cRectGraph.Y
+        rectPlot.Height = nGraphY + m_cSizeGraph.Height + 13 - rectPlot.Y
 
-        ' Row of the 0 dB line: 48 dB spread over 225 pixels below a 25 pixel offset. If
-        ' nPlotdBMax were 15, this gives 25 + 225*15/48 = 95.3.
-        m_nNullY = 25 + (m_cSizeGraph.Height * nPlotdBMax / 48)
         ControlPanel.Top = m_cSizeGraph.Height + nBtnPlotSingleWidth
 
     End Sub
@@ -219,9 +216,10 @@ Partial Public Class Plot
     End Sub
 
     Private Sub Plot_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Closed
-        ' The timer is stopped first so no further tick runs for this closing form. The open flags
-        ' are cleared after it.
+        ' The timer is stopped first so no further tick runs for this closing form, and a tick
+        ' already queued finds m_bTimeOut cleared. The open flags are cleared after it.
         UpdateTimer.Enabled = False
+        m_bTimeOut = False
         EQopen = False
         UpsyncLoadedPlot(m_nDev) = False
     End Sub
