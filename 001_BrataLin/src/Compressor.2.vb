@@ -2,11 +2,11 @@ Imports Dsp = System.Drawing
 Partial Public Class Compressor
     Inherits System.Windows.Forms.Form
 
-    Private Sub Compressor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Compressor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
-    Private Sub Compressor_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Compressor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim t As Integer
 
         Me.Text = m_strDevName(m_nDev)
@@ -22,6 +22,8 @@ Partial Public Class Compressor
             InComp = False
         End If
         Top = MDITop
+        cRectGraph = CompPlot.ClientRectangle
+        cRectPlot = New Rectangle(33, 8, 311, 216)
 
         ThreshFad(nTextWidth) = nTextWidth
         ThreshFad.SetMin(0) = 0
@@ -275,7 +277,7 @@ Partial Public Class Compressor
     ''' Disabling UpdateTimer stops further NewCompressorTimer calls. The flags mark this device's
     ''' compressor window as closed.
     ''' </summary>
-    Private Sub Comp_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Comp_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         UpdateTimer.Enabled = False
         CompOpen = False
         UpsyncLoadedCompressor(m_nDev) = False
@@ -761,7 +763,7 @@ L0:
         End Select
     End Sub
 
-    Private Sub Compressor_Move(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Compressor_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Move
         ' Keeps the window from moving above MDITop.
         If Me.Top < MDITop Then Me.Top = MDITop
     End Sub

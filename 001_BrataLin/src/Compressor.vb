@@ -1,9 +1,9 @@
 Partial Public Class Compressor
     Inherits System.Windows.Forms.Form
 
-    Private View() As Boolean
+    Private View(15) As Boolean
     Private InComp As Boolean
-    Private ColorArray() As Color
+    Private ColorArray(7) As Color
     Private TypeBackColorOff As Color
     Private ButtonColorOff As Color
     Private ButtonColorOn1 As Color

@@ -553,7 +553,7 @@ Public Class Copy
             Case 2
                 Return "POL0"
             Case 3
-                Return "DLY0"
+                Return "DLY3"
             Case 4
                 Return "MIX0"
             Case 5

@@ -428,7 +428,7 @@ Public Class GainMatrix
 
                 ' A name made only of spaces falls back to the default channel label.
                 If Trim(TempName2) = "" Then
-                    If I < 8 Then
+                    If Output = False Then
                         TempName2 = "In " & I + 1
                     Else
                         TempName2 = "Out " & I Mod 8 + 1

@@ -627,7 +627,7 @@ Public Class Gainfrm
                 msg += Mid$(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", CInt(DVInfo(w2)), 1)
             Next w2
             If Trim(msg) = "" Then
-                If work2 < 8 Then
+                If Var2(2) = 0 Then
                     msg = "In " & work2 + 1
                 Else
                     msg = "Out " & ((work2 Mod 8) + 1)

@@ -28,6 +28,7 @@ Public Class InGroups
       Dim i As Integer
       Me.Text = "Set Up Groups for Inputs"
       For i = 0 To 7
+         Module1.InGroupName(i) = Module1.m_strLinkName(i + 91)
          GetTextHandle(i).text = Module1.m_strLinkName(i + 91)
          If i > 0 Then
             If GetTextHandle(i - 1).text = "" Then

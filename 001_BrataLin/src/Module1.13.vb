@@ -178,7 +178,7 @@ PasswordErr:
                 Return CHGNid
             Case "Int_POL0"
                 Return 16
-            Case "Int_DLY0"
+            Case "Int_DLY3"
                 Return DLYid
             Case "Int_MIX0"
                 Return 32

@@ -132,7 +132,6 @@ Partial Class Prefs
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(32, 20)
         Me.TextBox1.TabIndex = 7
-        Me.TextBox1.Text = "22.22"
         Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Button6

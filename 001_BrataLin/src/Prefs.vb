@@ -41,7 +41,7 @@ Public Class Prefs
         If (m_nUnitTemp = 0) Then
             TextBox1.Text = (m_nTemp)
         Else
-            TextBox1.Text = ((m_nTemp - 32) * 5 / 9)
+            TextBox1.Text = ((m_nTemp * 9 / 5) + 32)
         End If
     End Sub
 
