@@ -1415,7 +1415,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
     Private Sub MenuItem27_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click
         Try
             Dim Str As String
-            Str = Application.StartupPath & "\Navigator2-Op-Guide-071129WEB.pdf"
+            Str = IO.Path.Combine(Application.StartupPath, "Navigator2-Op-Guide-071129WEB.pdf")
             System.Diagnostics.Process.Start("iexplore.exe", Str)
         Catch
             MessageBox.Show("Error opening Navigator Op Guide")
