@@ -47,7 +47,7 @@ Public Module Ui
     Private Sub CloseBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                boxes.Add(f.Text)
+                boxes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
                 f.Close()
             End If
         Next
