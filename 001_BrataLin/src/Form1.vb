@@ -676,6 +676,7 @@ L0:     MsgBox("Error in SaveSetupFile, " & Err.Description & "," & Err.Number)
         End If
 
         InitPort()
+        EnetTry(m_nDev) = 0
         CommTimer.Enabled = True
         Exit Sub
 

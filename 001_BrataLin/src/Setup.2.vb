@@ -194,7 +194,7 @@ Partial Public Class Setup
 #End Region
 
 #Region "Condition TextBoxIP to required format"
-    Private Sub TextBox1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TextBox1.TextChanged, TextBox4.TextChanged, TextBox3.TextChanged, TextBox2.TextChanged
+    Private Sub TextBox1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TextBox1.TextChanged, TextBox4.TextChanged, TextBox3.TextChanged, TextBox2.TextChanged, TextBox65.KeyUp, TextBox66.KeyUp, TextBox67.KeyUp, TextBox68.KeyUp, TextBox69.KeyUp, TextBox70.KeyUp, TextBox71.KeyUp, TextBox72.KeyUp, TextBox73.KeyUp, TextBox74.KeyUp, TextBox75.KeyUp, TextBox76.KeyUp, TextBox77.KeyUp, TextBox78.KeyUp, TextBox79.KeyUp, TextBox80.KeyUp, TextBox81.KeyUp, TextBox82.KeyUp, TextBox83.KeyUp, TextBox84.KeyUp, TextBox85.KeyUp, TextBox86.KeyUp, TextBox87.KeyUp, TextBox88.KeyUp, TextBox89.KeyUp, TextBox90.KeyUp, TextBox91.KeyUp, TextBox92.KeyUp, TextBox93.KeyUp, TextBox94.KeyUp, TextBox95.KeyUp, TextBox96.KeyUp, TextBox97.KeyUp, TextBox98.KeyUp, TextBox99.KeyUp, TextBox100.KeyUp, TextBox101.KeyUp, TextBox102.KeyUp, TextBox103.KeyUp, TextBox104.KeyUp, TextBox105.KeyUp, TextBox106.KeyUp, TextBox107.KeyUp, TextBox108.KeyUp, TextBox109.KeyUp, TextBox110.KeyUp, TextBox111.KeyUp, TextBox112.KeyUp, TextBox113.KeyUp, TextBox114.KeyUp, TextBox115.KeyUp, TextBox116.KeyUp, TextBox117.KeyUp, TextBox118.KeyUp, TextBox119.KeyUp, TextBox120.KeyUp, TextBox121.KeyUp, TextBox122.KeyUp, TextBox123.KeyUp, TextBox124.KeyUp, TextBox125.KeyUp, TextBox126.KeyUp, TextBox127.KeyUp, TextBox128.KeyUp
 
         UpdateConnectBtn()
     End Sub

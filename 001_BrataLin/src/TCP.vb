@@ -141,6 +141,34 @@ Module TCP
                     client1.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback1), GetClientHandle(dev))
                 Case 1
                     client2.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback2), GetClientHandle(dev))
+                Case 2
+                    client3.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback3), GetClientHandle(dev))
+                Case 3
+                    client4.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback4), GetClientHandle(dev))
+                Case 4
+                    client5.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback5), GetClientHandle(dev))
+                Case 5
+                    client6.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback6), GetClientHandle(dev))
+                Case 6
+                    client7.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback7), GetClientHandle(dev))
+                Case 7
+                    client8.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback8), GetClientHandle(dev))
+                Case 8
+                    client9.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback9), GetClientHandle(dev))
+                Case 9
+                    client10.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback10), GetClientHandle(dev))
+                Case 10
+                    client11.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback11), GetClientHandle(dev))
+                Case 11
+                    client12.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback12), GetClientHandle(dev))
+                Case 12
+                    client13.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback13), GetClientHandle(dev))
+                Case 13
+                    client14.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback14), GetClientHandle(dev))
+                Case 14
+                    client15.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback15), GetClientHandle(dev))
+                Case 15
+                    client16.BeginSend(byteData, 0, byteData.Length, 0, New AsyncCallback(AddressOf SendCallback16), GetClientHandle(dev))
             End Select
 
             receiveDone.Reset()

@@ -1,0 +1,130 @@
+Imports DeviceStandIn
+
+''' <summary>
+''' Two stand-in devices in this process and a live link to them, made as a user does from the design
+''' start: the Mixer's Matrix button, Connection > Setup, Ethernet, the addresses, Connect. Shared by
+''' the live tests; when they are done the program goes back to design mode with the Mixer open.
+''' </summary>
+Public Class LiveLink
+    Implements IDisposable
+    Public Shared Stand As New Device(0), Stand2 As New Device(1)
+
+    Public Sub New()
+        Run(Sub()
+                StartDesign()
+                Assert.True(WaitFor(Function() Mixerfrm.Visible))
+                If Not TCP.ClientIsConnected(0) Then
+                    Stand.Start("127.0.0.1", 10001)
+                    Stand2.Start("127.0.0.2", 10001)
+                End If
+                ' The first up-sync opens the view through the password gate; the Matrix avoids the
+                ' "Mixer already open" note.
+                Click(Mixerfrm.Controls.Find("Matrix", True)(0))
+                Assert.True(WaitFor(Function() Matrixfrm.Visible))
+                Dim answer As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler answer.Tick, Sub()
+                                            Dim s As Setup = OpenForm(Of Setup)()
+                                            If s Is Nothing OrElse Not s.Visible Then Return
+                                            answer.Stop()
+                                            s.RadioButton2.Checked = True
+                                            Address(s, 128, "127.0.0.1")
+                                            Address(s, 124, "127.0.0.2")
+                                            If m_bComOnline(1) = 0 Then s.Button2.PerformClick()
+                                            s.Connect.PerformClick()
+                                        End Sub
+                answer.Start()
+                Main().MenuItem18.PerformClick()
+                m_nDev = 0
+                Assert.True(WaitFor(Function() UpsyncDone(0)))
+            End Sub)
+    End Sub
+
+    ' The four fields of one device, first field first (TextBox128 down to 125 is device 1).
+    Private Shared Sub Address(ByVal s As Setup, ByVal nFirst As Integer, ByVal strIP As String)
+        Dim p() As String = strIP.Split("."c)
+        For i As Integer = 0 To 3
+            s.Controls.Find("TextBox" & (nFirst - i), True)(0).Text = p(i)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run(Sub()
+                Main().MenuDev1.PerformClick()
+                Click(Matrixfrm.Controls.Find("MixerBtn", True)(0))
+                Assert.True(WaitFor(Function() Mixerfrm.Visible And MixerOpen(0)))
+                Main().CommTimer.Enabled = False
+                m_bLiveMode = 0
+            End Sub)
+    End Sub
+End Class
+
+<CollectionDefinition("Live")>
+Public Class LiveCollection
+    Implements ICollectionFixture(Of LiveLink)
+End Class
+
+<Collection("Live")>
+Public Class LiveTests
+    ' Issue 11: an up-sync through Send and NewNavTimer brings the device's identity and state, and a
+    ' write reaches the device's store.
+    <Fact>
+    Public Sub UpSyncReadsTheDeviceAndAWriteReachesIt()
+        Dim d = LiveLink.Stand
+        Run(Sub()
+                d.DevName = Codes("STAGE LEFT", 16)
+                d.Password = Codes("AB12", 4)
+                UpsyncDone(0) = False
+                UpSync(0)
+                Assert.True(WaitFor(Function() UpsyncDone(0)))
+                Assert.Equal("STAGE LEFT", Trim(DatSys(0).GetParamStr("Str_DevName", 0)))
+                Assert.Equal("AB12", DatSys(0).GetParamStr("Str_Password", 0))
+                Assert.Equal("NAV8802", m_strProductName(0))
+                Assert.Equal(8, InChCount(0))
+                Assert.Equal(8, OutChCount(0))
+                Send(True, "MUT0", 0, 0, 2, 0, 0, 1)
+                Assert.True(WaitFor(Function() d.Store.ContainsKey("MUT0 "" ")))
+                Assert.Equal(1, d.Store("MUT0 "" "))
+                Send(True, "MUT0", 0, 0, 2, 0, 0, 0)
+                d.DevName = Codes("", 16)
+                d.Password = Codes("", 4)
+                Assert.True(WaitFor(Function() d.Store("MUT0 "" ") = 0))
+            End Sub)
+    End Sub
+
+    ' Device 2 (Select Device, its icon) up-syncs a device with a password: a wrong one keeps LogOn
+    ' up, the right one opens the view.
+    <Fact>
+    Public Sub WrongPasswordKeepsLogOnUpAndTheRightOneOpensTheView()
+        Run(Sub()
+                LiveLink.Stand2.Password = Codes("CD34", 4)
+                Main().MenuItem25.PerformClick()
+                Click(Main().dev2)
+                Assert.True(WaitFor(Function() m_nDev = 1 And UpsyncDone(1) And Trim(DatSys(1).GetParamStr("Str_Password", 0)) = "CD34"))
+                Assert.Equal("NAV480", m_strProductName(1))
+                Assert.Equal(4, InChCount(1))
+                LaunchMain(1)
+                Dim l As LogOn = OpenForm(Of LogOn)()
+                l.TextBox1.Text = "CD33"
+                l.Button1.PerformClick()
+                l = OpenForm(Of LogOn)()
+                Assert.NotNull(l)
+                Assert.False(MatrixOpen(1))
+                l.TextBox1.Text = "CD34"
+                l.Button1.PerformClick()
+                Assert.Null(OpenForm(Of LogOn)())
+                Assert.True(MatrixOpen(1))
+                m_strUserPassword(0) = ""
+                LiveLink.Stand2.Password = Codes("", 4)
+                Main().MenuDev1.PerformClick()
+            End Sub)
+    End Sub
+
+    ' A name as the device keeps it: indexes into the program's character table, padded with spaces.
+    Public Shared Function Codes(ByVal s As String, ByVal n As Integer) As Integer()
+        Dim a(n - 1) As Integer
+        For i As Integer = 0 To Len(s) - 1
+            a(i) = InStr(strCharCode, s(i)) - 1
+        Next
+        Return a
+    End Function
+End Class
