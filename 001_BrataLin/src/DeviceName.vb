@@ -268,7 +268,7 @@ Public Class DeviceName
                 Dim mystr As String = Trim(DatSys(dev).GetParamStr("Str_DevName", 0))
                 ' Only online units whose name box differs from the stored name are re-encoded and
                 ' sent. Unchanged names cause no traffic.
-                If mystr <> GetNameHandle(dev).text Then
+                If mystr <> Trim(GetNameHandle(dev).text) Then
 
                     mystr = Mid(GetNameHandle(dev).text, 1, 16)
                     Dim ArrayL As New ArrayList

@@ -19,11 +19,11 @@ Public Class ProgDump
             m_strListProgram(sender.tag - 1) = strDir
             Dim i As Integer = 1
             Dim j As Integer
-            While InStr(i, strDir, "\") > 0
-                j = InStr(i, strDir, "\")
+            While InStr(i, strDir, IO.Path.DirectorySeparatorChar) > 0
+                j = InStr(i, strDir, IO.Path.DirectorySeparatorChar)
                 i = j + 1
             End While
-            ' If the path has no backslash, j stays 0 and the whole string is kept.
+            ' If the path has no folder separator, j stays 0 and the whole string is kept.
             strDir = Mid(strDir, j + 1)
             ' Drops the last five characters. For example, "C:\p\Lead.ndat" becomes "Lead".
             strDir = Mid(strDir, 1, Len(strDir) - 5)

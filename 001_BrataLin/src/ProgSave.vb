@@ -50,7 +50,7 @@ Public Class ProgSave
         For i = 0 To 4 : Lst.Add(-1) : Next i
         Lst(1) = m_nDev : Lst(2) = 0 : Lst(3) = 0 : Lst(4) = 0
         TextBox1.Text = Trim(TextBox1.Text)
-        Dim strA As String
+        Dim strA As String = TextBox1.Text
         ' Pads short names with spaces, so "Live" (4 characters) gains 9 and becomes 13 long.
         If Len(TextBox1.Text) < 12 Then
             strA = TextBox1.Text

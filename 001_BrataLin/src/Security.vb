@@ -17,7 +17,7 @@ Public Class Security
         ' Gotsecurity is cleared before ReadLock so the loop below waits for this read rather than
         ' an earlier one.
         Gotsecurity = False
-        If m_bComOnline(m_nDev) = True Then
+        If m_bComOnline(m_nDev) = 1 And m_bLiveMode = 1 Then
             ReadLock(m_nDev)
             ' The loop exits only when Gotsecurity becomes True. DoEvents keeps the message loop
             ' running meanwhile. When the device is offline, the buttons show the stored

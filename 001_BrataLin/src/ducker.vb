@@ -52,6 +52,8 @@ Public Class Ducker
 
         DuckerOpen = True
         Loading = True
+        ' The device's values arrive later and Timer1_Tick shows them (DuckerReceived).
+        ReadDuckerGlobals(m_nDev)
 
         ' Starting with the buffer equal to DuckerGlobals means the first tick sends nothing.
         For d = 0 To 5

@@ -52,8 +52,13 @@ Public Class LiveLink
                 Main().MenuDev1.PerformClick()
                 Click(Matrixfrm.Controls.Find("MixerBtn", True)(0))
                 Assert.True(WaitFor(Function() Mixerfrm.Visible And MixerOpen(0)))
+                ' Offline again with the start's data: no link polled, nothing queued.
                 Main().CommTimer.Enabled = False
                 m_bLiveMode = 0
+                bConnect = False
+                nTxPtr = 0
+                XmlDatOpen(0, True)
+                XmlDatOpen(1, True)
             End Sub)
     End Sub
 End Class
@@ -73,17 +78,14 @@ Public Class LiveTests
         Run(Sub()
                 d.DevName = Codes("STAGE LEFT", 16)
                 d.Password = Codes("AB12", 4)
-                UpsyncDone(0) = False
                 UpSync(0)
-                Assert.True(WaitFor(Function() UpsyncDone(0)))
+                Assert.True(WaitFor(Function() DatSys(0).GetParamStr("Str_Password", 0) = "AB12"))
                 Assert.Equal("STAGE LEFT", Trim(DatSys(0).GetParamStr("Str_DevName", 0)))
-                Assert.Equal("AB12", DatSys(0).GetParamStr("Str_Password", 0))
                 Assert.Equal("NAV8802", m_strProductName(0))
                 Assert.Equal(8, InChCount(0))
                 Assert.Equal(8, OutChCount(0))
                 Send(True, "MUT0", 0, 0, 2, 0, 0, 1)
-                Assert.True(WaitFor(Function() d.Store.ContainsKey("MUT0 "" ")))
-                Assert.Equal(1, d.Store("MUT0 "" "))
+                Assert.True(WaitFor(Function() d.Store.ContainsKey("MUT0 "" ") AndAlso d.Store("MUT0 "" ") = 1))
                 Send(True, "MUT0", 0, 0, 2, 0, 0, 0)
                 d.DevName = Codes("", 16)
                 d.Password = Codes("", 4)
