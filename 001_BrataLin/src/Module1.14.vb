@@ -763,12 +763,12 @@ L0:
                             StrEncode = StrEncode & Chr(j + 1)
                             ' Pushing j past the end stops the search after the first match.
                             j = strCharCode.Length + 1
-                        ElseIf j >= strCharCode.Length Then
-                            StrEncode += "\x01"
+                        ElseIf j = strCharCode.Length - 1 Then
+                            StrEncode += Chr(1)
                         End If
                     Next j
                 Else
-                    StrEncode += "\x01"
+                    StrEncode += Chr(1)
                 End If
             Next i
         End Function

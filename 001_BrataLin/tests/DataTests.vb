@@ -12,6 +12,15 @@ Public Class DataTests
         Assert.Equal(-1, d.GetParamInt("Int_LVL0"))
         Assert.Equal("EQF0", d.GetParamName("Int_EQF0"))
     End Sub
+
+    ' Names go to the device as one code a character, padded to their length; a character the
+    ' code table lacks goes as a space.
+    <Fact>
+    Public Sub NamesEncodeToTheirFullLength()
+        Dim str As String = sys.StrEncode("Rock-n", 8)
+        Assert.Equal(8, str.Length)
+        Assert.Equal("Rock n", sys.StrDecode(str))
+    End Sub
 End Class
 
 Public Class SettingsFileTests
