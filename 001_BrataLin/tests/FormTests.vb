@@ -14,6 +14,9 @@ Public Class FaderTests
     Public Sub DraggingAGainFaderSetsAndSendsTheLevel()
         Run(Sub()
                 StartDesign()
+                ' Offline: nothing takes the queued writes off to a link.
+                Main().CommTimer.Enabled = False
+                Wait(100)
                 Chan = 0
                 Dim w As New GainMatrix With {.Tag = m_nDev}
                 w.Show()
