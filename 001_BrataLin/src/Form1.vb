@@ -1263,15 +1263,15 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
         ' The routing-line choice is kept in RouteLines as well as in the menu check mark.
         If MenuItem14.Checked Then
             MenuItem14.Checked = False
-            NewMatrix.pnlLines.Visible = False
+            Matrixfrm.pnlLines.Visible = False
             RouteLines = False
         Else
             MenuItem14.Checked = True
-            NewMatrix.pnlLines.Visible = True
+            Matrixfrm.pnlLines.Visible = True
             RouteLines = True
         End If
-        NewMatrix.Refresh()
-        NewMatrix.pnlLines.Refresh()
+        Matrixfrm.Refresh()
+        Matrixfrm.pnlLines.Refresh()
     End Sub
 
     Private Sub MenuItem22_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem22.Click

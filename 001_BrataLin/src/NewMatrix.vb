@@ -53,7 +53,7 @@ Public Class NewMatrix
                 If InputEQ = True Then
                     NewMDIChildPlot.Close()
                     InputEQ = False
-                    Chan = 0
+                    Chan = 8
                     NewMDIChildPlot = New Plot
                     NewMDIChildPlot.Tag = m_nDev
                     NewMDIChildPlot.Show()
@@ -612,7 +612,7 @@ Public Class NewMatrix
     Private Sub MatrixStrip1_GainClick(ByVal Index As Integer) Handles MatrixStrip1.GainClick, MatrixStrip3.GainClick, MatrixStrip2.GainClick, MatrixStrip4.GainClick, MatrixStrip5.GainClick, MatrixStrip6.GainClick, MatrixStrip7.GainClick, MatrixStrip8.GainClick, MatrixOutStrip1.GainClick, MatrixOutStrip2.GainClick, MatrixOutStrip3.GainClick, MatrixOutStrip4.GainClick, MatrixOutStrip5.GainClick, MatrixOutStrip6.GainClick, MatrixOutStrip7.GainClick, MatrixOutStrip8.GainClick
         If GainMatrixOpen = False Then
             GainMatrixOpen = True
-            InputGain = True
+            InputGain = Index < 9
             Chan = Index - 1
             NewMDIChildGainMatrix = New GainMatrix
             NewMDIChildGainMatrix.Tag = m_nDev
