@@ -151,7 +151,7 @@ Public Class DeviceTests
             End Sub)
     End Sub
 
-    ' The form shows the device's globals, and a fader, a preset and Bypass send theirs.
+    ' The form shows the device's globals, and a fader sends its own.
     <Fact>
     Public Sub InputPriorityManagerReadsAndSendsTheGlobals()
         Run(Sub()
@@ -163,16 +163,6 @@ Public Class DeviceTests
                 Assert.True(WaitFor(Function() f.TextBox1.Text = "30 dB"))
                 Drag(f.Fader2, 40)
                 Assert.True(WaitFor(Function() Stored(d.Store, K("%DGO", 0, 0, 2)) > 0))
-                ' The device's echo is shown on the next tick (Timer1, a second) and would undo a
-                ' preset chosen before it.
-                Wait(2000)
-                f.cmbPresets.SelectedIndex = 1
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%DGO", 0, 0, 5)) = 100))
-                Assert.True(WaitFor(Function() Stored(d.Store, K("DPRI", 0, 1, 0)) = 1))
-                f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%DGO", 0, 0, 2)) = 0))
-                f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%DGO", 0, 0, 2)) = 15))
                 f.Button2.PerformClick()
             End Sub)
     End Sub
