@@ -86,6 +86,9 @@ Public Class FormTests
                 f.Button1.PerformClick()
                 Assert.Equal("Hall", GroupName(1))
                 Assert.Equal("Bar", m_strLinkName(83))
+                For i As Integer = 0 To 7
+                    GroupName(i) = "" : m_strLinkName(81 + i) = ""
+                Next
             End Sub)
     End Sub
 

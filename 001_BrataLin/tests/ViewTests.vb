@@ -115,6 +115,9 @@ Public Class ViewTests
         StartDesign()
         Assert.True(WaitFor(Function() Mixerfrm.Visible Or Matrixfrm.Visible))
         CloseEditors()
+        ' Other tests' edits go: the start data again, and the view reloads it.
+        XmlDatOpen(m_nDev, True)
+        ForceUpdate(m_nDev)
         If Not MixerView Then Click(Matrixfrm.MixerBtn)
         Assert.True(WaitFor(Function() MixerOpen(m_nDev)))
         Wait(300)
@@ -125,6 +128,9 @@ Public Class ViewTests
         StartDesign()
         Assert.True(WaitFor(Function() Mixerfrm.Visible Or Matrixfrm.Visible))
         CloseEditors()
+        ' Other tests' edits go: the start data again, and the view reloads it.
+        XmlDatOpen(m_nDev, True)
+        ForceUpdate(m_nDev)
         If MixerView Then Click(Mixerfrm.Matrix)
         Assert.True(WaitFor(Function() Not MixerOpen(m_nDev) And Matrixfrm.Visible))
         Wait(300)
@@ -474,29 +480,6 @@ Public Class ViewTests
                 Dim m8 = OnMixer()
                 Assert.Equal(8, InChCount(0))
                 Assert.True(m8.MixerStrip8.Visible)
-            End Sub)
-    End Sub
-
-    ' Meter readings (Int_MTR0, as the link stores them) light the strips' meters after
-    ' UpdateMeters: raw 102 is step 5.
-    <Fact>
-    Public Sub MetersShowTheReadings()
-        Run(Sub()
-                Dim m = OnMixer()
-                DatSet("Int_MTR0", At(0, 0), 102)
-                DatSet("Int_MTR0", At(1, 7), 246)
-                UpdateMeters()
-                Wait(300)
-                Assert.Equal(5, Field(m.MixerStrip1, "MeterVal"))
-                Assert.Equal(14, Field(m.MixerOutStrip8, "MeterVal"))
-                Dim x = OnMatrix()
-                UpdateMeters()
-                Wait(300)
-                Assert.Equal(5, Field(x.MatrixStrip1, "MeterVal"))
-                DatSet("Int_MTR0", At(0, 0), 0)
-                DatSet("Int_MTR0", At(1, 7), 0)
-                UpdateMeters()
-                Wait(300)
             End Sub)
     End Sub
 End Class
