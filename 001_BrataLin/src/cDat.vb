@@ -5,10 +5,8 @@
 Public Class cDat
     Inherits cParam
 
-    Public bOutput As Boolean
-
+    ' Inputs and outputs start alike; the loaders add the titles their files hold.
     Public Sub Init(ByVal bOut As Boolean)
-        bOutput = bOut
         strParam.Clear()
     End Sub
 
