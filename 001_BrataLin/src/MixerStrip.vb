@@ -468,7 +468,7 @@ Public Class MixerStrip
                     ButtonDown(3) = True
                 End If
                 RefreshButtons()
-            ElseIf e.Y > KnobTop - KnobHeight And e.Y < KnobTop + KnobHeight And e.X > KnobLeft And e.X < KnobLeft + KnobWidth Then
+            ElseIf e.Y > KnobTop - KnobHeight / 2 And e.Y < KnobTop + KnobHeight / 2 And e.X > KnobLeft And e.X < KnobLeft + KnobWidth Then
                 OldY = e.Y
                 KnobMouse = True
             ElseIf e.Y > TrimY And e.Y < ButtonLocationY(0) And e.X > TrimX And e.X < TrimX + TrimW Then

@@ -52,7 +52,9 @@ Public Class LiveLink
                 Main().MenuDev1.PerformClick()
                 Click(Matrixfrm.Controls.Find("MixerBtn", True)(0))
                 Assert.True(WaitFor(Function() Mixerfrm.Visible And MixerOpen(0)))
-                ' Offline again with the start's data: no link polled, nothing queued.
+                ' Offline again with the start's data: no device answers, nothing queued.
+                Stand.Stop()
+                Stand2.Stop()
                 Main().CommTimer.Enabled = False
                 m_bLiveMode = 0
                 bConnect = False
@@ -118,6 +120,18 @@ Public Class LiveTests
                 m_strUserPassword(0) = ""
                 LiveLink.Stand2.Password = Codes("", 4)
                 Main().MenuDev1.PerformClick()
+            End Sub)
+    End Sub
+
+    ' Issue 8: while the link is idle the program polls the device's meters, and the open view's
+    ' strips take the readings.
+    <Fact>
+    Public Sub MetersFollowTheDevice()
+        Run(Sub()
+                Main().MenuDev1.PerformClick()
+                Assert.True(WaitFor(Function() Matrixfrm.Visible))
+                Dim strip = GetType(MatrixStrip).GetField("MeterVal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Assert.True(WaitFor(Function() CInt(strip.GetValue(Matrixfrm.MatrixStrip1)) > 0 And DatGet("Int_MTR0", SetTarget(-1, 0, 0, 0, 0)) > 22))
             End Sub)
     End Sub
 

@@ -155,11 +155,12 @@ Public Class ViewTests
     End Sub
 
     ' Mute on an input and polarity on an output toggle what is held and sent, and the strips
-    ' show it after the view's refresh.
+    ' show it after the view's refresh. The input's fader sits at its bottom, just above mute.
     <Fact>
     Public Sub MixerMuteAndPolarityToggle()
         Run(Sub()
                 Dim m = OnMixer()
+                m.MixerStrip2.SetValue = 0
                 Dim muted As Integer = DatGet("Int_MUT0", At(0, 1))
                 Press(m.MixerStrip2, 44, 518)
                 Assert.Equal(1 - muted, DatGet("Int_MUT0", At(0, 1)))
@@ -454,6 +455,27 @@ Public Class ViewTests
                 Assert.True(WaitFor(Function() Not DeviceChanged))
                 Assert.Equal(0, m_nDev)
                 Assert.Equal("Device 1 - Mixer View", MixerName)
+            End Sub)
+    End Sub
+
+    ' Meter readings (Int_MTR0, as the link stores them) light the Mixer strips' meters after
+    ' UpdateMeters: raw 102 is step 5, 246 is step 14.
+    <Fact>
+    Public Sub MetersShowTheReadings()
+        Run(Sub()
+                Dim m = OnMixer()
+                Try
+                    DatSet("Int_MTR0", At(0, 0), 102)
+                    DatSet("Int_MTR0", At(1, 7), 246)
+                    UpdateMeters()
+                    Assert.True(WaitFor(Function() Field(m.MixerStrip1, "MeterVal") = 5))
+                    Assert.True(WaitFor(Function() Field(m.MixerOutStrip8, "MeterVal") = 14))
+                Finally
+                    DatSet("Int_MTR0", At(0, 0), 0)
+                    DatSet("Int_MTR0", At(1, 7), 0)
+                    UpdateMeters()
+                    Wait(300)
+                End Try
             End Sub)
     End Sub
 
