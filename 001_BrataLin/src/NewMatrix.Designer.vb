@@ -351,7 +351,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip8.SetMeter = CType(0, Short)
         Me.MatrixOutStrip8.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip8.TabIndex = 8
-        Me.MatrixOutStrip8.Visible = False
         '
         'MatrixOutStrip7
         '
@@ -362,7 +361,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip7.SetMeter = CType(0, Short)
         Me.MatrixOutStrip7.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip7.TabIndex = 7
-        Me.MatrixOutStrip7.Visible = False
         '
         'MatrixOutStrip6
         '
@@ -373,7 +371,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip6.SetMeter = CType(0, Short)
         Me.MatrixOutStrip6.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip6.TabIndex = 6
-        Me.MatrixOutStrip6.Visible = False
         '
         'MatrixOutStrip5
         '
@@ -384,7 +381,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip5.SetMeter = CType(0, Short)
         Me.MatrixOutStrip5.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip5.TabIndex = 5
-        Me.MatrixOutStrip5.Visible = False
         '
         'MatrixOutStrip4
         '
@@ -395,7 +391,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip4.SetMeter = CType(0, Short)
         Me.MatrixOutStrip4.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip4.TabIndex = 4
-        Me.MatrixOutStrip4.Visible = False
         '
         'MatrixOutStrip3
         '
@@ -406,7 +401,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip3.SetMeter = CType(0, Short)
         Me.MatrixOutStrip3.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip3.TabIndex = 3
-        Me.MatrixOutStrip3.Visible = False
         '
         'MatrixOutStrip2
         '
@@ -417,7 +411,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip2.SetMeter = CType(0, Short)
         Me.MatrixOutStrip2.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip2.TabIndex = 2
-        Me.MatrixOutStrip2.Visible = False
         '
         'MatrixOutStrip1
         '
@@ -428,7 +421,6 @@ Partial Class NewMatrix
         Me.MatrixOutStrip1.SetMeter = CType(0, Short)
         Me.MatrixOutStrip1.Size = New System.Drawing.Size(515, 74)
         Me.MatrixOutStrip1.TabIndex = 1
-        Me.MatrixOutStrip1.Visible = False
         '
         'MatrixStrip8
         '
@@ -440,7 +432,6 @@ Partial Class NewMatrix
         Me.MatrixStrip8.SetMeter = CType(0, Short)
         Me.MatrixStrip8.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip8.TabIndex = 0
-        Me.MatrixStrip8.Visible = False
         '
         'MatrixStrip7
         '
@@ -452,7 +443,6 @@ Partial Class NewMatrix
         Me.MatrixStrip7.SetMeter = CType(0, Short)
         Me.MatrixStrip7.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip7.TabIndex = 0
-        Me.MatrixStrip7.Visible = False
         '
         'MatrixStrip6
         '
@@ -464,7 +454,6 @@ Partial Class NewMatrix
         Me.MatrixStrip6.SetMeter = CType(0, Short)
         Me.MatrixStrip6.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip6.TabIndex = 0
-        Me.MatrixStrip6.Visible = False
         '
         'MatrixStrip5
         '
@@ -476,7 +465,6 @@ Partial Class NewMatrix
         Me.MatrixStrip5.SetMeter = CType(0, Short)
         Me.MatrixStrip5.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip5.TabIndex = 0
-        Me.MatrixStrip5.Visible = False
         '
         'MatrixStrip4
         '
@@ -488,7 +476,6 @@ Partial Class NewMatrix
         Me.MatrixStrip4.SetMeter = CType(0, Short)
         Me.MatrixStrip4.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip4.TabIndex = 0
-        Me.MatrixStrip4.Visible = False
         '
         'MatrixStrip3
         '
@@ -500,7 +487,6 @@ Partial Class NewMatrix
         Me.MatrixStrip3.SetMeter = CType(0, Short)
         Me.MatrixStrip3.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip3.TabIndex = 0
-        Me.MatrixStrip3.Visible = False
         '
         'MatrixStrip2
         '
@@ -512,7 +498,6 @@ Partial Class NewMatrix
         Me.MatrixStrip2.SetMeter = CType(0, Short)
         Me.MatrixStrip2.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip2.TabIndex = 0
-        Me.MatrixStrip2.Visible = False
         '
         'MatrixStrip1
         '
@@ -524,7 +509,6 @@ Partial Class NewMatrix
         Me.MatrixStrip1.SetMeter = CType(0, Short)
         Me.MatrixStrip1.Size = New System.Drawing.Size(501, 74)
         Me.MatrixStrip1.TabIndex = 0
-        Me.MatrixStrip1.Visible = False
         '
         'MicPreWarning
         '

@@ -825,8 +825,8 @@ Public Class NewMatrix
             End If
         End If
 
-        ' Strips start hidden in the designer and are shown only after Load has finished. This
-        ' block only ever shows strips; hiding them for smaller devices is left to LoadChannels.
+        ' Once Load has finished, this block shows the strips. It only ever shows strips; hiding
+        ' them for smaller devices is left to LoadChannels.
         If MixerView = False And Loading = False Then
             ' NavName is hidden, so its position serves only as the spot where the matrix name is
             ' drawn.
