@@ -8,10 +8,7 @@ Public Class DigitalIO
         If m_bLiveMode = 1 And m_bComOnline(m_nDev) = 1 Then
             ReadDigitalIO(m_nDev)
             ' The comm timer parses the replies into DigitalIOVal meanwhile.
-            Dim t As Date = Now.AddSeconds(1)
-            Do While Now < t
-                Application.DoEvents()
-            Loop
+            WaitForReplies()
         End If
         For i = 0 To 7
             GetCheckHandle(i).Checked = (DigitalIOVal(m_nDev, i) = 1)

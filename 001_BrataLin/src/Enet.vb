@@ -9,10 +9,7 @@ Public Class Enet
         If m_bLiveMode = 1 And m_bComOnline(m_nDev) = 1 Then
             ReadEnetSetup(m_nDev)
             ' The comm timer parses the replies into EnetSetupVal meanwhile.
-            Dim t As Date = Now.AddSeconds(1)
-            Do While Now < t
-                Application.DoEvents()
-            Loop
+            WaitForReplies()
         End If
         For r = 0 To 2
             GetTextHandle(r).Text = EnetSetupVal(m_nDev, r * 4) & "." & EnetSetupVal(m_nDev, r * 4 + 1) & "." & EnetSetupVal(m_nDev, r * 4 + 2) & "." & EnetSetupVal(m_nDev, r * 4 + 3)

@@ -538,6 +538,17 @@ Partial Module Module1
             Send(False, "%XP0", nDev, 0, 0, i, 0, 0)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Lets the comm timer parse the replies to a read for one second, keeping the windows
+    ''' running meanwhile. The settings windows call it after their Read.
+    ''' </summary>
+    Public Sub WaitForReplies()
+        Dim t As Date = Now.AddSeconds(1)
+        Do While Now < t
+            Application.DoEvents()
+        Loop
+    End Sub
     Public Sub ReadMeter(ByVal nDev As Integer)
 
         Dim i As Integer

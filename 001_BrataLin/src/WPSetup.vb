@@ -7,10 +7,7 @@ Public Class WPSetup
         If m_bLiveMode = 1 And m_bComOnline(m_nDev) = 1 Then
             ReadWOSetup(m_nDev)
             ' The comm timer parses the replies into WPSetupVal meanwhile.
-            Dim t As Date = Now.AddSeconds(1)
-            Do While Now < t
-                Application.DoEvents()
-            Loop
+            WaitForReplies()
         End If
         TextBox1.Text = WPSetupVal(m_nDev, 0)
         TextBox2.Text = WPSetupVal(m_nDev, 1)
