@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports DeviceStandIn
 
 ''' <summary>
@@ -161,7 +160,7 @@ Public Class DeviceTests
                 Main().MenuItem28.PerformClick()
                 Dim f As Ducker = OpenForm(Of Ducker)()
                 Assert.True(WaitFor(Function() f.TextBox1.Text = "30 dB"))
-                Drag(f.Fader2, 40)
+                FaderTests.Drag(f.Fader2, 40)
                 Assert.True(WaitFor(Function() Stored(d.Store, K("%DGO", 0, 0, 2)) > 0))
                 f.Button2.PerformClick()
             End Sub)
@@ -263,15 +262,6 @@ Public Class DeviceTests
         Assert.True(WaitFor(shown))
     End Sub
 
-    ' Drags a Fader's knob down by dy pixels, as a mouse does.
-    Private Shared Sub Drag(ByVal f As Fader, ByVal dy As Integer)
-        Dim m As MethodInfo
-        For Each s In {"OnMouseDown", "OnMouseMove", "OnMouseUp"}
-            m = GetType(Control).GetMethod(s, BindingFlags.NonPublic Or BindingFlags.Instance)
-            m.Invoke(f.Knob, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, If(s = "OnMouseDown", 5, 5 + dy), 0)})
-        Next
-    End Sub
-
     ''' <summary>
     ''' Does a step as a user answering its questions: a message box gets the button of this text
     ''' clicked, a file dialog gets this path. Returns how many boxes were answered. Ui's watch
@@ -279,7 +269,7 @@ Public Class DeviceTests
     ''' </summary>
     Public Shared Function Answering(ByVal strButton As String, ByVal strFile As String, ByVal work As Action) As Integer
         Dim a As New Answers With {.Button = strButton, .File = strFile}
-        Dim boxes = CType(GetType(Ui).GetField("boxes", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), List(Of String))
+        Dim boxes = Ui.boxes
         Application.AddMessageFilter(a)
         Try
             For i As Integer = 1 To 5

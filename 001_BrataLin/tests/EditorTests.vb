@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The channel editors, each opened as a user opens it from the program's start: a strip button of
 ''' the Mixer or Matrix view, the Groups button or a Function menu item.
@@ -397,8 +395,8 @@ Public Class EditorTests
 
     ' Strip buttons, top down: input strips EQ, FBX, DLY, COMP; output strips EQ, XOVR, DLY, COMP, MIX.
     Private Shared Sub StripClick(ByVal strip As Control, ByVal n As Integer)
-        Dim y() As Integer = strip.GetType().GetField("ButtonLocationY", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(strip)
-        Raise(strip, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, strip.Width \ 2, y(n) + 3, 0))
+        Dim y() As Integer = Field(strip, "ButtonLocationY")
+        Fire(strip, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, strip.Width \ 2, y(n) + 3, 0))
     End Sub
 
     Private Shared Function OpenDelay(ByVal strip As Control) As Delay
@@ -449,20 +447,12 @@ Public Class EditorTests
         Assert.Equal(text, c.Text)
     End Sub
 
-    Private Shared Function Find(ByVal f As Form, ByVal name As String) As Control
-        Return f.Controls.Find(name, True)(0)
-    End Function
-
     Private Shared Sub Key(ByVal c As Control, ByVal ch As Char)
-        Raise(c, "OnKeyPress", New KeyPressEventArgs(ch))
+        Fire(c, "OnKeyPress", New KeyPressEventArgs(ch))
     End Sub
 
     Private Shared Sub Press(ByVal c As Control, ByVal k As Keys)
-        Raise(c, "OnKeyDown", New KeyEventArgs(k))
-    End Sub
-
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
+        Fire(c, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
     ' True if one queued record carries this command, side, channel, data (and element).

@@ -56,7 +56,7 @@ Public Class FileTests
     ' Types a value into a box and presses Enter.
     Private Shared Sub Enter(ByVal box As TextBox, ByVal strText As String)
         box.Text = strText
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(Keys.Enter)})
+        Fire(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
     Private Shared Sub SetIP(ByVal nDev As Integer, ByVal nLast As Integer)

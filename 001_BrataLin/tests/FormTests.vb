@@ -1,12 +1,9 @@
-Imports System.Reflection
-
 Public Class FaderTests
     ' Raises the knob's own mouse events, as a drag by the user does.
     Friend Shared Sub Drag(ByVal f As Fader, ByVal nDy As Integer)
-        Dim m As MethodInfo = GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        m.Invoke(f.Knob, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-        m = GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance)
-        m.Invoke(f.Knob, New Object() {New MouseEventArgs(MouseButtons.Left, 0, 5, 5 + nDy, 0)})
+        Fire(f.Knob, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Fire(f.Knob, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 5, 5 + nDy, 0))
+        Fire(f.Knob, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5 + nDy, 0))
     End Sub
 
     ' Dragging a gain fader to the top gives +15 dB; the window shows it and the level is queued.

@@ -130,8 +130,7 @@ Public Class LiveTests
         Run(Sub()
                 Main().MenuDev1.PerformClick()
                 Assert.True(WaitFor(Function() Matrixfrm.Visible))
-                Dim strip = GetType(MatrixStrip).GetField("MeterVal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                Assert.True(WaitFor(Function() CInt(strip.GetValue(Matrixfrm.MatrixStrip1)) > 0 And DatGet("Int_MTR0", SetTarget(-1, 0, 0, 0, 0)) > 22))
+                Assert.True(WaitFor(Function() CInt(Field(Matrixfrm.MatrixStrip1, "MeterVal")) > 0 And DatGet("Int_MTR0", SetTarget(-1, 0, 0, 0, 0)) > 22))
             End Sub)
     End Sub
 

@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 
 ''' <summary>
 ''' The EQ graph window, opened from a Mixer strip's EQ or XOVR button and driven through its
@@ -7,8 +6,6 @@ Imports System.Reflection
 ''' decade, so column 481 is 1 kHz) and +20 to -40 dB over 238 rows.
 ''' </summary>
 Public Class PlotTests
-    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
-
     ' Presses the EQ (row 0) or XOVR (row 1) button of a Mixer strip and waits for the window's
     ' first table update.
     Private Function OpenPlot(ByVal strStrip As String, ByVal nRow As Integer) As Plot
@@ -22,18 +19,6 @@ Public Class PlotTests
         Wait(200)
         Return p
     End Function
-
-    Private Function Find(ByVal f As Form, ByVal strName As String) As Control
-        Return f.Controls.Find(strName, True)(0)
-    End Function
-
-    Private Function Field(ByVal o As Object, ByVal strName As String) As Object
-        Return o.GetType().GetField(strName, Flags).GetValue(o)
-    End Function
-
-    Private Sub Fire(ByVal c As Control, ByVal strOn As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(strOn, Flags).Invoke(c, New Object() {e})
-    End Sub
 
     ' Types into a cell as the user does: a click selects it, Enter sends the text.
     Private Sub TypeCell(ByVal c As Control, ByVal strText As String)

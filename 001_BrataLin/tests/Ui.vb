@@ -9,7 +9,8 @@ Imports System.Threading
 Public Module Ui
     Private ReadOnly queue As New BlockingCollection(Of Action)
     Private uiThread As Thread
-    Private boxes As New List(Of String)
+    ' The texts of the message boxes closed in the current piece of work.
+    Friend boxes As New List(Of String)
 
     Public Sub Run(ByVal work As Action)
         SyncLock queue
@@ -59,6 +60,13 @@ Public Module Ui
         boxes.Clear()
     End Function
 
+    ' The same, as the boxes' texts, once the watch has had time to close them.
+    Public Function TakeBoxTexts() As String
+        Wait(200)
+        TakeBoxTexts = String.Join(" | ", boxes)
+        boxes.Clear()
+    End Function
+
     ' Lets the program's timers and queued events run for a while.
     Public Sub Wait(ByVal ms As Integer)
         Dim t As DateTime = DateTime.Now.AddMilliseconds(ms)
@@ -79,10 +87,25 @@ Public Module Ui
         Return True
     End Function
 
+    ' Raises a control's own handler (OnClick, OnMouseDown...) as the user's input does.
+    Public Sub Fire(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
     ' A click as the user's: the control's own OnClick.
     Public Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+        Fire(c, "OnClick", EventArgs.Empty)
     End Sub
+
+    ' A control of the form by name, at any depth.
+    Public Function Find(ByVal f As Form, ByVal name As String) As Control
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    ' A field of a program object that only it reads, such as a strip's drawn state.
+    Public Function Field(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o)
+    End Function
 
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).FirstOrDefault()

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The Mixer and Matrix views as a user drives them: strip clicks and drags go through the strips'
 ''' own mouse handlers at the strips' own pixel positions, keys through the view's KeyDown, menus
@@ -23,15 +21,6 @@ Public Class ViewTests
     Private Shared Sub Key(ByVal f As Form, ByVal k As Keys)
         Fire(f, "OnKeyDown", New KeyEventArgs(k))
     End Sub
-
-    Private Shared Sub Fire(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
-    End Sub
-
-    ' A strip's state that it only draws.
-    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
-    End Function
 
     ' While work runs, answers each dialog of type T (a modal one blocks work) with answer.
     Private Shared Sub Answering(Of T As Form)(ByVal answer As Action(Of T), ByVal work As Action)
@@ -59,15 +48,6 @@ Public Class ViewTests
                                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                            End Sub, work)
     End Sub
-
-    ' The message boxes the program showed, taken off Ui's list so they do not fail the test.
-    Private Shared Function TakeBoxes() As String
-        Dim boxes As List(Of String) = GetType(Ui).GetField("boxes", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Wait(200)
-        Dim s As String = String.Join(" | ", boxes)
-        boxes.Clear()
-        Return s
-    End Function
 
     Private Shared Function At(ByVal io As Integer, ByVal ch As Integer, Optional ByVal aux As Integer = 0) As ArrayList
         Return SetTarget(-1, 0, io, ch, aux)
@@ -197,7 +177,7 @@ Public Class ViewTests
         Run(Sub()
                 Dim m = OnMixer()
                 Naming(Sub() Press(m.MixerOutStrip6, 20, 538), "Kickdrum", "Kick")
-                Assert.Equal("OK", TakeBoxes())
+                Assert.Equal("OK", TakeBoxTexts())
                 Wait(300)
                 Assert.Equal("Kick  ", m.MixerOutStrip6.GetChannelName)
             End Sub)
@@ -253,7 +233,7 @@ Public Class ViewTests
                 Dim m = OnMixer()
                 Dim n As Integer = strPortCmd.Count
                 Drag(m.MixerStrip6, 30, 15, 5)
-                Assert.Equal("OK", TakeBoxes())
+                Assert.Equal("OK", TakeBoxTexts())
                 Assert.Equal(n, strPortCmd.Count)
                 Assert.Equal(60, m.MixerStrip6.GetTrimValue)
                 Main().MenuItem36.PerformClick()
