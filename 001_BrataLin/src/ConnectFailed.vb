@@ -1,5 +1,5 @@
 ''' <summary>
-''' Shown by Form1 after a live connect times out. Form1 waits while CFOpen is True and then
+''' Shown by Form1 after a live connect is refused or times out. Form1 waits while CFOpen is True and then
 ''' goes back to Setup.
 ''' </summary>
 Public Class ConnectFailed

@@ -143,6 +143,7 @@ Partial Public Class Setup
         End If
         ConnectTimeout = 0
         ConnectStatus = 0
+        If TCP.ClientIsConnected(m_nDev) = False Then EnetTry(m_nDev) = 0
         ' Only network mode clears bPortSerial here. Serial mode keeps whatever value it already
         ' has.
         If RadioButton2.Checked = True Then

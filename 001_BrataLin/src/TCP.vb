@@ -97,6 +97,7 @@ Module TCP
                 Setup.RadioButton2.Enabled = True
                 DoOnce(0) = False
                 EnetTrying = False
+                ConnectStatus = 2
             End Try
             EnetTrying = False
         End Sub

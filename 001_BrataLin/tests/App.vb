@@ -15,6 +15,19 @@ Public Module App
     ' Starts in design mode with DemoNav's model button (1 NAV240 ... 5 NAV8802); once only.
     Public Sub StartDesign(Optional ByVal nModel As Integer = 5)
         If Main().Visible Then Return
+        Start(Function()
+                  Dim w As Welcome = OpenForm(Of Welcome)()
+                  If w IsNot Nothing AndAlso w.Visible Then Click(w.Design)
+                  Dim d As DemoNav = OpenForm(Of DemoNav)()
+                  If d Is Nothing OrElse Not d.Visible Then Return False
+                  CType(d.Controls.Find("Button" & nModel, True)(0), Button).PerformClick()
+                  Return True
+              End Function)
+    End Sub
+
+    ' Starts the program; until it returns True, answer takes the user's part in the start's windows
+    ' every 50 ms, never while it is still running. Returns when Form1's Load is done.
+    Public Sub Start(ByVal answer As Func(Of Boolean))
         ' The program reads its startup files next to its executable, here the test host's, and
         ' Startup.xst from the current folder, which the first start offers to create.
         For Each strFile In IO.Directory.GetFiles(Environment.CurrentDirectory, "NStartup*")
@@ -24,17 +37,12 @@ Public Module App
             InitSetup()
             SaveSetupFile("Startup.xst")
         End If
-        Dim answer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler answer.Tick, Sub()
-                                    Dim w As Welcome = OpenForm(Of Welcome)()
-                                    If w IsNot Nothing AndAlso w.Visible Then Click(w.Design)
-                                    Dim d As DemoNav = OpenForm(Of DemoNav)()
-                                    If d IsNot Nothing AndAlso d.Visible Then
-                                        answer.Stop()
-                                        CType(d.Controls.Find("Button" & nModel, True)(0), Button).PerformClick()
-                                    End If
-                                End Sub
-        answer.Start()
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               If Not answer() Then t.Start()
+                           End Sub
+        t.Start()
         Main().Show()
     End Sub
 End Module
