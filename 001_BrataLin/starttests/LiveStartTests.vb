@@ -21,9 +21,7 @@ Public Class LiveStartTests
                           If s Is Nothing OrElse Not s.Visible Then Return False
                           seen.Add("Setup")
                           s.RadioButton2.Checked = True
-                          ' Device 1's fields, first field first; the key's release enables Connect.
-                          s.TextBox128.Text = "127" : s.TextBox127.Text = "0" : s.TextBox126.Text = "0" : s.TextBox125.Text = "21"
-                          Fire(s.TextBox125, "OnKeyUp", New KeyEventArgs(Keys.D1))
+                          Address(s, 128, "127.0.0.21")
                           s.Connect.PerformClick()
                           Return seen.Count = 3
                       End Function)

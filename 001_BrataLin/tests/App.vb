@@ -25,6 +25,16 @@ Public Module App
               End Function)
     End Sub
 
+    ' Types an address into Setup's four fields of one device, first field first (TextBox128 down to
+    ' 125 is device 1); the key's release enables Connect.
+    Public Sub Address(ByVal s As Setup, ByVal nFirst As Integer, ByVal strIP As String)
+        Dim p() As String = strIP.Split("."c)
+        For i As Integer = 0 To 3
+            s.Controls.Find("TextBox" & (nFirst - i), True)(0).Text = p(i)
+        Next
+        Fire(s.Controls.Find("TextBox" & (nFirst - 3), True)(0), "OnKeyUp", New KeyEventArgs(Keys.D1))
+    End Sub
+
     ' Starts the program; until it returns True, answer takes the user's part in the start's windows
     ' every 50 ms, never while it is still running. Returns when Form1's Load is done.
     Public Sub Start(ByVal answer As Func(Of Boolean))

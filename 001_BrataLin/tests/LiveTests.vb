@@ -39,14 +39,6 @@ Public Class LiveLink
             End Sub)
     End Sub
 
-    ' The four fields of one device, first field first (TextBox128 down to 125 is device 1).
-    Private Shared Sub Address(ByVal s As Setup, ByVal nFirst As Integer, ByVal strIP As String)
-        Dim p() As String = strIP.Split("."c)
-        For i As Integer = 0 To 3
-            s.Controls.Find("TextBox" & (nFirst - i), True)(0).Text = p(i)
-        Next
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Run(Sub()
                 Main().MenuDev1.PerformClick()
