@@ -1085,9 +1085,10 @@ namespace MixerChannel
         {
             InChan = true;
             Polarity = 0;
-            // The "NONE" entry is added on Load, so group indexes set by the host before the
-            // control loads have no base entry. Selecting it fires GroupChanged.
-            Cmb1.Items.Add("NONE");
+            // The "NONE" entry is inserted at index 0 on Load, ahead of any groups the host
+            // added before the control loads, unless ClearGroups put it there. Selecting it fires
+            // GroupChanged.
+            if (Cmb1.Items.IndexOf("NONE") != 0) Cmb1.Items.Insert(0, "NONE");
             Cmb1.SelectedIndex = 0;
         }
 
@@ -1107,8 +1108,7 @@ namespace MixerChannel
             if (newTop > tray.Top + tray.Height - Knob.Height)
                 newTop = tray.Top + tray.Height - Knob.Height;
 
-            // range is recomputed here on every drag step. This is the only place it tracks
-            // changes made by set_max and set_min.
+            // range is also recomputed here on every drag step, alongside set_max and set_min.
             range = maximum - minimum;
             Knob.Top = newTop;
             // Maps the knob's distance above the bottom of the tray onto minimum..maximum,
@@ -1142,12 +1142,11 @@ namespace MixerChannel
         {
             set
             {
-                // Places the knob from a slider value by dividing by range, which is only updated
-                // in Knob_MouseMove. A change to maximum or minimum through set_max or set_min
-                // does not reach this line until the knob has been dragged once. If range is zero,
+                // Places the knob from a slider value by dividing by range, which set_max and
+                // set_min keep current. If range is zero,
                 // the division by zero yields an infinite or NaN result before the integer
                 // conversion.
-                Knob.Top = (int)Math.Round(-((double)((long)newvalue * 155L + minimum) / (double)range + (double)Knob.Height - (double)tray.Top - (double)tray.Height));
+                Knob.Top = (int)Math.Round(-((double)(((long)newvalue - minimum) * 155L) / (double)range + (double)Knob.Height - (double)tray.Top - (double)tray.Height));
                 OutLevel.Text = Strings.Format((double)newvalue / 4.0 - 40.0, "0.00");
                 SliderValue = newvalue;
             }
@@ -1177,11 +1176,13 @@ namespace MixerChannel
         public void set_max(long newvalue, object Value)
         {
             maximum = newvalue;
+            range = maximum - minimum;
         }
 
         public void set_min(int newvalue, object Value)
         {
             minimum = newvalue;
+            range = maximum - minimum;
         }
 
         // ======== 设置 Meter ========
