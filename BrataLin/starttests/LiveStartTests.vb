@@ -1,7 +1,7 @@
 Imports DeviceStandIn
 
 Public Class LiveStartTests
-    ' Issue 15: Welcome > Live with no device answering: Connect goes through ConnectFailed back to
+    ' Welcome > Live with no device answering: Connect goes through ConnectFailed back to
     ' Setup, and the next Connect, with the device up by then, up-syncs and ends the start.
     <Fact>
     Public Sub ARefusedConnectGoesBackToSetupAndTheNextConnectUpSyncs()

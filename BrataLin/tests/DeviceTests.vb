@@ -5,14 +5,14 @@ Imports DeviceStandIn
 ''' </summary>
 <Collection("Live")>
 Public Class DeviceTests
-    Private d As Device = LiveLink.Stand
+    Private stand As Device = LiveLink.Stand
 
     <Fact>
     Public Sub RecallLoadsTheSlotAndShowsItsName()
         Run(Sub()
-                SyncLock d
-                    d.SlotStore(4)(K("LVL0", 0, 5, 0)) = 200
-                    d.SlotName(4) = LiveTests.Codes("RECALL ME", 12)
+                SyncLock stand
+                    stand.SlotStore(4)(K("LVL0", 0, 5, 0)) = 200
+                    stand.SlotName(4) = LiveTests.Codes("RECALL ME", nProgramNameLen)
                 End SyncLock
                 Sync(Function() Trim(DatSys(0).GetParamStr("Str_ProgName", 4)) = "RECALL ME")
                 Main().MenuItem16.PerformClick()
@@ -35,7 +35,7 @@ Public Class DeviceTests
                 f.TextBox1.Text = "Two Names 12"
                 f.Button1.PerformClick()
                 Assert.True(WaitFor(Function() Trim(DatSys(0).GetParamStr("Str_ProgName", 5)) = "Two Names 12"))
-                Assert.Equal(LiveTests.Codes("Two Names 12", 12), d.SlotName(5))
+                Assert.Equal(LiveTests.Codes("Two Names 12", nProgramNameLen), stand.SlotName(5))
                 Assert.Equal("Last Load: 6: Two Names 12", LastLoad)
             End Sub)
     End Sub
@@ -44,7 +44,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub SaveRefusesSlotOneAndStoresAnEmptyName()
         Run(Sub()
-                d.SlotName(6) = LiveTests.Codes("OLD", 12)
+                stand.SlotName(6) = LiveTests.Codes("OLD", nProgramNameLen)
                 Main().MenuItem17.PerformClick()
                 Dim f As ProgSave = OpenForm(Of ProgSave)()
                 f.Cmb1.SelectedIndex = 0
@@ -53,7 +53,7 @@ Public Class DeviceTests
                 f.Cmb1.SelectedIndex = 6
                 f.TextBox1.Text = ""
                 f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() d.SlotName(6).Sum() = 0 And UpsyncDone(0)))
+                Assert.True(WaitFor(Function() stand.SlotName(6).Sum() = 0 And UpsyncDone(0)))
                 Assert.Equal("", Trim(DatSys(0).GetParamStr("Str_ProgName", 6)))
             End Sub)
     End Sub
@@ -68,8 +68,8 @@ Public Class DeviceTests
                     IO.File.Copy(IO.Path.Combine(Application.StartupPath, "NStartup_XM2040.ndat"), IO.Path.Combine(dir, n & ".ndat"), True)
                 Next
                 IO.File.Delete(IO.Path.Combine(dir, "list.nlt"))
-                SyncLock d
-                    d.Store(K("LVL0", 1, 7, 0)) = 5
+                SyncLock stand
+                    stand.Store(K("LVL0", 1, 7, 0)) = 5
                 End SyncLock
                 Main().MenuItem31.PerformClick()
                 Dim f As ProgDump = OpenForm(Of ProgDump)()
@@ -77,9 +77,9 @@ Public Class DeviceTests
                 Answering("", IO.Path.Combine(dir, "Club.ndat"), Sub() f.b3.PerformClick())
                 Answering("Yes", "", Sub() f.btnSend.PerformClick())
                 Assert.Equal("Program Download Complete", f.lblProgress.Text)
-                Assert.Equal(LiveTests.Codes("Hall", 12), d.SlotName(1))
-                Assert.Equal(LiveTests.Codes("Club", 12), d.SlotName(2))
-                Assert.Equal(160, Stored(d.SlotStore(1), K("LVL0", 1, 7, 0)))
+                Assert.Equal(LiveTests.Codes("Hall", nProgramNameLen), stand.SlotName(1))
+                Assert.Equal(LiveTests.Codes("Club", nProgramNameLen), stand.SlotName(2))
+                Assert.Equal(160, Stored(stand.SlotStore(1), K("LVL0", 1, 7, 0)))
                 Answering("", IO.Path.Combine(dir, "list.nlt"), Sub() f.Button32.PerformClick())
                 f.Button33.PerformClick()
                 Answering("", IO.Path.Combine(dir, "list.nlt"), Sub() f.Button31.PerformClick())
@@ -92,8 +92,8 @@ Public Class DeviceTests
     <Fact>
     Public Sub UploadAllSavesEachSlotAsAFile()
         Run(Sub()
-                SyncLock d
-                    d.SlotStore(8)(K("LVL0", 0, 6, 0)) = 123
+                SyncLock stand
+                    stand.SlotStore(8)(K("LVL0", 0, 6, 0)) = 123
                 End SyncLock
                 Answering("Yes", "", Sub() Main().MenuItem32.PerformClick())
                 Assert.False(ProgramUpload)
@@ -106,11 +106,11 @@ Public Class DeviceTests
     <Fact>
     Public Sub ResetAllSendsTheDefaults()
         Run(Sub()
-                SyncLock d
-                    d.Store(K("LVL0", 0, 3, 0)) = 9
+                SyncLock stand
+                    stand.Store(K("LVL0", 0, 3, 0)) = 9
                 End SyncLock
                 Answering("Yes", "", Sub() Main().MenuItem29.PerformClick())
-                Assert.True(WaitFor(Function() StatusStr = "Down Sync OK" And Stored(d.Store, K("LVL0", 0, 3, 0)) = 160))
+                Assert.True(WaitFor(Function() StatusStr = "Down Sync OK" And Stored(stand.Store, K("LVL0", 0, 3, 0)) = 160))
             End Sub)
     End Sub
 
@@ -122,10 +122,10 @@ Public Class DeviceTests
                 Dim f As DeviceName = OpenForm(Of DeviceName)()
                 f.n1.Text = "Main Hall"
                 f.btnClose.PerformClick()
-                Assert.True(WaitFor(Function() d.DevName.Take(9).SequenceEqual(LiveTests.Codes("Main Hall", 9))))
+                Assert.True(WaitFor(Function() stand.DevName.Take(9).SequenceEqual(LiveTests.Codes("Main Hall", 9))))
                 DatSys(0).SetParamStr("Str_DevName", "", 0)
                 Sync(Function() Trim(DatSys(0).GetParamStr("Str_DevName", 0)) = "Main Hall")
-                d.DevName = LiveTests.Codes("", 16)
+                stand.DevName = LiveTests.Codes("", nDevNameLen)
             End Sub)
     End Sub
 
@@ -134,7 +134,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub SecurityShowsTheDevicesLocksAndSendsNewOnes()
         Run(Sub()
-                d.Locks(3) = 1
+                stand.Locks(3) = 1
                 m_bSecurity(0, 3) = False
                 Main().MenuItem30.PerformClick()
                 Dim f As Security = OpenForm(Of Security)()
@@ -142,10 +142,10 @@ Public Class DeviceTests
                 Click(f.InEQ)
                 f.TextBox1.Text = "CD"
                 f.Button17.PerformClick()
-                Assert.True(WaitFor(Function() d.Locks(2) = 1 And d.Password.SequenceEqual(LiveTests.Codes("CD", 4))))
+                Assert.True(WaitFor(Function() stand.Locks(2) = 1 And stand.Password.SequenceEqual(LiveTests.Codes("CD", nPasswordLen))))
                 Sync(Function() Trim(DatSys(0).GetParamStr("Str_Password", 0)) = "CD")
-                d.Locks = New Integer(19) {}
-                d.Password = LiveTests.Codes("", 4)
+                stand.Locks = New Integer(19) {}
+                stand.Password = LiveTests.Codes("", nPasswordLen)
                 Sync(Function() Not m_bSecurity(0, 2))
             End Sub)
     End Sub
@@ -154,14 +154,14 @@ Public Class DeviceTests
     <Fact>
     Public Sub InputPriorityManagerReadsAndSendsTheGlobals()
         Run(Sub()
-                SyncLock d
-                    d.Store(K("%DGO", 0, 0, 3)) = 10
+                SyncLock stand
+                    stand.Store(K("%DGO", 0, 0, 3)) = 10
                 End SyncLock
                 Main().MenuItem28.PerformClick()
                 Dim f As Ducker = OpenForm(Of Ducker)()
                 Assert.True(WaitFor(Function() f.TextBox1.Text = "30 dB"))
                 FaderTests.Drag(f.Fader2, 40)
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%DGO", 0, 0, 2)) > 0))
+                Assert.True(WaitFor(Function() Stored(stand.Store, K("%DGO", 0, 0, 2)) > 0))
                 f.Button2.PerformClick()
             End Sub)
     End Sub
@@ -169,32 +169,32 @@ Public Class DeviceTests
     <Fact>
     Public Sub MicPreampsReadAndSendTheDevicesValues()
         Run(Sub()
-                SyncLock d
-                    d.Store(K("%MP0", 0, 0, 7)) = 1
-                    d.Store(K("%MP0", 0, 0, 1)) = 0
+                SyncLock stand
+                    stand.Store(K("%MP0", 0, 0, 7)) = 1
+                    stand.Store(K("%MP0", 0, 0, 1)) = 0
                 End SyncLock
                 Main().MenuItem36.PerformClick()
                 Dim f As MicPre = OpenForm(Of MicPre)()
                 Assert.True(f.CheckBox8.Checked)
                 f.CheckBox2.Checked = True
                 f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%MP0", 0, 0, 1)) = 1))
+                Assert.True(WaitFor(Function() Stored(stand.Store, K("%MP0", 0, 0, 1)) = 1))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub DigitalIOReadsAndSendsTheDevicesValues()
         Run(Sub()
-                SyncLock d
-                    d.Store(K("%DI0", 0, 0, 6)) = 1
-                    d.Store(K("%DI0", 0, 0, 0)) = 0
+                SyncLock stand
+                    stand.Store(K("%DI0", 0, 0, 6)) = 1
+                    stand.Store(K("%DI0", 0, 0, 0)) = 0
                 End SyncLock
                 Main().MenuItem37.PerformClick()
                 Dim f As DigitalIO = OpenForm(Of DigitalIO)()
                 Assert.True(f.CheckBox7.Checked)
                 f.CheckBox1.Checked = True
                 f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%DI0", 0, 0, 0)) = 1))
+                Assert.True(WaitFor(Function() Stored(stand.Store, K("%DI0", 0, 0, 0)) = 1))
             End Sub)
     End Sub
 
@@ -202,9 +202,9 @@ Public Class DeviceTests
     <Fact>
     Public Sub EthernetSettingsReadAndSendTheDevicesAddress()
         Run(Sub()
-                SyncLock d
+                SyncLock stand
                     For i As Integer = 0 To 11
-                        d.Store(K("%EN0", 0, 0, i)) = {10, 0, 0, 9, 255, 0, 0, 0, 10, 0, 0, 1}(i)
+                        stand.Store(K("%EN0", 0, 0, i)) = {10, 0, 0, 9, 255, 0, 0, 0, 10, 0, 0, 1}(i)
                     Next
                 End SyncLock
                 Main().MenuItem38.PerformClick()
@@ -214,22 +214,22 @@ Public Class DeviceTests
                 Assert.Equal(1, Answering("OK", "", Sub() f.Button1.PerformClick()))
                 f.TextBox2.Text = "255.255.0.0"
                 f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%EN0", 0, 0, 5)) = 255))
+                Assert.True(WaitFor(Function() Stored(stand.Store, K("%EN0", 0, 0, 5)) = 255))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub WallPanelSetupReadsAndSendsTheDevicesValues()
         Run(Sub()
-                SyncLock d
-                    d.Store(K("%XP0", 0, 0, 1)) = 7
+                SyncLock stand
+                    stand.Store(K("%XP0", 0, 0, 1)) = 7
                 End SyncLock
                 Main().MenuItem39.PerformClick()
                 Dim f As WPSetup = OpenForm(Of WPSetup)()
                 Assert.Equal("7", f.TextBox2.Text)
                 f.TextBox1.Text = "3"
                 f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%XP0", 0, 0, 0)) = 3))
+                Assert.True(WaitFor(Function() Stored(stand.Store, K("%XP0", 0, 0, 0)) = 3))
             End Sub)
     End Sub
 
@@ -241,7 +241,7 @@ Public Class DeviceTests
                 Assert.Equal(0, f.ComboBox1.SelectedIndex)
                 f.ComboBox1.SelectedIndex = 2
                 f.Button1.PerformClick()
-                Assert.True(WaitFor(Function() Stored(d.Store, K("%nD0", 0, 0, 0)) = 2))
+                Assert.True(WaitFor(Function() Stored(stand.Store, K("%nD0", 0, 0, 0)) = 2))
             End Sub)
     End Sub
 
@@ -251,7 +251,7 @@ Public Class DeviceTests
     End Function
 
     Private Function Stored(ByVal s As Dictionary(Of String, Integer), ByVal strKey As String) As Integer
-        SyncLock d
+        SyncLock stand
             Return If(s.ContainsKey(strKey), s(strKey), -1)
         End SyncLock
     End Function
@@ -269,7 +269,6 @@ Public Class DeviceTests
     ''' </summary>
     Public Shared Function Answering(ByVal strButton As String, ByVal strFile As String, ByVal work As Action) As Integer
         Dim a As New Answers With {.Button = strButton, .File = strFile}
-        Dim boxes = Ui.boxes
         Application.AddMessageFilter(a)
         Try
             For i As Integer = 1 To 5

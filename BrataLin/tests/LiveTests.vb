@@ -64,14 +64,14 @@ End Class
 
 <Collection("Live")>
 Public Class LiveTests
-    ' Issue 11: an up-sync through Send and NewNavTimer brings the device's identity and state, and a
+    ' An up-sync through Send and NewNavTimer brings the device's identity and state, and a
     ' write reaches the device's store.
     <Fact>
     Public Sub UpSyncReadsTheDeviceAndAWriteReachesIt()
-        Dim d = LiveLink.Stand
+        Dim stand = LiveLink.Stand
         Run(Sub()
-                d.DevName = Codes("STAGE LEFT", 16)
-                d.Password = Codes("AB12", 4)
+                stand.DevName = Codes("STAGE LEFT", nDevNameLen)
+                stand.Password = Codes("AB12", nPasswordLen)
                 UpSync(0)
                 Assert.True(WaitFor(Function() DatSys(0).GetParamStr("Str_Password", 0) = "AB12"))
                 Assert.Equal("STAGE LEFT", Trim(DatSys(0).GetParamStr("Str_DevName", 0)))
@@ -79,11 +79,11 @@ Public Class LiveTests
                 Assert.Equal(8, InChCount(0))
                 Assert.Equal(8, OutChCount(0))
                 Send(True, "MUT0", 0, 0, 2, 0, 0, 1)
-                Assert.True(WaitFor(Function() d.Store.ContainsKey("MUT0 "" ") AndAlso d.Store("MUT0 "" ") = 1))
+                Assert.True(WaitFor(Function() stand.Store.ContainsKey("MUT0 "" ") AndAlso stand.Store("MUT0 "" ") = 1))
                 Send(True, "MUT0", 0, 0, 2, 0, 0, 0)
-                d.DevName = Codes("", 16)
-                d.Password = Codes("", 4)
-                Assert.True(WaitFor(Function() d.Store("MUT0 "" ") = 0))
+                stand.DevName = Codes("", nDevNameLen)
+                stand.Password = Codes("", nPasswordLen)
+                Assert.True(WaitFor(Function() stand.Store("MUT0 "" ") = 0))
             End Sub)
     End Sub
 
@@ -92,7 +92,7 @@ Public Class LiveTests
     <Fact>
     Public Sub WrongPasswordKeepsLogOnUpAndTheRightOneOpensTheView()
         Run(Sub()
-                LiveLink.Stand2.Password = Codes("CD34", 4)
+                LiveLink.Stand2.Password = Codes("CD34", nPasswordLen)
                 Main().MenuItem25.PerformClick()
                 Click(Main().dev2)
                 Assert.True(WaitFor(Function() m_nDev = 1 And UpsyncDone(1) And Trim(DatSys(1).GetParamStr("Str_Password", 0)) = "CD34"))
@@ -110,12 +110,12 @@ Public Class LiveTests
                 Assert.Null(OpenForm(Of LogOn)())
                 Assert.True(MatrixOpen(1))
                 m_strUserPassword(0) = ""
-                LiveLink.Stand2.Password = Codes("", 4)
+                LiveLink.Stand2.Password = Codes("", nPasswordLen)
                 Main().MenuDev1.PerformClick()
             End Sub)
     End Sub
 
-    ' Issue 8: while the link is idle the program polls the device's meters, and the open view's
+    ' While the link is idle the program polls the device's meters, and the open view's
     ' strips take the readings.
     <Fact>
     Public Sub MetersFollowTheDevice()

@@ -47,11 +47,11 @@ Public Class PlotTests
 
     ' The data field of a command's record in a sent frame, decoded as the device does.
     Private Function SentValue(ByVal nSent() As Byte, ByVal strCmd As String) As Integer
-        Dim i As Integer = System.Text.Encoding.ASCII.GetString(nSent).IndexOf(ChrW(3) & strCmd)
+        Dim i As Integer = System.Text.Encoding.ASCII.GetString(nSent).IndexOf(ChrW(nPortCmdHeader) & strCmd)
         Assert.True(i >= 0, strCmd & " not sent")
         i += 5
-        Do Until nSent(i) >= 16 And nSent(i) <= 30
-            i += IIf(nSent(i) >= 8 And nSent(i) <= 12, 2, 1)
+        Do Until nSent(i) >= nPortDatHeader And nSent(i) <= 30
+            i += IIf(nSent(i) >= nPortTargetDevHeader And nSent(i) <= nPortTargetColHeader, 2, 1)
         Loop
         Return ConvAscToNum(nSent, i + 1, nSent(i) - 15)
     End Function
@@ -163,7 +163,7 @@ Public Class PlotTests
                 Dim xover As ArrayList = SetTarget(-1, 0, 1, 0, 0)
                 Try
                     Drag(p, Handle(p, "m_cPtEQCtl", 0), MouseButtons.Right, 60, -30)
-                    Assert.Equal(CInt(60 * 199 \ 283), DatGet("Int_EQB0", band))
+                    Assert.Equal(60 * 199 \ 283, DatGet("Int_EQB0", band))
                     Assert.Equal(980, DatGet("Int_EQF0", band))
                     Assert.Equal(120, DatGet("Int_EQL0", band))
                     Drag(p, Handle(p, "m_cPtXOverCtl", 0), MouseButtons.Right, 30, 0)
