@@ -51,7 +51,6 @@ namespace MixerChannel
         private int startingX;
         private int startingY;
         private int OldY;
-        private int Value;
         private long maximum;
         private long minimum;
         private long range;
@@ -132,8 +131,8 @@ namespace MixerChannel
         // ======== 构造函数 ========
         public ChanStripInput()
         {
-            Load += new EventHandler(UserControl1_Load);
-            Paint += new PaintEventHandler(UserControl1_Paint);
+            Load += new EventHandler(ChanStripInput_Load);
+            Paint += new PaintEventHandler(ChanStripInput_Paint);
             // The default scale is 0..220, which maps onto -40 to +15 dB in the readout.
             maximum = 220L;
             minimum = 0L;
@@ -1081,7 +1080,7 @@ namespace MixerChannel
         }
 
         // ======== 页面初始化 ========
-        private void UserControl1_Load(object sender, EventArgs e)
+        private void ChanStripInput_Load(object sender, EventArgs e)
         {
             InChan = true;
             Polarity = 0;
@@ -1251,8 +1250,7 @@ namespace MixerChannel
         public object get_Index(int Val)
         {
             // The Val argument is ignored; this returns the channel index set by set_Index.
-            Value = ChanIndex;
-            return Value;
+            return ChanIndex;
         }
 
         public void set_Index(int Val, object Value)
@@ -1499,7 +1497,7 @@ namespace MixerChannel
                 MuteClickEvent.Invoke(ChanIndex, Muted);
         }
 
-        private void UserControl1_Paint(object sender, PaintEventArgs e)
+        private void ChanStripInput_Paint(object sender, PaintEventArgs e)
         {
             Pen pen = new Pen(Color.Black);
             // Draws onto a new Graphics from CreateGraphics rather than e.Graphics, so the border
