@@ -73,7 +73,7 @@ Public Class Device
     ' In: 1, "%" write or "$" read, 127, records (3+cmd, 8..12+field, 16..30+data, 31), checksum, 2.
     ' Out: one or more frames 1, "%", dev+32, records, checksum, 2.
     Public Function Answer(f As Byte()) As Byte()
-        Dim o As New List(Of Byte), b As New List(Of Byte), cmd = "", dv = DevNum, io = 0, ch = 0, aux = 0, dat = -1, i = 3
+        Dim frames As New List(Of Byte), records As New List(Of Byte), cmd = "", dv = DevNum, io = 0, ch = 0, aux = 0, dat = -1, i = 3
         SyncLock Me
             Try
                 Do While i < f.Length - 2
@@ -89,29 +89,29 @@ Public Class Device
                             dat = 0
                             For k = 0 To t - 16 : dat = dat * 96 + f(i) - 32 : i += 1 : Next
                         Case 31
-                            Record(o, b, f(1) = 37, dv, cmd, io, ch, aux, dat)
+                            Record(frames, records, f(1) = 37, dv, cmd, io, ch, aux, dat)
                             dat = -1
                     End Select
                 Loop
             Catch
             End Try
         End SyncLock
-        If b.Count = 0 And o.Count = 0 Then Rec(b, cmd, 0, 0, 0, -1)
-        If b.Count > 0 Then o.InsertRange(0, Frame(dv, b))
-        Return o.ToArray()
+        If records.Count = 0 And frames.Count = 0 Then Rec(records, cmd, 0, 0, 0, -1)
+        If records.Count > 0 Then frames.InsertRange(0, Frame(dv, records))
+        Return frames.ToArray()
     End Function
 
-    Private Sub Record(o As List(Of Byte), b As List(Of Byte), wr As Boolean, dv As Integer, cmd As String, io As Integer, ch As Integer, aux As Integer, dat As Integer)
+    Private Sub Record(frames As List(Of Byte), records As List(Of Byte), wr As Boolean, dv As Integer, cmd As String, io As Integer, ch As Integer, aux As Integer, dat As Integer)
         If cmd = "%SU0" Then
-            UpSync(o, dv)
+            UpSync(frames, dv)
         ElseIf cmd = "MTR0" Then
             For io = 0 To 1
-                For ch = 0 To 7 : Rec(b, cmd, io, ch, 0, Meter(io, ch)) : Next
+                For ch = 0 To 7 : Rec(records, cmd, io, ch, 0, Meter(io, ch)) : Next
             Next
         ElseIf cmd = "CME0" Then
-            Rec(b, cmd, io, ch, aux, Meter(io, ch) \ 4)
+            Rec(records, cmd, io, ch, aux, Meter(io, ch) \ 4)
         ElseIf Not wr Then
-            Rec(b, cmd, io, ch, aux, Value(cmd, io, ch, aux))
+            Rec(records, cmd, io, ch, aux, Value(cmd, io, ch, aux))
         Else
             If dat >= 0 Then
                 Select Case cmd
@@ -125,7 +125,7 @@ Public Class Device
                         If cmd.Length = 4 And (cmd(0) <> "%" Or InStr("%DGO%MP0%DI0%EN0%nD0%XP0", cmd) > 0) Then Store(Key(cmd, io, ch, aux)) = dat
                 End Select
             End If
-            Rec(b, cmd, io, ch, aux, dat)
+            Rec(records, cmd, io, ch, aux, dat)
         End If
     End Sub
 
@@ -151,34 +151,34 @@ Public Class Device
     End Function
 
     ' Identification, names, password, locks and stored values, one frame each; the last is %SU0.
-    Private Sub UpSync(o As List(Of Byte), dv As Integer)
-        Dim b As New List(Of Byte), last = ""
-        Rec(b, "%nI0", 0, 0, 0, InCount) : Rec(b, "%nO0", 0, 0, 0, OutCount) : Rec(b, "%SR0", 0, 0, 0, SampleRate)
-        o.AddRange(Frame(dv, b))
+    Private Sub UpSync(frames As List(Of Byte), dv As Integer)
+        Dim records As New List(Of Byte), last = ""
+        Rec(records, "%nI0", 0, 0, 0, InCount) : Rec(records, "%nO0", 0, 0, 0, OutCount) : Rec(records, "%SR0", 0, 0, 0, SampleRate)
+        frames.AddRange(Frame(dv, records))
         For Each s In {"%NP0" & Product, "%NV0" & Version}
-            b.Clear()
-            For Each c In s.Substring(4) : Rec(b, s.Substring(0, 4), 0, 0, 0, AscW(c)) : Next
-            o.AddRange(Frame(dv, b))
+            records.Clear()
+            For Each c In s.Substring(4) : Rec(records, s.Substring(0, 4), 0, 0, 0, AscW(c)) : Next
+            frames.AddRange(Frame(dv, records))
         Next
-        Names(o, dv, "%ND0", 0, DevName)
-        For k = 0 To 29 : Names(o, dv, "%PN0", k, SlotName(k)) : Next
-        Names(o, dv, "%LP0", 0, Password)
-        Names(o, dv, "%LK0", 0, Locks)
-        b.Clear()
+        Names(frames, dv, "%ND0", 0, DevName)
+        For k = 0 To 29 : Names(frames, dv, "%PN0", k, SlotName(k)) : Next
+        Names(frames, dv, "%LP0", 0, Password)
+        Names(frames, dv, "%LK0", 0, Locks)
+        records.Clear()
         For Each k In Store.Keys.OrderBy(Function(x) x, StringComparer.Ordinal)
-            If b.Count > 0 And k.Substring(0, 4) <> last Then o.AddRange(Frame(dv, b)) : b.Clear()
+            If records.Count > 0 And k.Substring(0, 4) <> last Then frames.AddRange(Frame(dv, records)) : records.Clear()
             last = k.Substring(0, 4)
-            Rec(b, last, AscW(k(4)) - 32, AscW(k(5)) - 32, AscW(k(6)) - 32, Store(k))
+            Rec(records, last, AscW(k(4)) - 32, AscW(k(5)) - 32, AscW(k(6)) - 32, Store(k))
         Next
-        If b.Count > 0 Then o.AddRange(Frame(dv, b)) : b.Clear()
-        Rec(b, "%SU0", 0, 0, 0, -1) : b.Add(31)
-        o.AddRange(Frame(dv, b))
+        If records.Count > 0 Then frames.AddRange(Frame(dv, records)) : records.Clear()
+        Rec(records, "%SU0", 0, 0, 0, -1) : records.Add(31)
+        frames.AddRange(Frame(dv, records))
     End Sub
 
-    Private Sub Names(o As List(Of Byte), dv As Integer, cmd As String, ch As Integer, a As Integer())
-        Dim b As New List(Of Byte)
-        For k = 0 To a.Length - 1 : Rec(b, cmd, 0, ch, k, a(k)) : Next
-        o.AddRange(Frame(dv, b))
+    Private Sub Names(frames As List(Of Byte), dv As Integer, cmd As String, ch As Integer, a As Integer())
+        Dim records As New List(Of Byte)
+        For k = 0 To a.Length - 1 : Rec(records, cmd, 0, ch, k, a(k)) : Next
+        frames.AddRange(Frame(dv, records))
     End Sub
 
     Private Function Key(cmd As String, io As Integer, ch As Integer, aux As Integer) As String
@@ -187,19 +187,19 @@ Public Class Device
 
     ' A record: command, io, ch, aux, then the value as base-96 digits (each +32, tag 16 + digits - 1)
     ' and 31; with no value (v < 0) only the command and fields, which the program does not apply.
-    Private Sub Rec(b As List(Of Byte), cmd As String, io As Integer, ch As Integer, aux As Integer, v As Integer)
-        b.Add(3) : b.AddRange(Encoding.ASCII.GetBytes(cmd.PadRight(4)))
-        b.AddRange(New Byte() {9, io + 32, 10, ch + 32, 11, aux + 32})
+    Private Sub Rec(records As List(Of Byte), cmd As String, io As Integer, ch As Integer, aux As Integer, v As Integer)
+        records.Add(3) : records.AddRange(Encoding.ASCII.GetBytes(cmd.PadRight(4)))
+        records.AddRange(New Byte() {9, io + 32, 10, ch + 32, 11, aux + 32})
         If v < 0 Then Return
         Dim d As New List(Of Byte)
         Do : d.Insert(0, v Mod 96 + 32) : v \= 96 : Loop While v > 0
-        b.Add(15 + d.Count) : b.AddRange(d) : b.Add(31)
+        records.Add(15 + d.Count) : records.AddRange(d) : records.Add(31)
     End Sub
 
     ' Checksum: (sum of the bytes before it And 255) Mod 96 + 32, placed before the closing 2.
-    Private Function Frame(dv As Integer, b As List(Of Byte)) As Byte()
+    Private Function Frame(dv As Integer, records As List(Of Byte)) As Byte()
         Dim f As New List(Of Byte) From {1, 37, dv + 32}
-        f.AddRange(b)
+        f.AddRange(records)
         Dim sum = f.Sum(Function(x) CInt(x))
         f.Add((sum And 255) Mod 96 + 32) : f.Add(2)
         Return f.ToArray()
