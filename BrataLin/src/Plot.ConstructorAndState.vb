@@ -13,7 +13,7 @@ Partial Public Class Plot
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        Me.Size = New System.Drawing.Size(nFBXTextLevelX, nGraphHeightMin)
+        Me.Size = New System.Drawing.Size(500, 200)
     End Sub
     ''' <summary>
     ''' Components are released only when disposing is True, not on the finalizer path.

@@ -491,29 +491,27 @@ Partial Public Class Plot
         ElseIf ActiveCell < 33 Then
             If Value = 0 Then
                 CellObj.text = "PARA"
-                ' nGraphY (25) is used here as an offset, so ActiveCell 25..32 maps to bands 0..7.
-                addr2(4) = ActiveCell - nGraphY
+                ' 25 is used here as an offset, so ActiveCell 25..32 maps to bands 0..7.
+                addr2(4) = ActiveCell - 25
                 DatSet(49, addr2, 1)
             ElseIf Value = 1 Then
                 CellObj.text = "LOSHLF"
-                addr2(4) = ActiveCell - nGraphY
+                addr2(4) = ActiveCell - 25
                 DatSet(49, addr2, 1)
             ElseIf Value = 2 Then
                 CellObj.text = "HISHLF"
-                addr2(4) = ActiveCell - nGraphY
+                addr2(4) = ActiveCell - 25
                 DatSet(49, addr2, 1)
             End If
             CellObj.refresh()
-            addr2(4) = ActiveCell - nGraphY
-            ' DatSet receives the value 76 of nTextWidth, not a width. Changing that constant
-            ' changes which setting is written.
-            DatSet(nTextWidth, addr2, Value)
+            addr2(4) = ActiveCell - 25
+            DatSet(76, addr2, Value)
             UpdateP = True
             ' The filter type changes how the other cells of the band are labelled, so the channel
             ' is reloaded after the type is written.
             LoadNewChan()
 
-        ElseIf ActiveCell > 59 And ActiveCell < nXNameWidth Then
+        ElseIf ActiveCell > 59 And ActiveCell < 68 Then
             If Value = 0 Then
                 CellObj.text = "FIXED"
             ElseIf Value = 1 Then
@@ -522,8 +520,8 @@ Partial Public Class Plot
                 CellObj.text = "PARA"
             End If
             CellObj.refresh()
-            addr2(4) = ActiveCell - nBtnWidth
-            DatSet(nFaderWidth, addr2, Value)
+            addr2(4) = ActiveCell - 60
+            DatSet(150, addr2, Value)
         End If
         HFader1.refresh()
 

@@ -124,8 +124,8 @@ Partial Public Class Plot
         cmds = "Int_FTYP"
         ' ActiveCell is the TabIndex stored by FBXt1_Click, so a click must come before a type
         ' change to pick the right filter.
-        a.Item(4) = ActiveCell - nBtnWidth
-        DatSet(nFaderWidth, a, nfbxnum)
+        a.Item(4) = ActiveCell - 60
+        DatSet(150, a, nfbxnum)
 
     End Sub
 

@@ -311,8 +311,8 @@ Partial Public Class Plot
                Filt_Type(nCh, i) = IIf(DatGet("Int_FTYP", EQIdx) = 2, "P", "")
            Next
            Cal_FBX_SFR(nCh)
-           ReDim pts(nGraphHeightMin)
-           For i = 0 To nGraphHeightMin
+           ReDim pts(200)
+           For i = 0 To 200
                ' Point i is 20 * 2^(i/20) Hz.
                pts(i) = New PointF(rectPlot.Left + nWidthOct * i * Log10(2) / 20, Math.Max(rectPlot.Top, Math.Min(rectPlot.Bottom, nNullY - Total_GH(nCh, i) * dScale)))
            Next
@@ -540,11 +540,11 @@ Partial Public Class Plot
 
        Val = sender.selectedindex
        If Updating = False Then
-           ' Band index is TabIndex - nGraphY, so these combos must keep consecutive TabIndex
-           ' values starting at nGraphY.
-           EQIdx(4) = sender.tabindex - nGraphY
+           ' Band index is TabIndex - 25, so these combos must keep consecutive TabIndex
+           ' values starting at 25.
+           EQIdx(4) = sender.tabindex - 25
            Validator = "Int_EQT0"
-           DatSet(nTextWidth, EQIdx, Val)
+           DatSet(76, EQIdx, Val)
        End If
        ' The plot flags are set even when Updating blocks the write.
        UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or &H80&
@@ -569,10 +569,10 @@ Partial Public Class Plot
        Val = sender.selectedindex
        If Updating = False Then
            Validator = "Int_FTYP"
-           ' Band index is TabIndex - nBtnWidth. This handler always targets io 0 and has no
+           ' Band index is TabIndex - 60. This handler always targets io 0 and has no
            ' Loaded check.
-           EQIdx(4) = sender.tabindex - nBtnWidth
-           DatSet(nFaderWidth, EQIdx, Val)
+           EQIdx(4) = sender.tabindex - 60
+           DatSet(150, EQIdx, Val)
        End If
    End Sub
  
@@ -584,7 +584,7 @@ Partial Public Class Plot
    Private Sub f1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles f1.MouseDown, f2.MouseDown, f3.MouseDown, f4.MouseDown, f5.MouseDown, f6.MouseDown, f7.MouseDown, f8.MouseDown
        ResetCellColors()
        sender.backcolor = CellBackColorOn
-       ' ActiveCell comes from the Tag, and CLS_KeyDown offsets it by nBtnPlotSingleWidth to find
+       ' ActiveCell comes from the Tag, and CLS_KeyDown offsets it by 50 to find
        ' the band.
        ActiveCell = sender.tag
        CellObj = sender
@@ -629,7 +629,7 @@ Partial Public Class Plot
            EQIdx(2) = 1
            EQIdx(3) = Chan - 8
            Validator = "Int_XRT0"
-           EQIdx(4) = ActiveCell - nBtnPlotSingleWidth
+           EQIdx(4) = ActiveCell - 50
            Type = DatGet(Validator, EQIdx)
            If Type = 2 Then
                PlotGain = True
@@ -637,9 +637,9 @@ Partial Public Class Plot
 
            ' Update params
            If Updating = False Then
-               GetXHandles(sender.tabindex - nBtnPlotSingleWidth)
+               GetXHandles(sender.tabindex - 50)
                Validator = "Int_XRS0"
-               EQIdx(4) = sender.tabindex - nBtnPlotSingleWidth
+               EQIdx(4) = sender.tabindex - 50
                If PlotGain = False Then
                    ' Typed dB/octave becomes step ceil(value/6) - 1, so 24 gives 3, which
                    ' GetEQPlot draws as n = 4 (24 dB/oct). Non-numeric text reads as 0. Above 48
@@ -691,12 +691,12 @@ Partial Public Class Plot
            EQIdx(2) = 1
            EQIdx(3) = Chan - 8
            Validator = "Int_XRT0"
-           EQIdx(4) = ActiveCell - nBtnPlotSingleWidth
+           EQIdx(4) = ActiveCell - 50
            Setting = DatGet(Validator, EQIdx)
            If Setting = 2 Then PlotGain = True
 
            Validator = "Int_XRS0"
-           EQIdx(4) = ActiveCell - nBtnPlotSingleWidth
+           EQIdx(4) = ActiveCell - 50
            Setting = DatGet(Validator, EQIdx)
            Dim iStep As Integer
            If PlotGain = False Then

@@ -201,7 +201,7 @@ Partial Public Class Plot
         ' nGraphY cancels out, so the height is always 225 + 13 = 238.
         rectPlot.Height = nGraphY + m_cSizeGraph.Height + 13 - rectPlot.Y
 
-        ControlPanel.Top = m_cSizeGraph.Height + nBtnPlotSingleWidth
+        ControlPanel.Top = m_cSizeGraph.Height + 50
 
     End Sub
 
@@ -282,7 +282,7 @@ Partial Public Class Plot
     End Sub
 
     ''' <summary>
-    ''' Builds, per filter, the squared magnitude response at nGraphHeightMin+1 log-spaced points.
+    ''' Builds, per filter, the squared magnitude response at 201 log-spaced points.
     ''' It multiplies the filters into Filter_H and converts the total to dB in Total_GH. Filters
     ''' whose frequency is 0 are skipped.
     ''' </summary>
@@ -301,7 +301,7 @@ Partial Public Class Plot
         Dim FilterIndex As Integer
 
         ' init total response array
-        For n As Integer = 0 To nGraphHeightMin
+        For n As Integer = 0 To 200
             ' 1 is the neutral start value for the product built below.
             FBX_H(chan, n) = 1
             Filter_H(chan, n) = 1
@@ -370,7 +370,7 @@ Partial Public Class Plot
 
                 End If
 
-                For n As Short = 0 To nGraphHeightMin
+                For n As Short = 0 To 200
 
                     ' 1.0352649... is 2^(1/20), so there are 20 points per octave starting at 20
                     ' Hz. n=20 gives 40 Hz, and n=200 gives 20480 Hz.
@@ -404,13 +404,13 @@ Partial Public Class Plot
 
         ' convert to db
 
-        For n As Short = 0 To nGraphHeightMin
+        For n As Short = 0 To 200
             FBX_H(chan, n) = Filter_H(chan, n)
             ' A zero product is stored as 1 here.
             If FBX_H(chan, n) = 0 Then FBX_H(chan, n) = 1
         Next
 
-        For n As Short = 0 To nGraphHeightMin
+        For n As Short = 0 To 200
             If Filter_H(chan, n) <> 0 Then
                 ' 10·log10 because the values are squared magnitude. Power 4, which is amplitude
                 ' 2, gives 6.02 dB.
@@ -659,9 +659,9 @@ errorhandler:
                 End If
             End If
 
-        ElseIf ActiveCell < nGraphY Then
+        ElseIf ActiveCell < 25 Then
             HFader1.setmin(0) = 0
-            HFader1.SetMax(nEQTextFreqX) = nEQTextFreqX
+            HFader1.SetMax(nDatEQLevelMax) = nDatEQLevelMax
             max.text() = "+15 dB"
             min.text() = "-30 dB"
 
@@ -722,7 +722,7 @@ errorhandler:
             End If
             ' FBX GAIN
 
-        ElseIf ActiveCell < nStrHeaderY Then
+        ElseIf ActiveCell < 32 Then
 
             HFader1.SetMin(0) = 0
             HFader1.SetMax(7) = 7
@@ -733,7 +733,7 @@ errorhandler:
             gText = gText / 6 - 1
             HFader1.SetValue(gText) = gText
 
-        ElseIf ActiveCell > 59 And ActiveCell < nXNameWidth Then
+        ElseIf ActiveCell > 59 And ActiveCell < 68 Then
 
             ' FBX SENS
 

@@ -33,7 +33,7 @@ Partial Public Class Plot
 
             DatWr5(6, Value, m_nDev, m_nPlotCh, ActiveCell - 13)
             update = True
-        ElseIf ActiveCell < nGraphY Then
+        ElseIf ActiveCell < 25 Then
 
             ' Any type value other than 0, 1 or 2 leaves the text unchanged but is still written
             ' to the device.
@@ -61,20 +61,20 @@ Partial Public Class Plot
                 CellObj.text = "L-R"
             End If
 
-            DatWr5(11, Value, m_nDev, m_nPlotCh, ActiveCell - nGraphY)
+            DatWr5(11, Value, m_nDev, m_nPlotCh, ActiveCell - 25)
             update = True
         ElseIf ActiveCell < 30 Then
             CellObj.text = Value
 
             DatWr5(12, Value, m_nDev, m_nPlotCh, ActiveCell - 28)
             update = True
-        ElseIf ActiveCell < nStrHeaderY Then
+        ElseIf ActiveCell < 32 Then
             ' Slope is shown in 6 dB steps, so Value 3 shows 24.
             CellObj.text = (Value + 1) * 6
 
             DatWr5(13, Value, m_nDev, m_nPlotCh, ActiveCell - 30)
             update = True
-        ElseIf ActiveCell > 59 And ActiveCell < nXNameWidth Then
+        ElseIf ActiveCell > 59 And ActiveCell < 68 Then
             If Value = 0 Then
                 CellObj.text = "FIXED"
             ElseIf Value = 1 Then
@@ -82,7 +82,7 @@ Partial Public Class Plot
             End If
 
             ' update is not set here, so this write does not trigger CallRefresh.
-            DatWr5(23, Value, m_nDev, m_nPlotCh, ActiveCell - nBtnWidth)
+            DatWr5(23, Value, m_nDev, m_nPlotCh, ActiveCell - 60)
         End If
 
         If update Then CallRefresh()
@@ -298,9 +298,9 @@ Partial Public Class Plot
                 TempArray(4) = ActiveCell - 17
 
                 ' This inverts the fader's Value / 4 - 30 dB, so "-6" becomes 96 and "0" becomes
-                ' 120. The result is clamped to 0..nEQTextFreqX.
+                ' 120. The result is clamped to 0..nDatEQLevelMax.
                 temp = (Val(sender.text) + 30) * 4
-                If temp > nEQTextFreqX Then temp = nEQTextFreqX
+                If temp > nDatEQLevelMax Then temp = nDatEQLevelMax
                 If temp < 0 Then temp = 0
                 DatSet(58, TempArray, temp)
 
