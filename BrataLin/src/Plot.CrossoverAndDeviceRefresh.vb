@@ -55,7 +55,7 @@ Partial Public Class Plot
         ' setXfader picks its fader range from the stored type, so it runs after this DatSet.
         DatSet(131, temp, cmbXTypeL.SelectedIndex)
         setXfader()
-        If cmbXTypeL.SelectedIndex = 2 Then
+        If cmbXTypeL.SelectedIndex = XTYPE.XTYPE_LR Then
             'This is a Link Riley filter which is not available... Set itback to LR8
             nTemp = DatGet("Int_XRS0", temp)
             ' With L-R only odd slope codes are kept, since (code + 1) * 6 gives 12, 24, 36 and 48
@@ -97,7 +97,7 @@ Partial Public Class Plot
         ' Same as the low side, with sub-index 1 and parameter 132.
         DatSet(132, temp, cmbXTypeH.SelectedIndex)
         setXfader()
-        If cmbXTypeH.SelectedIndex = 2 Then
+        If cmbXTypeH.SelectedIndex = XTYPE.XTYPE_LR Then
             'This is a Link Riley filter which is not available... Set itback to LR8
             nTemp = DatGet("Int_XRS0", temp)
             If nTemp = 0 Then
@@ -158,7 +158,7 @@ Partial Public Class Plot
                 Val = DatGet(strTemp, temp)
                 ' For L-R the four fader positions 0 to 3 map to the odd slope codes 1, 3, 5 and
                 ' 7. Other types store the position 0 to 7 directly.
-                If Val = 2 Then
+                If Val = XTYPE.XTYPE_LR Then
                     ' discrete order
                     If Value = 0 Then
                         Value = 1
@@ -215,7 +215,7 @@ Partial Public Class Plot
                 strTemp = "Int_XRT0"
                 temp(4) = ActiveCell - 50
                 myval = DatGet(strTemp, temp)
-                If myval = 2 Then
+                If myval = XTYPE.XTYPE_LR Then
                     Hfader2.SetMin(0) = 0
                     Hfader2.SetMax(3) = 3
                     xmax.Text = 48
@@ -226,7 +226,7 @@ Partial Public Class Plot
 
                 Else
                     Hfader2.SetMin(0) = 0
-                    Hfader2.SetMax(7) = 7
+                    Hfader2.SetMax(nDatXSlopeMax) = nDatXSlopeMax
                     xmax.Text = 48
                     xmin.Text = 6
                     tempText = CellObj.text

@@ -246,7 +246,7 @@ Partial Public Class Plot
             ' the fader writes for 20..20000 Hz.
             temp = Val(sender.text) - 20
             If temp < 0 Then temp = 0
-            If temp > 19980 Then temp = 19980
+            If temp > nDatFreqMax Then temp = nDatFreqMax
             DatSet(127, addr2, temp)
 
             ' UpdatePlot is a bit set per device. OR-ing in 4096 requests a redraw without
@@ -480,7 +480,7 @@ Partial Public Class Plot
         ElseIf ActiveCell < 24 Then
             ' Gain is Value / 4 - 30 dB, so only Value above 120 is positive. Value 121 shows
             ' "+0.25 dB", 120 shows "0.00 dB" and 0 shows "-30.00 dB".
-            If Value > 120 Then
+            If Value > nDatEQLevelNull Then
                 CellObj.text = "+" & Format(Value / 4 - 30, "0.00") & " dB"
             Else : CellObj.text = Format(Value / 4 - 30, "0.00") & " dB"
             End If

@@ -283,7 +283,7 @@ Partial Public Class Plot
 
        ' Each viewed channel in its colour. Only the edited channel is recalculated every time,
        ' the others once into ViewPlot.
-       For n = 0 To 7
+       For n = 0 To nGraphChMax
            If bGraphPlotCh(n) Then
                If n = nCh Or nPlotMagViewCalc(n) = False Then
                    GetEQPlot(n)
@@ -631,7 +631,7 @@ Partial Public Class Plot
            Validator = "Int_XRT0"
            EQIdx(4) = ActiveCell - 50
            Type = DatGet(Validator, EQIdx)
-           If Type = 2 Then
+           If Type = XTYPE.XTYPE_LR Then
                PlotGain = True
            End If
 
@@ -693,7 +693,7 @@ Partial Public Class Plot
            Validator = "Int_XRT0"
            EQIdx(4) = ActiveCell - 50
            Setting = DatGet(Validator, EQIdx)
-           If Setting = 2 Then PlotGain = True
+           If Setting = XTYPE.XTYPE_LR Then PlotGain = True
 
            Validator = "Int_XRS0"
            EQIdx(4) = ActiveCell - 50

@@ -20,7 +20,7 @@ Partial Public Class Plot
         ' needed to detect first time buttons are clicked = don't go to synch procedure in controls
 
         ' init global variables for grapher
-        For n = 0 To 7
+        For n = 0 To nGraphChMax
             For m = 0 To 999
                 ViewPlot(n, m) = 0
             Next m
@@ -125,7 +125,7 @@ Partial Public Class Plot
         IC8.Text = GetChannelName(7 + ChShift)
 
         ' init data fields and plot flages
-        For n = 0 To 7
+        For n = 0 To nGraphChMax
             m_bPlotCh(n) = False
             bGraphPlotCh(n) = False
         Next n
@@ -482,8 +482,8 @@ errorhandler:
                 If nVal < 0 Then
                     nVal = 0
                 End If
-                If nVal > 19980 Then
-                    nVal = 19980
+                If nVal > nDatFreqMax Then
+                    nVal = nDatFreqMax
                 End If
 
                 DatSet(67, m_lParameters, nVal) ' Frequency
@@ -530,8 +530,8 @@ errorhandler:
             If nVal < 0 Then
                 nVal = 0
             End If
-            If nVal > 19980 Then
-                nVal = 19980
+            If nVal > nDatFreqMax Then
+                nVal = nDatFreqMax
             End If
             DatSet(67, m_lParameters, nVal)
             UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or 1024
@@ -639,7 +639,7 @@ errorhandler:
             If TempTCell.text = "PARA" Then
                 ' method is, translates 0 to 248 to el value using labview code
                 HFader1.SetMin(0) = 0
-                HFader1.SetMax(248) = 248
+                HFader1.SetMax(nDatEQBWMax) = nDatEQBWMax
                 max.Text() = "2.5 Oct"
                 min.Text() = "0.02 Oct"
 
@@ -671,7 +671,7 @@ errorhandler:
 
         ElseIf ActiveCell < 33 Then ' F buttons
 
-            HFader1.SetMax(2) = 2
+            HFader1.SetMax(nDatEQTypeMax) = nDatEQTypeMax
             HFader1.SetMin(0) = 0
             min.Text() = "PARA"
             max.Text() = "HISHLF"
@@ -708,7 +708,7 @@ errorhandler:
         ElseIf ActiveCell < 30 Then ' FBX FC
 
             HFader1.SetMin(0) = 0
-            HFader1.SetMax(19980) = 19980
+            HFader1.SetMax(nDatFreqMax) = nDatFreqMax
             max.Text() = 20000
             min.Text() = 20
             Dim gcellobj As String

@@ -72,9 +72,9 @@ Partial Public Class Plot
         Values(4) = CInt(sender.tag)
 
         ' This writes the default value for each of three parameters of the selected band.
-        DatSet(49, Values, 31)
-        DatSet(58, Values, 120)
-        DatSet(67, Values, 980)
+        DatSet(49, Values, nDatEQBWNull)
+        DatSet(58, Values, nDatEQLevelNull)
+        DatSet(67, Values, nDatFreqNull)
 
         ' Or keeps any flags already pending for this device and adds 256, 512 and 1024.
         UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or 1024
@@ -102,9 +102,9 @@ Partial Public Class Plot
         ' The same list is reused for all eight bands, and only slot 4 changes between calls.
         For x = 0 To 7
             Values(4) = x
-            DatSet(49, Values, 31)
-            DatSet(58, Values, 120)
-            DatSet(67, Values, 980)
+            DatSet(49, Values, nDatEQBWNull)
+            DatSet(58, Values, nDatEQLevelNull)
+            DatSet(67, Values, nDatFreqNull)
         Next
 
         ' The flags are raised once, after all bands are written.

@@ -25,7 +25,7 @@ Partial Public Class Plot
 
             ' Gain is Value / 4 - 30 dB in quarter-dB steps, so 120 is 0.00 dB and 130 shows
             ' "+2.50 dB". Only values above 120 get the explicit plus sign.
-            If Value > 120 Then
+            If Value > nDatEQLevelNull Then
                 CellObj.text = "+" & Format(Value / 4 - 30, "0.00") & " dB"
             Else
                 CellObj.text = Format(Value / 4 - 30, "0.00") & " dB"
@@ -142,7 +142,7 @@ Partial Public Class Plot
                     ' the fader displays as 0.02 to 2.5 Oct.
                     r = Val(sender.text) * 100 - 2
                     If r < 0 Then r = 0
-                    If r > 248 Then r = 248
+                    If r > nDatEQBWMax Then r = nDatEQBWMax
                     DatSet(49, TempArray, r)
                 Else
                     ' For shelf types the width cell holds only a slope flag: 0 for 6 dB/Oct, and
