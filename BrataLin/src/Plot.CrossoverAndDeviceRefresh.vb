@@ -247,7 +247,7 @@ Partial Public Class Plot
         Dim RefreshNeeded As Boolean = False
         Dim strTemp As String
         Dim temp As New ArrayList
-        Dim data As Int64
+        Dim handledBits As Int64
         Dim Updated As Boolean
         Dim UpdateWord As Long
         Dim k As Integer
@@ -256,7 +256,7 @@ Partial Public Class Plot
         If Not EQopen Then Exit Sub
         ' Waits for PlotTimer's first tick after Load; bTimeOut is PlotBox_MouseMove's own throttle.
         If Not m_bTimeOut Then Exit Sub
-        data = 0
+        handledBits = 0
         Updated = False
         UpdateWord = UpdatePlot(m_nDev)
         If Not UpsyncLoadedPlot(m_nDev) Then
@@ -288,7 +288,7 @@ Partial Public Class Plot
                             newString = EQStr("F")
                             Val = DatGet(newString, temp)
                             TempFCell.text = CStr(Val + 20) & "Hz"
-                            data = data Or (UpdateWord And &H400&)
+                            handledBits = handledBits Or (UpdateWord And &H400&)
                             Updated = True
                         End If
                         ' This mask and &H4000000000& lie above bit 31, so UpdatePlot and the
@@ -301,7 +301,7 @@ Partial Public Class Plot
                             Else
                                 TempBPCell.image = eqbpimg.Image
                             End If
-                            data = data Or (UpdateWord And &H800000000&)
+                            handledBits = handledBits Or (UpdateWord And &H800000000&)
                             Updated = True
                         End If
                         If ((UpdateWord And &H100&) <> 0) Then
@@ -310,7 +310,7 @@ Partial Public Class Plot
                             ' Quarter-dB steps from -30 dB: 0 is -30.00 dB, 120 is 0.00 dB, 240 is
                             ' +30.00 dB.
                             TempDCell.text = Format(Val / 4 - 30, "0.00") & " dB"
-                            data = data Or (UpdateWord And &H100&)
+                            handledBits = handledBits Or (UpdateWord And &H100&)
                             Updated = True
                         End If
                         If ((UpdateWord And &H80&) <> 0) Then
@@ -326,7 +326,7 @@ Partial Public Class Plot
                                 TempTCell.text = "HISHLF"
                                 TempTcmb.selectedindex = 2
                             End If
-                            data = data Or (UpdateWord And &H80&)
+                            handledBits = handledBits Or (UpdateWord And &H80&)
                             Updated = True
                         End If
                         ' The type bit is handled before this one in the same row, so TempTcmb
@@ -342,7 +342,7 @@ Partial Public Class Plot
                             Else
                                 TempWCell.text = "12 dB/Oct"
                             End If
-                            data = data Or (UpdateWord And &H200&)
+                            handledBits = handledBits Or (UpdateWord And &H200&)
                             Updated = True
                         End If
                     Next
@@ -356,14 +356,14 @@ Partial Public Class Plot
                                 newString = "Int_FTYP"
                                 Val = DatGet(newString, temp)
                                 TempFBXTCmb.selectedindex = Val
-                                data = data Or (UpdateWord And &H400000&)
+                                handledBits = handledBits Or (UpdateWord And &H400000&)
                             End If
                             If ((UpdateWord And &H2000000&) <> 0) Then
                                 newString = "Int_FBNW"
                                 Val = DatGet(newString, temp)
                                 ' 99 gives 1.00 Oct.
                                 TempFBXWCell.text = Format((Val + 1) / 100, "0.00") & " Oct"
-                                data = data Or (UpdateWord And &H2000000&)
+                                handledBits = handledBits Or (UpdateWord And &H2000000&)
                                 Updated = True
                             End If
                             If ((UpdateWord And &H1000000&) <> 0) Then
@@ -376,7 +376,7 @@ Partial Public Class Plot
                                 Else
                                     TempFBXFCell.text = "OFF"
                                 End If
-                                data = data Or (UpdateWord And &H1000000&)
+                                handledBits = handledBits Or (UpdateWord And &H1000000&)
                                 Updated = True
                             End If
                             If ((UpdateWord And &H800000&) <> 0) Then
@@ -384,7 +384,7 @@ Partial Public Class Plot
                                 Val = DatGet(newString, temp)
                                 ' 84 gives 0 dB.
                                 TempFBXDCell.text = CStr(Val - (50 + 34)) & " dB" '+34 holds for a full-scale of 0dBu
-                                data = data Or (UpdateWord And &H800000&)
+                                handledBits = handledBits Or (UpdateWord And &H800000&)
                                 Updated = True
                             End If
                         Next
@@ -397,7 +397,7 @@ Partial Public Class Plot
                             Else
                                 BPButton.Image = fbxbpimg.Image
                             End If
-                            data = data Or (UpdateWord And &H40000000&)
+                            handledBits = handledBits Or (UpdateWord And &H40000000&)
                             Updated = True
                         End If
                         ' The & suffix keeps &H80000000& a positive Long. Without it the literal
@@ -413,7 +413,7 @@ Partial Public Class Plot
                                 ReadyBtn.Image = readyimg.Image
                                 LockBtn.Image = lockimg.Image
                             End If
-                            data = data Or &H80000000&
+                            handledBits = handledBits Or &H80000000&
                         End If
                         ' The lock image depends on SetupBtn.Image, so this must stay after the
                         ' setup block above.
@@ -431,7 +431,7 @@ Partial Public Class Plot
                             Else
                                 LockBtn.Image = lockimg.Image
                             End If
-                            data = data Or (UpdateWord And &H20000000&)
+                            handledBits = handledBits Or (UpdateWord And &H20000000&)
                         End If
 
                     End If
@@ -446,7 +446,7 @@ Partial Public Class Plot
                                 Val = DatGet(newString, temp)
                                 ' Adds back the 20 Hz offset that Hfader2_valuechange subtracts.
                                 TempXFCell.text = CStr(Val + 20) & "Hz"
-                                data = data Or &H1000&
+                                handledBits = handledBits Or &H1000&
                                 Updated = True
                             End If
                             If ((UpdateWord And &H4000&) <> 0) Then
@@ -454,7 +454,7 @@ Partial Public Class Plot
                                 Val = DatGet(newString, temp)
                                 ' Code 0 shows 6 and code 7 shows 48.
                                 TempXSCell.text = CStr((Val + 1) * 6)
-                                data = data Or &H4000&
+                                handledBits = handledBits Or &H4000&
                                 Updated = True
                             End If
                             If ((UpdateWord And &H2000&) <> 0) Then
@@ -470,7 +470,7 @@ Partial Public Class Plot
                                     TempXTCell.text = "L-R"
                                 End If
                                 TempXTCmb.selectedindex = Val
-                                data = data Or &H2000&
+                                handledBits = handledBits Or &H2000&
                                 Updated = True
                             End If
                             If ((UpdateWord And &H4000000000&) <> 0) Then
@@ -483,7 +483,7 @@ Partial Public Class Plot
                                     TempXBPCell.image = eqbpimg.Image
                                 End If
                                 Updated = True
-                                data = data Or &H4000000000&
+                                handledBits = handledBits Or &H4000000000&
                             End If
                         Next i
 
@@ -491,7 +491,7 @@ Partial Public Class Plot
                 End If
             Next p
             ' Clears only the bits handled in this pass; other bits in UpdatePlot stay pending.
-            UpdatePlot(m_nDev) = UpdatePlot(m_nDev) And Not (data)
+            UpdatePlot(m_nDev) = UpdatePlot(m_nDev) And Not (handledBits)
         End If
         Updating = False
         If Updated Then

@@ -33,8 +33,8 @@ Partial Public Class Plot
        Dim Freq As Double, EQIdx As ArrayList
        Dim cos2w0, sin2w0, w0, w0Squared As Double
        Dim aAt, aBt, aCt, aDt As Double
-       Dim _TempD1 As Integer
-       Dim temp1, temp2 As Double
+       Dim samplingRateSetting As Integer
+       Dim magnitudeDb, phase As Double
 
        ' On nIO = 0 eight more entries follow the regular bands. Entries 8 and up read the
        ' Int_FFRQ/Int_FLVL/Int_FBNW set of band i - 8, and are flattened when Int_FBYP is 1.
@@ -196,13 +196,13 @@ Partial Public Class Plot
            ' Log axis: column 0 is 20 Hz and every nWidthOct pixels is a factor of ten. With
            ' nWidthOct = 100, column 100 is 200 Hz.
            Freq = 20 * Pow(10, i / nWidthOct)
-           temp1 = 0
-           temp2 = 0
-           _TempD1 = Config.GetParamInt("Int_SamplingRate")
+           magnitudeDb = 0
+           phase = 0
+           samplingRateSetting = Config.GetParamInt("Int_SamplingRate")
 
            ' --- Loop through each EQ
            For j = 0 To nMaxEQBand - 1
-               w0 = 6.2832 * Freq / (_TempD1 * 48000 + 48000)
+               w0 = 6.2832 * Freq / (samplingRateSetting * 48000 + 48000)
                Cos_w0 = Cos(w0)
                cos2w0 = Cos_w0 * Cos_w0
                Sin_w0 = Sin(w0)
@@ -217,8 +217,8 @@ Partial Public Class Plot
                aAt = -(2 * Cos_w0 * Sin_w0 + Aa1(j) * Sin_w0)
                ' Adding dB values across bands equals the dB of the product of all band
                ' responses. Phase adds in radians the same way.
-               If bGraphPlotMag Then temp1 += 20 * Math.Log10(Sqrt((aCt * aCt + aBt * aBt) / (aDt * aDt + aAt * aAt)))
-               If bGraphPlotPhase Then temp2 += Atan2(-aCt * aAt + aBt * aDt, aCt * aDt + aBt * aAt)
+               If bGraphPlotMag Then magnitudeDb += 20 * Math.Log10(Sqrt((aCt * aCt + aBt * aBt) / (aDt * aDt + aAt * aAt)))
+               If bGraphPlotPhase Then phase += Atan2(-aCt * aAt + aBt * aDt, aCt * aDt + aBt * aAt)
            Next
 
            If IsDatExist("Int_XRT0", m_nDev, nIO, _nCh) Then
@@ -228,28 +228,28 @@ Partial Public Class Plot
                    ' Int_XRS0 + 1, about 6n dB per octave. Index 0 cuts below fc and index 1 cuts
                    ' above it. At f = fc the result is -3 dB for any slope. Phase is not
                    ' included.
-                   temp1 += 10 * Math.Log10(1 / (1 + (((DatGet("Int_XRF0", EQIdx) + 20) / Freq) ^ (2 * (DatGet("Int_XRS0", EQIdx) + 1)))))
+                   magnitudeDb += 10 * Math.Log10(1 / (1 + (((DatGet("Int_XRF0", EQIdx) + 20) / Freq) ^ (2 * (DatGet("Int_XRS0", EQIdx) + 1)))))
                End If
                EQIdx = SetTarget(-1, m_nDev, nIO, _nCh, 1)
                If DatGet("Int_XRT0", EQIdx) <> 0 Then
-                   temp1 += 10 * Math.Log10(1 / (1 + ((Freq / (DatGet("Int_XRF0", EQIdx) + 20)) ^ (2 * (DatGet("Int_XRS0", EQIdx) + 1)))))
+                   magnitudeDb += 10 * Math.Log10(1 / (1 + ((Freq / (DatGet("Int_XRF0", EQIdx) + 20)) ^ (2 * (DatGet("Int_XRS0", EQIdx) + 1)))))
                End If
            End If
 
            If bGraphPlotMag = True Then
                For j = 0 To nMaxStep - 1
-                   nPlotMag.Add(temp1)
+                   nPlotMag.Add(magnitudeDb)
                Next
            End If
            If bGraphPlotPhase = True Then
                ' Folds the summed phase into the range -3.1416 to 3.1416 in steps of 3.1416.
-               Do While temp2 > 3.1416
-                   temp2 -= 3.1416
+               Do While phase > 3.1416
+                   phase -= 3.1416
                Loop
-               Do While temp2 < -3.1416
-                   temp2 += 3.1416
+               Do While phase < -3.1416
+                   phase += 3.1416
                Loop
-               nPlotPhase.Add(temp2)
+               nPlotPhase.Add(phase)
            End If
        Next
    End Sub
@@ -612,7 +612,7 @@ Partial Public Class Plot
    End Sub
 
    Private Sub CLS_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CLS.KeyDown, CHS.KeyDown
-       Dim PlotGain As Boolean
+       Dim isLinkwitzRiley As Boolean
        Dim i As Integer
        Dim EQIdx As ArrayList
        Dim Type, Setting As Integer
@@ -620,7 +620,7 @@ Partial Public Class Plot
 
        If e.KeyCode = Keys.Enter Then
            Updating = False
-           PlotGain = False
+           isLinkwitzRiley = False
            EQIdx = New ArrayList
            For i = 0 To 4
                EQIdx.Add(-1)
@@ -632,7 +632,7 @@ Partial Public Class Plot
            EQIdx(4) = ActiveCell - 50
            Type = DatGet(Validator, EQIdx)
            If Type = XTYPE.XTYPE_LR Then
-               PlotGain = True
+               isLinkwitzRiley = True
            End If
 
            ' Update params
@@ -640,7 +640,7 @@ Partial Public Class Plot
                GetXHandles(sender.tabindex - 50)
                Validator = "Int_XRS0"
                EQIdx(4) = sender.tabindex - 50
-               If PlotGain = False Then
+               If isLinkwitzRiley = False Then
                    ' Typed dB/octave becomes step ceil(value/6) - 1, so 24 gives 3, which
                    ' GetEQPlot draws as n = 4 (24 dB/oct). Non-numeric text reads as 0. Above 48
                    ' nothing matches, and Type keeps the Int_XRT0 value read above.
@@ -683,7 +683,7 @@ Partial Public Class Plot
            EQIdx = New ArrayList
 
            ' Get current data
-           PlotGain = False
+           isLinkwitzRiley = False
            For i = 0 To 4
                EQIdx.Add(-1)
            Next i
@@ -693,13 +693,13 @@ Partial Public Class Plot
            Validator = "Int_XRT0"
            EQIdx(4) = ActiveCell - 50
            Setting = DatGet(Validator, EQIdx)
-           If Setting = XTYPE.XTYPE_LR Then PlotGain = True
+           If Setting = XTYPE.XTYPE_LR Then isLinkwitzRiley = True
 
            Validator = "Int_XRS0"
            EQIdx(4) = ActiveCell - 50
            Setting = DatGet(Validator, EQIdx)
            Dim iStep As Integer
-           If PlotGain = False Then
+           If isLinkwitzRiley = False Then
                ' Ctrl doubles the step. The value is not clamped here.
                If ControlDown = False Then
                    iStep = 1
