@@ -147,7 +147,7 @@ Partial Public Class Plot
 
         ' Subtracting ChShift maps either bank to button index 0..7. For example, output Chan 10
         ' gives 2.
-        m_bPlotCh(CInt(Chan - ChShift)) = True ' use channel buttons to select individual controls
+        m_bPlotCh(Chan - ChShift) = True ' use channel buttons to select individual controls
 
         ' sets plot channel var
         m_nPlotCh = Chan
@@ -155,8 +155,8 @@ Partial Public Class Plot
         ' setup control variables
         nCh = m_nPlotCh Mod 8
 
-        SetInputViewButtons(CInt(Chan - ChShift)) ' Toggle graph view checkbox
-        SetInputControlButton(CInt(Chan - ChShift)) ' Toggle EQ activity button
+        SetInputViewButtons(Chan - ChShift) ' Toggle graph view checkbox
+        SetInputControlButton(Chan - ChShift) ' Toggle EQ activity button
         If InputEQ Then
             LoadFBXButtons()
         End If
