@@ -14,12 +14,12 @@ Partial Public Class Plot
         For i = 0 To 4
             temp.Add(-1)
         Next
-        temp(1) = m_nDev
-        temp(2) = 1
+        temp(idxDEVICE) = m_nDev
+        temp(idxCARD) = 1
         ' Crossover channels are plot channels 8 to 15, so subtracting 8 gives the channel within
         ' the crossover block, as in NewPlotTimer.
-        temp(3) = m_nPlotCh - 8
-        temp(4) = CInt(sender.tag)
+        temp(idxCHANNEL) = m_nPlotCh - 8
+        temp(idxCLUSTER) = CInt(sender.tag)
         strTemp = "Int_BPXR"
 
         OrigBpState = DatGet(strTemp, temp)
@@ -48,10 +48,10 @@ Partial Public Class Plot
         For i = 0 To 4
             temp.Add(-1)
         Next
-        temp(1) = m_nDev
-        temp(2) = 1
-        temp(3) = nCh
-        temp(4) = 0
+        temp(idxDEVICE) = m_nDev
+        temp(idxCARD) = 1
+        temp(idxCHANNEL) = nCh
+        temp(idxCLUSTER) = 0
         ' setXfader picks its fader range from the stored type, so it runs after this DatSet.
         DatSet(131, temp, cmbXTypeL.SelectedIndex)
         setXfader()
@@ -90,10 +90,10 @@ Partial Public Class Plot
             temp.Add(-1)
         Next i
 
-        temp(1) = m_nDev
-        temp(2) = 1
-        temp(3) = nCh
-        temp(4) = 1
+        temp(idxDEVICE) = m_nDev
+        temp(idxCARD) = 1
+        temp(idxCHANNEL) = nCh
+        temp(idxCLUSTER) = 1
         ' Same as the low side, with sub-index 1 and parameter 132.
         DatSet(132, temp, cmbXTypeH.SelectedIndex)
         setXfader()
@@ -130,9 +130,9 @@ Partial Public Class Plot
         For k = 0 To 4
             temp.Add(-1)
         Next
-        temp(1) = m_nDev
-        temp(2) = 1
-        temp(3) = nCh
+        temp(idxDEVICE) = m_nDev
+        temp(idxCARD) = 1
+        temp(idxCHANNEL) = nCh
         ' Fader has changed put new value in Freq
         If ActiveCell >= 40 Then
             If ActiveCell < 42 Then
@@ -146,7 +146,7 @@ Partial Public Class Plot
                 End If
                 CellObj.text = Freq
                 CellObj.refresh()
-                temp(4) = ActiveCell - 40
+                temp(idxCLUSTER) = ActiveCell - 40
                 ' Stored with a 20 Hz offset, so 20 to 20000 Hz becomes 0 to 19980. NewPlotTimer
                 ' adds the 20 back for display.
                 DatSet(127, temp, (Freq - 20))
@@ -154,7 +154,7 @@ Partial Public Class Plot
             ElseIf ActiveCell < 52 Then
                 ' X RATIO shelving
                 strTemp = "Int_XRT0"
-                temp(4) = ActiveCell - 50
+                temp(idxCLUSTER) = ActiveCell - 50
                 Val = DatGet(strTemp, temp)
                 ' For L-R the four fader positions 0 to 3 map to the odd slope codes 1, 3, 5 and
                 ' 7. Other types store the position 0 to 7 directly.
@@ -173,7 +173,7 @@ Partial Public Class Plot
                 ' Code 3 shows as 24, code 7 as 48 (dB/oct).
                 CellObj.text = (Value + 1) * 6
                 CellObj.refresh()
-                temp(4) = ActiveCell - 50
+                temp(idxCLUSTER) = ActiveCell - 50
                 DatSet(129, temp, Value)
                 Refr = True
             End If
@@ -191,9 +191,9 @@ Partial Public Class Plot
         For k = 0 To 4
             temp.Add(-1)
         Next
-        temp(1) = m_nDev
-        temp(2) = 1
-        temp(3) = nCh
+        temp(idxDEVICE) = m_nDev
+        temp(idxCARD) = 1
+        temp(idxCHANNEL) = nCh
         If ActiveCell >= 40 Then
             If ActiveCell < 42 Then
                 Hfader2.SetMin(0) = 0
@@ -213,7 +213,7 @@ Partial Public Class Plot
             ElseIf ActiveCell < 52 Then
                 ' X RATIO shelving
                 strTemp = "Int_XRT0"
-                temp(4) = ActiveCell - 50
+                temp(idxCLUSTER) = ActiveCell - 50
                 myval = DatGet(strTemp, temp)
                 If myval = XTYPE.XTYPE_LR Then
                     Hfader2.SetMin(0) = 0
@@ -273,17 +273,17 @@ Partial Public Class Plot
             For p = 0 To 15
                 If Chan = p Then
                     Updating = True
-                    temp(1) = m_nDev
+                    temp(idxDEVICE) = m_nDev
                     If p < 8 Then 'FBX
-                        temp(2) = 0
-                        temp(3) = p
+                        temp(idxCARD) = 0
+                        temp(idxCHANNEL) = p
                     Else 'Xover
-                        temp(2) = 1
-                        temp(3) = p - 8
+                        temp(idxCARD) = 1
+                        temp(idxCHANNEL) = p - 8
                     End If
                     For i = 0 To 7
                         GetEQHandles(i)
-                        temp(4) = i
+                        temp(idxCLUSTER) = i
                         If ((UpdateWord And &H400&) <> 0) Then
                             newString = EQStr("F")
                             Val = DatGet(newString, temp)
@@ -349,8 +349,8 @@ Partial Public Class Plot
                     ' FBX
                     If p < 8 Then
                         For i = 0 To 7
-                            temp(2) = 0
-                            temp(4) = i ' point to correct CH
+                            temp(idxCARD) = 0
+                            temp(idxCLUSTER) = i ' point to correct CH
                             GetFBXHandles(i)
                             If ((UpdateWord And &H400000&) <> 0) Then
                                 newString = "Int_FTYP"
@@ -389,7 +389,7 @@ Partial Public Class Plot
                             End If
                         Next
                         If ((UpdateWord And &H40000000&) <> 0) Then
-                            temp(4) = 0 ' point to correct CH
+                            temp(idxCLUSTER) = 0 ' point to correct CH
                             newString = "Int_FBYP"
                             Val = DatGet(newString, temp)
                             If Val = 1 Then 'Bypassed.... Dim it.
@@ -439,7 +439,7 @@ Partial Public Class Plot
                     ' Crossover parameters
                     If p > 7 Then
                         For i = 0 To 1
-                            temp(4) = i ' point to correct CH
+                            temp(idxCLUSTER) = i ' point to correct CH
                             GetXHandles(i)
                             If ((UpdateWord And &H1000&) <> 0) Then
                                 newString = "Int_XRF0"

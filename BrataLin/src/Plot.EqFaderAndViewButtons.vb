@@ -232,16 +232,16 @@ Partial Public Class Plot
             For i = 0 To 4
                 addr2.Add(-1)
             Next
-            addr2(1) = m_nDev
-            addr2(2) = 1
-            addr2(3) = Chan - 8
+            addr2(idxDEVICE) = m_nDev
+            addr2(idxCARD) = 1
+            addr2(idxCHANNEL) = Chan - 8
             If Updating Then Exit Sub
 
             ' The crossover cell index comes from the sender's TabIndex minus 40. The Up/Down path
             ' below uses ActiveCell - 40 for the same index.
             GetXHandles(sender.tabindex - 40)
 
-            addr2(4) = sender.tabindex - 40
+            addr2(idxCLUSTER) = sender.tabindex - 40
             ' The entered Hz value is shifted by 20 and clamped to 0..19980, the same stored range
             ' the fader writes for 20..20000 Hz.
             temp = Val(sender.text) - 20
@@ -260,10 +260,10 @@ Partial Public Class Plot
             For i = 0 To 4
                 addr2.Add(-1)
             Next
-            addr2(1) = m_nDev
-            addr2(2) = 1
-            addr2(3) = Chan - 8
-            addr2(4) = ActiveCell - 40
+            addr2(idxDEVICE) = m_nDev
+            addr2(idxCARD) = 1
+            addr2(idxCHANNEL) = Chan - 8
+            addr2(idxCLUSTER) = ActiveCell - 40
             temp = DatGet("Int_XRF0", addr2)
             ' Holding Ctrl makes each arrow step 10 units instead of 1. ControlDown is set on the
             ' Ctrl key-down and cleared in CHF_KeyUp.
@@ -438,15 +438,15 @@ Partial Public Class Plot
         For Addr = 0 To 4
             addr2.Add(-1)
         Next
-        addr2(1) = m_nDev
+        addr2(idxDEVICE) = m_nDev
         ' Output channels follow the 8 input channels in Chan, so subtracting 8 gives the output
-        ' index. addr2(2) selects input (0) or output (1). Slot 0 stays -1.
+        ' index. addr2(idxCARD) selects input (0) or output (1). Slot 0 stays -1.
         If InputEQ Then
-            addr2(2) = 0
-            addr2(3) = Chan
+            addr2(idxCARD) = 0
+            addr2(idxCHANNEL) = Chan
         Else
-            addr2(2) = 1
-            addr2(3) = Chan - 8
+            addr2(idxCARD) = 1
+            addr2(idxCHANNEL) = Chan - 8
         End If
 
         ' ActiveCell picks the parameter group. 1..8 is band frequency, 9..16 is width or slope,
@@ -461,7 +461,7 @@ Partial Public Class Plot
             If temp > 20000 Then temp = 20000
             CellObj.text = temp
             CellObj.refresh()
-            addr2(4) = ActiveCell - 1
+            addr2(idxCLUSTER) = ActiveCell - 1
             ' The device takes frequency as Hz minus 20 (0..19980). UpdateTextBoxes adds the 20
             ' back when it displays the value.
             DatSet(67, addr2, temp - 20)
@@ -474,7 +474,7 @@ Partial Public Class Plot
                 CellObj.text = (Value + 1) * 6 & " dB/Oct"
             End If
             CellObj.refresh()
-            addr2(4) = ActiveCell - 9
+            addr2(idxCLUSTER) = ActiveCell - 9
             DatSet(49, addr2, Value)
             UpdateP = True
         ElseIf ActiveCell < 24 Then
@@ -485,26 +485,26 @@ Partial Public Class Plot
             Else : CellObj.text = Format(Value / 4 - 30, "0.00") & " dB"
             End If
             CellObj.refresh()
-            addr2(4) = ActiveCell - 17
+            addr2(idxCLUSTER) = ActiveCell - 17
             DatSet(58, addr2, Value)
             UpdateP = True
         ElseIf ActiveCell < 33 Then
             If Value = 0 Then
                 CellObj.text = "PARA"
                 ' 25 is used here as an offset, so ActiveCell 25..32 maps to bands 0..7.
-                addr2(4) = ActiveCell - 25
+                addr2(idxCLUSTER) = ActiveCell - 25
                 DatSet(49, addr2, 1)
             ElseIf Value = 1 Then
                 CellObj.text = "LOSHLF"
-                addr2(4) = ActiveCell - 25
+                addr2(idxCLUSTER) = ActiveCell - 25
                 DatSet(49, addr2, 1)
             ElseIf Value = 2 Then
                 CellObj.text = "HISHLF"
-                addr2(4) = ActiveCell - 25
+                addr2(idxCLUSTER) = ActiveCell - 25
                 DatSet(49, addr2, 1)
             End If
             CellObj.refresh()
-            addr2(4) = ActiveCell - 25
+            addr2(idxCLUSTER) = ActiveCell - 25
             DatSet(76, addr2, Value)
             UpdateP = True
             ' The filter type changes how the other cells of the band are labelled, so the channel
@@ -520,7 +520,7 @@ Partial Public Class Plot
                 CellObj.text = "PARA"
             End If
             CellObj.refresh()
-            addr2(4) = ActiveCell - 60
+            addr2(idxCLUSTER) = ActiveCell - 60
             DatSet(150, addr2, Value)
         End If
         HFader1.refresh()

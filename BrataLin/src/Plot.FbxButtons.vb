@@ -110,9 +110,9 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = m_nDev
-        a.Item(2) = 0
-        a.Item(3) = Chan
+        a.Item(idxDEVICE) = m_nDev
+        a.Item(idxCARD) = 0
+        a.Item(idxCHANNEL) = Chan
 
         Dim n As String = sender.text
         If Updating = True Then Return
@@ -124,7 +124,7 @@ Partial Public Class Plot
         cmds = "Int_FTYP"
         ' ActiveCell is the TabIndex stored by FBXt1_Click, so a click must come before a type
         ' change to pick the right filter.
-        a.Item(4) = ActiveCell - 60
+        a.Item(idxCLUSTER) = ActiveCell - 60
         DatSet(150, a, nfbxnum)
 
     End Sub
@@ -157,22 +157,22 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = m_nDev
+        a.Item(idxDEVICE) = m_nDev
 
         ' Output channels are numbered 8 to 15 (see SetInputControlButton), so Chan - 8 gives the
-        ' device's 0 to 7 output index, with a.Item(2) = 1 marking the output side.
+        ' device's 0 to 7 output index, with a.Item(idxCARD) = 1 marking the output side.
         If InputEQ = True Then
-            a.Item(2) = 0
-            a.Item(3) = Chan
+            a.Item(idxCARD) = 0
+            a.Item(idxCHANNEL) = Chan
         Else ' output 1 selected
-            a.Item(2) = 1
-            a.Item(3) = Chan - 8
+            a.Item(idxCARD) = 1
+            a.Item(idxCHANNEL) = Chan - 8
         End If
         ' Updating stays True while the cells are filled so FBXt1_TextChanged returns early and
         ' sends nothing back for values that were only just read.
         Updating = True
         For k = 0 To 7
-            a.Item(4) = k
+            a.Item(idxCLUSTER) = k
             GetEQHandles(k)
             cmds = "Int_EQT0"
             cmddat = DatGet(cmds, a)
@@ -406,10 +406,10 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = m_nDev
-        a.Item(2) = 0
-        a.Item(3) = Chan
-        a.Item(4) = 0
+        a.Item(idxDEVICE) = m_nDev
+        a.Item(idxCARD) = 0
+        a.Item(idxCHANNEL) = Chan
+        a.Item(idxCLUSTER) = 0
         ' Setup state is kept in the button's own picture: Is compares object references, so this
         ' test holds only while the button was given exactly setupimg.BackgroundImage, never a
         ' copy of it.
@@ -448,26 +448,26 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = dev
-        a.Item(2) = 0
-        a.Item(3) = chn
+        a.Item(idxDEVICE) = dev
+        a.Item(idxCARD) = 0
+        a.Item(idxCHANNEL) = chn
         c1 = "Int_FFRQ"
         For i = 0 To 7
-            a.Item(4) = i
+            a.Item(idxCLUSTER) = i
             temp = 0
             DatSet(152, a, temp)
 
         Next i
         c1 = "Int_FLVL"
         For i = 0 To 7
-            a.Item(4) = i
+            a.Item(idxCLUSTER) = i
             temp = 84
             DatSet(153, a, temp)
 
         Next i
         c1 = "Int_FWID"
         For i = 0 To 7
-            a.Item(4) = i
+            a.Item(idxCLUSTER) = i
             temp = 9
             DatSet(154, a, temp)
 
@@ -484,10 +484,10 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = m_nDev
-        a.Item(2) = 0
-        a.Item(3) = Chan
-        a.Item(4) = 0
+        a.Item(idxDEVICE) = m_nDev
+        a.Item(idxCARD) = 0
+        a.Item(idxCHANNEL) = Chan
+        a.Item(idxCLUSTER) = 0
         ' Acts only when Ready is not already lit, so a second click sends nothing.
         If Not ReadyBtn.Image Is readyimg.BackgroundImage Then
             ReadyBtn.Image = readyimg.BackgroundImage
@@ -511,10 +511,10 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = m_nDev
-        a.Item(2) = 0
-        a.Item(3) = Chan
-        a.Item(4) = 0
+        a.Item(idxDEVICE) = m_nDev
+        a.Item(idxCARD) = 0
+        a.Item(idxCHANNEL) = Chan
+        a.Item(idxCLUSTER) = 0
         cmds = "Int_FBYP"
         cmddat = DatGet(cmds, a)
         ' Any value other than 1 counts as not bypassed and is answered with 1.
@@ -543,10 +543,10 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = m_nDev
-        a.Item(2) = 0
-        a.Item(3) = Chan
-        a.Item(4) = 0
+        a.Item(idxDEVICE) = m_nDev
+        a.Item(idxCARD) = 0
+        a.Item(idxCHANNEL) = Chan
+        a.Item(idxCLUSTER) = 0
         cmds = "Int_FRST"
         cmddat = DatGet(cmds, a)
         DatSet(92, a, 1)
@@ -574,10 +574,10 @@ Partial Public Class Plot
         For i = 0 To 4
             a.Add(-1)
         Next i
-        a.Item(1) = m_nDev
-        a.Item(2) = 0
-        a.Item(3) = Chan
-        a.Item(4) = 0
+        a.Item(idxDEVICE) = m_nDev
+        a.Item(idxCARD) = 0
+        a.Item(idxCHANNEL) = Chan
+        a.Item(idxCLUSTER) = 0
         cmds = "Int_FLCK"
         cmddat = DatGet(cmds, a)
         ' Only 0 counts as unlocked; any other value is answered with 0.

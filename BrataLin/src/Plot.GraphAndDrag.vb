@@ -529,20 +529,20 @@ Partial Public Class Plot
        For i = 0 To 4
            EQIdx.Add(-1)
        Next i
-       EQIdx(1) = m_nDev
+       EQIdx(idxDEVICE) = m_nDev
        If InputEQ = True Then
-           EQIdx(2) = 0
-           EQIdx(3) = Chan
+           EQIdx(idxCARD) = 0
+           EQIdx(idxCHANNEL) = Chan
        Else
-           EQIdx(2) = 1
-           EQIdx(3) = Chan - 8
+           EQIdx(idxCARD) = 1
+           EQIdx(idxCHANNEL) = Chan - 8
        End If
 
        Val = sender.selectedindex
        If Updating = False Then
            ' Band index is TabIndex - 25, so these combos must keep consecutive TabIndex
            ' values starting at 25.
-           EQIdx(4) = sender.tabindex - 25
+           EQIdx(idxCLUSTER) = sender.tabindex - 25
            Validator = "Int_EQT0"
            DatSet(76, EQIdx, Val)
        End If
@@ -563,15 +563,15 @@ Partial Public Class Plot
        For i = 0 To 4
            EQIdx.Add(-1)
        Next i
-       EQIdx(1) = m_nDev
-       EQIdx(2) = 0
-       EQIdx(3) = Chan
+       EQIdx(idxDEVICE) = m_nDev
+       EQIdx(idxCARD) = 0
+       EQIdx(idxCHANNEL) = Chan
        Val = sender.selectedindex
        If Updating = False Then
            Validator = "Int_FTYP"
            ' Band index is TabIndex - 60. This handler always targets io 0 and has no
            ' Loaded check.
-           EQIdx(4) = sender.tabindex - 60
+           EQIdx(idxCLUSTER) = sender.tabindex - 60
            DatSet(150, EQIdx, Val)
        End If
    End Sub
@@ -625,11 +625,11 @@ Partial Public Class Plot
            For i = 0 To 4
                EQIdx.Add(-1)
            Next i
-           EQIdx(1) = m_nDev
-           EQIdx(2) = 1
-           EQIdx(3) = Chan - 8
+           EQIdx(idxDEVICE) = m_nDev
+           EQIdx(idxCARD) = 1
+           EQIdx(idxCHANNEL) = Chan - 8
            Validator = "Int_XRT0"
-           EQIdx(4) = ActiveCell - 50
+           EQIdx(idxCLUSTER) = ActiveCell - 50
            Type = DatGet(Validator, EQIdx)
            If Type = XTYPE.XTYPE_LR Then
                isLinkwitzRiley = True
@@ -639,7 +639,7 @@ Partial Public Class Plot
            If Updating = False Then
                GetXHandles(sender.tabindex - 50)
                Validator = "Int_XRS0"
-               EQIdx(4) = sender.tabindex - 50
+               EQIdx(idxCLUSTER) = sender.tabindex - 50
                If isLinkwitzRiley = False Then
                    ' Typed dB/octave becomes step ceil(value/6) - 1, so 24 gives 3, which
                    ' GetEQPlot draws as n = 4 (24 dB/oct). Non-numeric text reads as 0. Above 48
@@ -687,16 +687,16 @@ Partial Public Class Plot
            For i = 0 To 4
                EQIdx.Add(-1)
            Next i
-           EQIdx(1) = m_nDev
-           EQIdx(2) = 1
-           EQIdx(3) = Chan - 8
+           EQIdx(idxDEVICE) = m_nDev
+           EQIdx(idxCARD) = 1
+           EQIdx(idxCHANNEL) = Chan - 8
            Validator = "Int_XRT0"
-           EQIdx(4) = ActiveCell - 50
+           EQIdx(idxCLUSTER) = ActiveCell - 50
            Setting = DatGet(Validator, EQIdx)
            If Setting = XTYPE.XTYPE_LR Then isLinkwitzRiley = True
 
            Validator = "Int_XRS0"
-           EQIdx(4) = ActiveCell - 50
+           EQIdx(idxCLUSTER) = ActiveCell - 50
            Setting = DatGet(Validator, EQIdx)
            Dim iStep As Integer
            If isLinkwitzRiley = False Then
@@ -749,13 +749,13 @@ Partial Public Class Plot
        For i = 0 To 4
            EQIdx.Add(-1)
        Next i
-       EQIdx(1) = m_nDev
+       EQIdx(idxDEVICE) = m_nDev
        If Chan < 8 Then
-           EQIdx(2) = 0
-           EQIdx(3) = Chan
+           EQIdx(idxCARD) = 0
+           EQIdx(idxCHANNEL) = Chan
        Else
-           EQIdx(2) = 1
-           EQIdx(3) = Chan - 8
+           EQIdx(idxCARD) = 1
+           EQIdx(idxCHANNEL) = Chan - 8
        End If
 
        ' The shown image records the state. The check is by reference, so the toggle depends on
@@ -771,7 +771,7 @@ Partial Public Class Plot
        ' Writes the same setting to all eight bands, then raises &H800000000, which
        ' CheckPlotUpdate checks in both modes.
        For i = 0 To 7
-           EQIdx(4) = i
+           EQIdx(idxCLUSTER) = i
            DatSet(85, EQIdx, Setting)
        Next
 

@@ -255,17 +255,17 @@ Partial Public Class Plot
             m_lParameters.Add(-1)
         Next
 
-        m_lParameters(1) = m_nDev
+        m_lParameters(idxDEVICE) = m_nDev
 
         If Chan < 8 Then
-            m_lParameters(2) = 0
-            m_lParameters(3) = Chan
+            m_lParameters(idxCARD) = 0
+            m_lParameters(idxCHANNEL) = Chan
         Else
-            m_lParameters(2) = 1
-            m_lParameters(3) = Chan - 8
+            m_lParameters(idxCARD) = 1
+            m_lParameters(idxCHANNEL) = Chan - 8
         End If
 
-        m_lParameters(4) = CInt(sender.tag)
+        m_lParameters(idxCLUSTER) = CInt(sender.tag)
 
         ' Toggles from the buffered state: 1 becomes 0, and any other value becomes 1.
         m_nByp = DatGet("Int_BPEQ", m_lParameters) ' gets updated value from buffer
@@ -463,19 +463,19 @@ errorhandler:
             For n As Integer = 0 To 4
                 m_lParameters.Add(-1)
             Next
-            m_lParameters(1) = m_nDev
+            m_lParameters(idxDEVICE) = m_nDev
 
             If InputEQ Then
-                m_lParameters(2) = 0
-                m_lParameters(3) = Chan
+                m_lParameters(idxCARD) = 0
+                m_lParameters(idxCHANNEL) = Chan
             Else
-                m_lParameters(2) = 1
-                m_lParameters(3) = Chan - 8
+                m_lParameters(idxCARD) = 1
+                m_lParameters(idxCHANNEL) = Chan - 8
             End If
 
             If Updating = False Then
 
-                m_lParameters(4) = ActiveCell - 1
+                m_lParameters(idxCLUSTER) = ActiveCell - 1
                 ' The device value is Hz minus 20, clamped to 0..19980, so text from 20 to 20000
                 ' stays in range. "1000" sends 980, and "5" sends 0.
                 Dim nVal As Integer = Val(sender.text) - 20
@@ -496,18 +496,18 @@ errorhandler:
             For n As Integer = 0 To 4
                 m_lParameters.Add(-1)
             Next
-            m_lParameters(1) = m_nDev
+            m_lParameters(idxDEVICE) = m_nDev
 
             If InputEQ Then
-                m_lParameters(2) = 0
-                m_lParameters(3) = Chan
+                m_lParameters(idxCARD) = 0
+                m_lParameters(idxCHANNEL) = Chan
             Else
-                m_lParameters(2) = 1
-                m_lParameters(3) = Chan - 8
+                m_lParameters(idxCARD) = 1
+                m_lParameters(idxCHANNEL) = Chan - 8
             End If
 
 
-            m_lParameters(4) = ActiveCell - 1
+            m_lParameters(idxCLUSTER) = ActiveCell - 1
             ' Steps from the buffered value, not from the cell text, so unsent typing is ignored.
             Dim nVal As Integer = DatGet("Int_EQF0", m_lParameters)
 
@@ -559,20 +559,20 @@ errorhandler:
         For n As Integer = 0 To 4
             m_lParameters.Add(-1)
         Next
-        m_lParameters(1) = m_nDev
+        m_lParameters(idxDEVICE) = m_nDev
 
         If InputEQ Then
-            m_lParameters(2) = 0
-            m_lParameters(3) = Chan
+            m_lParameters(idxCARD) = 0
+            m_lParameters(idxCHANNEL) = Chan
         Else
-            m_lParameters(2) = 1
-            m_lParameters(3) = Chan - 8
+            m_lParameters(idxCARD) = 1
+            m_lParameters(idxCHANNEL) = Chan - 8
         End If
 
         ' Sends only when no typing is pending: for text set by code, or after Enter.
         If Updating = False Then
 
-            m_lParameters(4) = ActiveCell - 1
+            m_lParameters(idxCLUSTER) = ActiveCell - 1
             ' value of control as sent in bpc
             DatSet(67, m_lParameters, CInt(Val(sender.text) - 20)) ' Frequency
             UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or 1024
@@ -605,17 +605,17 @@ errorhandler:
             For n As Integer = 0 To 4
                 m_lParameters.Add(-1)
             Next
-            m_lParameters(1) = m_nDev
+            m_lParameters(idxDEVICE) = m_nDev
 
             If InputEQ Then
-                m_lParameters(2) = 0
-                m_lParameters(3) = Chan
+                m_lParameters(idxCARD) = 0
+                m_lParameters(idxCHANNEL) = Chan
             Else
-                m_lParameters(2) = 1
-                m_lParameters(3) = Chan - 8
+                m_lParameters(idxCARD) = 1
+                m_lParameters(idxCHANNEL) = Chan - 8
             End If
 
-            m_lParameters(4) = ActiveCell - 1
+            m_lParameters(idxCLUSTER) = ActiveCell - 1
             Dim nFreq As Integer = DatGet("Int_EQF0", m_lParameters)
             Dim Fadval As Integer
             If nFreq > 0 Then

@@ -59,17 +59,17 @@ Partial Public Class Plot
             Values.Add(-1)
         Next
 
-        Values(1) = m_nDev
+        Values(idxDEVICE) = m_nDev
         ' Channels 8 and up go to group 1 with the index rebased, so Chan 10 gives group 1, index
         ' 2.
         If Chan < 8 Then
-            Values(2) = 0
-            Values(3) = Chan
+            Values(idxCARD) = 0
+            Values(idxCHANNEL) = Chan
         Else
-            Values(2) = 1
-            Values(3) = Chan - 8
+            Values(idxCARD) = 1
+            Values(idxCHANNEL) = Chan - 8
         End If
-        Values(4) = CInt(sender.tag)
+        Values(idxCLUSTER) = CInt(sender.tag)
 
         ' This writes the default value for each of three parameters of the selected band.
         DatSet(49, Values, nDatEQBWNull)
@@ -90,18 +90,18 @@ Partial Public Class Plot
             Values.Add(-1)
         Next
 
-        Values(1) = m_nDev
+        Values(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            Values(2) = 0
-            Values(3) = Chan
+            Values(idxCARD) = 0
+            Values(idxCHANNEL) = Chan
         Else
-            Values(2) = 1
-            Values(3) = Chan - 8
+            Values(idxCARD) = 1
+            Values(idxCHANNEL) = Chan - 8
         End If
 
         ' The same list is reused for all eight bands, and only slot 4 changes between calls.
         For x = 0 To 7
-            Values(4) = x
+            Values(idxCLUSTER) = x
             DatSet(49, Values, nDatEQBWNull)
             DatSet(58, Values, nDatEQLevelNull)
             DatSet(67, Values, nDatFreqNull)

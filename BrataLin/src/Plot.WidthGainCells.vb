@@ -120,16 +120,16 @@ Partial Public Class Plot
 
             ' Slot 0 stays -1. Slot 1 is the device, slot 2 is 0 for input or 1 for output, and
             ' slot 3 is the channel within that side.
-            TempArray(1) = m_nDev
+            TempArray(idxDEVICE) = m_nDev
 
             If InputEQ Then
-                TempArray(2) = 0
-                TempArray(3) = Chan
+                TempArray(idxCARD) = 0
+                TempArray(idxCHANNEL) = Chan
             Else
-                TempArray(2) = 1
+                TempArray(idxCARD) = 1
                 ' Output channels are held as 8 to 15 in Chan, so 8 is subtracted to get the
                 ' output's own index.
-                TempArray(3) = Chan - 8
+                TempArray(idxCHANNEL) = Chan - 8
             End If
 
             If Not Updating Then
@@ -137,7 +137,7 @@ Partial Public Class Plot
 
                 If TempTCell.text = "PARA" Then
                     DatName = "Int_EQB0"
-                    TempArray(4) = ActiveCell - 9
+                    TempArray(idxCLUSTER) = ActiveCell - 9
                     ' For example, "1" becomes 98. The result is clamped to 0..248, the same range
                     ' the fader displays as 0.02 to 2.5 Oct.
                     r = Val(sender.text) * 100 - 2
@@ -154,7 +154,7 @@ Partial Public Class Plot
                     End If
 
                     DatName = "Int_EQB0"
-                    TempArray(4) = ActiveCell - 9
+                    TempArray(idxCLUSTER) = ActiveCell - 9
                     DatSet(49, TempArray, r)
                 End If
 
@@ -172,18 +172,18 @@ Partial Public Class Plot
                 TempArray.Add(-1)
             Next
 
-            TempArray(1) = m_nDev
+            TempArray(idxDEVICE) = m_nDev
 
             If InputEQ Then
-                TempArray(2) = 0
-                TempArray(3) = Chan
+                TempArray(idxCARD) = 0
+                TempArray(idxCHANNEL) = Chan
             Else
-                TempArray(2) = 1
-                TempArray(3) = Chan - 8
+                TempArray(idxCARD) = 1
+                TempArray(idxCHANNEL) = Chan - 8
             End If
 
             DatName = "Int_EQT0"
-            TempArray(4) = ActiveCell - 9
+            TempArray(idxCLUSTER) = ActiveCell - 9
             k = DatGet(DatName, TempArray)
             DatName = "Int_EQB0"
             s = DatGet(DatName, TempArray)
@@ -233,14 +233,14 @@ Partial Public Class Plot
             TempArray.Add(-1)
         Next
 
-        TempArray(1) = m_nDev
+        TempArray(idxDEVICE) = m_nDev
 
         If InputEQ Then
-            TempArray(2) = 0
-            TempArray(3) = Chan
+            TempArray(idxCARD) = 0
+            TempArray(idxCHANNEL) = Chan
         Else
-            TempArray(2) = 1
-            TempArray(3) = Chan - 8
+            TempArray(idxCARD) = 1
+            TempArray(idxCHANNEL) = Chan - 8
         End If
 
         If Not Updating Then
@@ -248,7 +248,7 @@ Partial Public Class Plot
 
             If TempTCell.text = "PARA" Then
                 DatName = "Int_EQL0"
-                TempArray(4) = ActiveCell - 9
+                TempArray(idxCLUSTER) = ActiveCell - 9
                 r = Val(sender.text) * 100 - 2
                 DatSet(49, TempArray, r)
             Else
@@ -259,7 +259,7 @@ Partial Public Class Plot
                 End If
 
                 DatName = "Int_EQL0"
-                TempArray(4) = ActiveCell - 9
+                TempArray(idxCLUSTER) = ActiveCell - 9
                 DatSet(49, TempArray, r)
             End If
 
@@ -282,20 +282,20 @@ Partial Public Class Plot
                 TempArray.Add(-1)
             Next
 
-            TempArray(1) = m_nDev
+            TempArray(idxDEVICE) = m_nDev
 
             If InputEQ Then
-                TempArray(2) = 0
-                TempArray(3) = Chan
+                TempArray(idxCARD) = 0
+                TempArray(idxCHANNEL) = Chan
             Else
-                TempArray(2) = 1
-                TempArray(3) = Chan - 8
+                TempArray(idxCARD) = 1
+                TempArray(idxCHANNEL) = Chan - 8
             End If
 
             r = sender.tabindex - 17
             If Not Updating Then
                 DatName = "Int_EQL0"
-                TempArray(4) = ActiveCell - 17
+                TempArray(idxCLUSTER) = ActiveCell - 17
 
                 ' This inverts the fader's Value / 4 - 30 dB, so "-6" becomes 96 and "0" becomes
                 ' 120. The result is clamped to 0..nDatEQLevelMax.
@@ -315,18 +315,18 @@ Partial Public Class Plot
                 TempArray.Add(-1)
             Next
 
-            TempArray(1) = m_nDev
+            TempArray(idxDEVICE) = m_nDev
 
             If InputEQ Then
-                TempArray(2) = 0
-                TempArray(3) = Chan
+                TempArray(idxCARD) = 0
+                TempArray(idxCHANNEL) = Chan
             Else
-                TempArray(2) = 1
-                TempArray(3) = Chan - 8
+                TempArray(idxCARD) = 1
+                TempArray(idxCHANNEL) = Chan - 8
             End If
 
             DatName = "Int_EQL0"
-            TempArray(4) = ActiveCell - 17
+            TempArray(idxCLUSTER) = ActiveCell - 17
             j = DatGet(DatName, TempArray)
 
             If Not ControlDown Then
@@ -365,21 +365,21 @@ Partial Public Class Plot
             TempArray.Add(-1)
         Next
 
-        TempArray(1) = m_nDev
+        TempArray(idxDEVICE) = m_nDev
 
         If InputEQ Then
-            TempArray(2) = 0
-            TempArray(3) = Chan
+            TempArray(idxCARD) = 0
+            TempArray(idxCHANNEL) = Chan
         Else
-            TempArray(2) = 1
-            TempArray(3) = Chan - 8
+            TempArray(idxCARD) = 1
+            TempArray(idxCHANNEL) = Chan - 8
         End If
 
         r = sender.tabindex - 17
 
         If Not Updating Then
             DatName = "Int_EQL0"
-            TempArray(4) = ActiveCell - 17
+            TempArray(idxCLUSTER) = ActiveCell - 17
 
             temp = (Val(sender.text) + 30) * 4
             DatSet(58, TempArray, temp)
