@@ -25,7 +25,7 @@ Partial Public Class Compressor
         cRectGraph = CompPlot.ClientRectangle
         cRectPlot = New Rectangle(33, 8, 311, 216)
 
-        ThreshFad(nTextWidth) = nTextWidth
+        ThreshFad(nDatThreshMax) = nDatThreshMax
         ThreshFad.SetMin(0) = 0
 
         AttackFad(106) = 106
@@ -306,7 +306,7 @@ Partial Public Class Compressor
             s(3) = Chan - 8
         End If
         s(4) = 0
-        DatSet(nShuttleHeight, s, Value)
+        DatSet(THRid, s, Value)
         ' Each parameter sets its own bit in UpdateComp and UpdateScreen for this device:
         ' threshold &H8000, attack and release &H10000, ratio &H40000.
         UpdateComp(m_nDev) = UpdateComp(m_nDev) Or &H8000L

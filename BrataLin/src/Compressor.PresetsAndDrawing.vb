@@ -551,22 +551,22 @@ Bye:
                     ' Knee position: Thresh is in half-dB steps, so (Thresh + 40) / 20 grid
                     ' intervals equals (dB + 40) / 10. For example, Thresh 40 (0 dB) gives 80 * 48
                     ' / 20 = 192 px, four intervals from the left.
-                    x = CInt(cRectPlot.Left + ((Thresh + nShuttleHeight) * nPlotIntervalX / 20))
-                    y = CInt(cRectPlot.Bottom - ((Thresh + nShuttleHeight) * nPlotIntervalY / 20))
+                    x = CInt(cRectPlot.Left + ((Thresh + 40) * nPlotIntervalX / 20))
+                    y = CInt(cRectPlot.Bottom - ((Thresh + 40) * nPlotIntervalY / 20))
                     e.Graphics.DrawLine(GreenLinePen, cRectPlot.Left, cRectPlot.Bottom, x, y)
                     ' End of the slope at the right edge: the input span still left above the
                     ' knee, (80 - Thresh) half-dB steps, is scaled to pixels and divided by the
                     ' ratio. For example, Thresh 40 at 2:1 rises 40 * 36 / 20 / 2 = 36 px above
                     ' the knee.
-                    X2 = CInt((cRectPlot.Bottom - (Thresh + nShuttleHeight) * nPlotIntervalY / 20) - (nTextWidth - Thresh) * nPlotIntervalY / 20 / (Ratio + 1))
+                    X2 = CInt((cRectPlot.Bottom - (Thresh + 40) * nPlotIntervalY / 20) - (nDatThreshMax - Thresh) * nPlotIntervalY / 20 / (Ratio + 1))
                     e.Graphics.DrawLine(GreenLinePen, x, y, cRectPlot.Right - 23, X2)
                 End If
 
                 ' A horizontal line marks the threshold of the channel being edited across the
                 ' whole plot.
                 If Chan = ViewChan Then
-                    x = CInt(cRectPlot.Left + ((Thresh + nShuttleHeight) * nPlotIntervalX / 20))
-                    y = CInt(cRectPlot.Bottom - ((Thresh + nShuttleHeight) * nPlotIntervalY / 20))
+                    x = CInt(cRectPlot.Left + ((Thresh + 40) * nPlotIntervalX / 20))
+                    y = CInt(cRectPlot.Bottom - ((Thresh + 40) * nPlotIntervalY / 20))
                     e.Graphics.DrawLine(GoldenRodlinePen, cRectPlot.Left, y, cRectPlot.Right - 23, y)
                 End If
 
