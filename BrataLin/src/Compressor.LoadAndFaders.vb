@@ -28,13 +28,13 @@ Partial Public Class Compressor
         ThreshFad(nDatThreshMax) = nDatThreshMax
         ThreshFad.SetMin(0) = 0
 
-        AttackFad(106) = 106
+        AttackFad(nDatAttackMax) = nDatAttackMax
         AttackFad.SetMin(0) = 0
 
-        RelFad(4) = 4
+        RelFad(nDatReleaseMax) = nDatReleaseMax
         RelFad.SetMin(0) = 0
 
-        RatioFad(39) = 39   ' int value
+        RatioFad(nDatRatioMax) = nDatRatioMax   ' int value
         RatioFad.SetMin(0) = 0
 
         CalcComp()
