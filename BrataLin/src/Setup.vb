@@ -15,9 +15,9 @@ Partial Public Class Setup
 		Call SaveSetupFile("Startup.xst")
 		' The first radio button means COM ports (0); anything else means network (1).
 		If RadioButton1.Checked = True Then
-			m_nComType = 0
+			m_nComType = eComType.COMPORT
 		Else
-			m_nComType = 1
+			m_nComType = eComType.ETHERNET
 		End If
 		Me.Close()
 	End Sub
@@ -79,12 +79,12 @@ Partial Public Class Setup
 		If RadioButton1.Checked = True Then
 			Panel232.Visible = True
 			Panelnet2.Visible = False
-			m_nComType = 0
+			m_nComType = eComType.COMPORT
 			Label49.Text = "COM Port"
 		Else
 			Panel232.Visible = False
 			Panelnet2.Visible = True
-			m_nComType = 1
+			m_nComType = eComType.ETHERNET
 			Label49.Text = "IP Address"
 		End If
 	End Sub
