@@ -46,7 +46,7 @@ Public Class ProgDump
         Dim Index As Integer
         i = MsgBox("This will overwrite all programs in your Navigator. Are you sure?", MsgBoxStyle.YesNo, "Navigator")
         ' 6 is the value of MsgBoxResult.Yes.
-        If i = 6 Then
+        If i = MsgBoxResult.Yes Then
             Panel1.Visible = True
             progress.Maximum = 30
             progress.Minimum = 0
