@@ -294,18 +294,18 @@ Partial Public Class Compressor
         For i As Integer = 0 To 4
             s.Add(-1)
         Next
-        s(1) = m_nDev
+        s(idxDEVICE) = m_nDev
         ' The address list is s(0) unused, s(1) device, s(2) 0 for the input bank or 1 for the
         ' output bank, s(3) channel 0..7 within the bank, s(4) 0. Chan 0..7 are inputs and 8..15
         ' outputs.
         If Chan < 8 Then
-            s(2) = 0
-            s(3) = Chan
+            s(idxCARD) = 0
+            s(idxCHANNEL) = Chan
         Else
-            s(2) = 1
-            s(3) = Chan - 8
+            s(idxCARD) = 1
+            s(idxCHANNEL) = Chan - 8
         End If
-        s(4) = 0
+        s(idxCLUSTER) = 0
         DatSet(THRid, s, Value)
         ' Each parameter sets its own bit in UpdateComp and UpdateScreen for this device:
         ' threshold &H8000, attack and release &H10000, ratio &H40000.
@@ -333,15 +333,15 @@ Partial Public Class Compressor
         For i As Integer = 0 To 4
             s.Add(-1)
         Next
-        s(1) = m_nDev
+        s(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            s(2) = 0
-            s(3) = Chan
+            s(idxCARD) = 0
+            s(idxCHANNEL) = Chan
         Else
-            s(2) = 1
-            s(3) = Chan - 8
+            s(idxCARD) = 1
+            s(idxCHANNEL) = Chan - 8
         End If
-        s(4) = 0
+        s(idxCLUSTER) = 0
         ' The factor comes from the stored attack index, so the release label follows whatever
         ' attack was last stored for this channel.
         vv = DatGet("Int_CMA0", s)
@@ -376,15 +376,15 @@ Partial Public Class Compressor
         For i As Integer = 0 To 4
             s.Add(-1)
         Next
-        s(1) = m_nDev
+        s(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            s(2) = 0
-            s(3) = Chan
+            s(idxCARD) = 0
+            s(idxCHANNEL) = Chan
         Else
-            s(2) = 1
-            s(3) = Chan - 8
+            s(idxCARD) = 1
+            s(idxCHANNEL) = Chan - 8
         End If
-        s(4) = 0
+        s(idxCLUSTER) = 0
         DatSet(42, s, Value)
         SaveRevert()
         RelFad.Refresh()
@@ -398,15 +398,15 @@ Partial Public Class Compressor
         For i As Integer = 0 To 4
             s.Add(-1)
         Next
-        s(1) = m_nDev
+        s(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            s(2) = 0
-            s(3) = Chan
+            s(idxCARD) = 0
+            s(idxCHANNEL) = Chan
         Else
-            s(2) = 1
-            s(3) = Chan - 8
+            s(idxCARD) = 1
+            s(idxCHANNEL) = Chan - 8
         End If
-        s(4) = 0
+        s(idxCLUSTER) = 0
         DatSet(41, s, Value)
         SaveRevert()
         UpdateComp(m_nDev) = UpdateComp(m_nDev) Or &H10000
@@ -424,15 +424,15 @@ Partial Public Class Compressor
         For i As Integer = 0 To 4
             s.Add(-1)
         Next
-        s(1) = m_nDev
+        s(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            s(2) = 0
-            s(3) = Chan
+            s(idxCARD) = 0
+            s(idxCHANNEL) = Chan
         Else
-            s(2) = 1
-            s(3) = Chan - 8
+            s(idxCARD) = 1
+            s(idxCHANNEL) = Chan - 8
         End If
-        s(4) = 0
+        s(idxCLUSTER) = 0
         DatSet(43, s, Value)
         UpdateComp(m_nDev) = UpdateComp(m_nDev) Or &H40000
         UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or &H40000
@@ -644,15 +644,15 @@ L0:
         For i As Integer = 0 To 4
             s.Add(-1)
         Next
-        s(1) = m_nDev
+        s(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            s(2) = 0
-            s(3) = Chan
+            s(idxCARD) = 0
+            s(idxCHANNEL) = Chan
         Else
-            s(2) = 1
-            s(3) = Chan - 8
+            s(idxCARD) = 1
+            s(idxCHANNEL) = Chan - 8
         End If
-        s(4) = 0
+        s(idxCLUSTER) = 0
         nChIn = "Int_CMX0"
         lrr = DatGet(nChIn, s)
         RatioFad.SetValue(lrr) = lrr

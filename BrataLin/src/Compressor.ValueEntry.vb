@@ -90,18 +90,18 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             ' Channels 0-7 go to group 0 under their own number. Channel 8 and up go to group 1,
             ' counted from 8, so Chan 10 lands in group 1, slot 2. Slot 0 of the locator stays at
             ' -1.
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMT0"
             newvalue = DatGet(datcode, dataindex)
             ' With Ctrl held, one key press moves 4 stored units, which is 2 on the typed scale
@@ -134,15 +134,15 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMT0"
             DatSet(40, dataindex, newvalue)
             UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 32768L
@@ -172,15 +172,15 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMA0"
             newvalue = DatGet(datcode, dataindex)
             If ControlDown Then
@@ -223,15 +223,15 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMA0"
 
             DatSet(41, dataindex, newvalue)
@@ -262,15 +262,15 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMR0"
             newvalue = DatGet(datcode, dataindex)
             ' Release and ratio step by 2 with Ctrl, while threshold and attack step by 4.
@@ -292,15 +292,15 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMR0"
 
             DatSet(42, dataindex, newvalue)
@@ -341,15 +341,15 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMX0"
             newvalue = DatGet(datcode, dataindex)
             If ControlDown Then
@@ -368,15 +368,15 @@ Partial Public Class Compressor
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
-            dataindex(1) = m_nDev
+            dataindex(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                dataindex(2) = 0
-                dataindex(3) = Chan
+                dataindex(idxCARD) = 0
+                dataindex(idxCHANNEL) = Chan
             Else
-                dataindex(2) = 1 ' RATE
-                dataindex(3) = Chan - 8
+                dataindex(idxCARD) = 1 ' RATE
+                dataindex(idxCHANNEL) = Chan - 8
             End If
-            dataindex(4) = 0 ' COMPRESS STUFF IS AT ZERO
+            dataindex(idxCLUSTER) = 0 ' COMPRESS STUFF IS AT ZERO
             datcode = "Int_CMX0"
 
             DatSet(43, dataindex, newvalue)
