@@ -102,10 +102,10 @@ Public Class FBXGlobal
         For Index = 0 To 4
             DoIt.Add(-1)
         Next
-        DoIt.Item(1) = m_nDev
-        DoIt.Item(2) = 0
-        DoIt.Item(3) = Chan
-        DoIt.Item(4) = 0
+        DoIt.Item(idxDEVICE) = m_nDev
+        DoIt.Item(idxCARD) = 0
+        DoIt.Item(idxCHANNEL) = Chan
+        DoIt.Item(idxCLUSTER) = 0
         DatSet(45, DoIt, CmbWidth.SelectedIndex)
     End Sub
 
@@ -118,10 +118,10 @@ Public Class FBXGlobal
         For Index = 0 To 4
             DoIt.Add(-1)
         Next
-        DoIt.Item(1) = m_nDev
-        DoIt.Item(2) = 0
-        DoIt.Item(3) = Chan
-        DoIt.Item(4) = 0
+        DoIt.Item(idxDEVICE) = m_nDev
+        DoIt.Item(idxCARD) = 0
+        DoIt.Item(idxCHANNEL) = Chan
+        DoIt.Item(idxCLUSTER) = 0
         DatSet(44, DoIt, CmbDepth.SelectedIndex)
     End Sub
 
@@ -135,10 +135,10 @@ Public Class FBXGlobal
         For Index = 0 To 4
             DoIt.Add(-1)
         Next
-        DoIt.Item(1) = m_nDev
-        DoIt.Item(2) = 0
-        DoIt.Item(3) = Chan
-        DoIt.Item(4) = 0
+        DoIt.Item(idxDEVICE) = m_nDev
+        DoIt.Item(idxCARD) = 0
+        DoIt.Item(idxCHANNEL) = Chan
+        DoIt.Item(idxCLUSTER) = 0
         DatSet(46, DoIt, CmbSens.SelectedIndex)
     End Sub
 
@@ -151,10 +151,10 @@ Public Class FBXGlobal
         For Index = 0 To 4
             DoIt.Add(-1)
         Next
-        DoIt.Item(1) = m_nDev
-        DoIt.Item(2) = 0
-        DoIt.Item(3) = Chan
-        DoIt.Item(4) = 0
+        DoIt.Item(idxDEVICE) = m_nDev
+        DoIt.Item(idxCARD) = 0
+        DoIt.Item(idxCHANNEL) = Chan
+        DoIt.Item(idxCLUSTER) = 0
         DatSet(47, DoIt, CmbPers.SelectedIndex)
     End Sub
 
@@ -194,10 +194,10 @@ Public Class FBXGlobal
         Next
         If CheckGlobalUpdate(Packet) Then
             Updating = True
-            GetVals.Item(1) = m_nDev
-            GetVals.Item(2) = 0
-            GetVals.Item(3) = Chan
-            GetVals.Item(4) = 0
+            GetVals.Item(idxDEVICE) = m_nDev
+            GetVals.Item(idxCARD) = 0
+            GetVals.Item(idxCHANNEL) = Chan
+            GetVals.Item(idxCLUSTER) = 0
             Temp1Str = "Int_FMDP"
             Temp = DatGet(Temp1Str, GetVals)
             CmbDepth.SelectedIndex = Temp
@@ -238,10 +238,10 @@ L0:
         For Index = 0 To 4
             DoIt.Add(-1)
         Next
-        DoIt.Item(1) = m_nDev
-        DoIt.Item(2) = 0
-        DoIt.Item(3) = Chan
-        DoIt.Item(4) = 0
+        DoIt.Item(idxDEVICE) = m_nDev
+        DoIt.Item(idxCARD) = 0
+        DoIt.Item(idxCHANNEL) = Chan
+        DoIt.Item(idxCLUSTER) = 0
         DatSet(48, DoIt, cmbThresh.SelectedIndex)
     End Sub
 

@@ -225,14 +225,14 @@ Public Class GainMatrix
             TempArr.Add(-1)
         Next I
 
-        TempArr.Item(1) = m_nDev
+        TempArr.Item(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            TempArr.Item(2) = 0
+            TempArr.Item(idxCARD) = 0
         Else
-            TempArr.Item(2) = 1
+            TempArr.Item(idxCARD) = 1
         End If
-        TempArr.Item(3) = index - 1
-        TempArr.Item(4) = 0
+        TempArr.Item(idxCHANNEL) = index - 1
+        TempArr.Item(idxCLUSTER) = 0
 
         Dim TempName As String = "Int_LVL0"
 
@@ -263,16 +263,16 @@ Public Class GainMatrix
             TempArr.Add(-1)
         Next I
 
-        TempArr.Item(1) = m_nDev
+        TempArr.Item(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            TempArr.Item(2) = 0
+            TempArr.Item(idxCARD) = 0
         Else
-            TempArr.Item(2) = 1
+            TempArr.Item(idxCARD) = 1
         End If
         ' The picture box Tag holds the channel as text "1" to "8" and is converted to a
         ' zero-based index.
-        TempArr.Item(3) = sender.tag - 1
-        TempArr.Item(4) = 0
+        TempArr.Item(idxCHANNEL) = sender.tag - 1
+        TempArr.Item(idxCLUSTER) = 0
 
         Dim TempName As String = "Int_MUT0"
 
@@ -320,14 +320,14 @@ Public Class GainMatrix
             TempArr.Add(-1)
         Next I
 
-        TempArr.Item(1) = m_nDev
+        TempArr.Item(idxDEVICE) = m_nDev
         If Chan < 8 Then
-            TempArr.Item(2) = 0
+            TempArr.Item(idxCARD) = 0
         Else
-            TempArr.Item(2) = 1
+            TempArr.Item(idxCARD) = 1
         End If
-        TempArr.Item(3) = sender.tag - 1
-        TempArr.Item(4) = 0
+        TempArr.Item(idxCHANNEL) = sender.tag - 1
+        TempArr.Item(idxCLUSTER) = 0
 
         Dim TempName As String = "Int_POL0"
 
@@ -377,14 +377,14 @@ Public Class GainMatrix
         Next I
         If Not TempDiv = 0 Then
             For I = 0 To 7
-                TempArr.Item(1) = m_nDev
+                TempArr.Item(idxDEVICE) = m_nDev
                 If Chan < 8 Then
-                    TempArr.Item(2) = 0
+                    TempArr.Item(idxCARD) = 0
                 Else
-                    TempArr.Item(2) = 1
+                    TempArr.Item(idxCARD) = 1
                 End If
-                TempArr.Item(3) = I
-                TempArr.Item(4) = 0
+                TempArr.Item(idxCHANNEL) = I
+                TempArr.Item(idxCLUSTER) = 0
                 GetFaderHandle(I + 1)
                 ' The channel whose gain box is being edited is skipped, so a refresh does not
                 ' overwrite what the user is typing. GainEdit 0 means no box is being edited.
@@ -404,7 +404,7 @@ Public Class GainMatrix
                     TempMute.image = muteon.Image
                 End If
                 DataName = "Int_POL0"
-                TempArr.Item(4) = 0
+                TempArr.Item(idxCLUSTER) = 0
                 DataValue = DatGet(DataName, TempArr)
                 If DataValue = 0 Then
                     TempPol.image = polplus.Image
@@ -419,7 +419,7 @@ Public Class GainMatrix
                 For X = 0 To DatGetCount(DataName, TempArr) - 1
                     ' Slot 4 is reused here as the character index, which is why it is reset to 0
                     ' before each level, mute and polarity read.
-                    TempArr.Item(4) = X
+                    TempArr.Item(idxCLUSTER) = X
                     ' Each stored element is offset by one because Mid is 1-based, so element
                     ' value 0 selects the first table character, a space.
                     tmpbyte(X) = DatGet(DataName, TempArr) + 1
@@ -459,14 +459,14 @@ Public Class GainMatrix
         Next I
         ' Key codes 38 and 40 are Up and Down, 13 is Enter, 17 is Control.
         If e.KeyValue = 38 Or e.KeyValue = 40 Then
-            TempArr.Item(1) = m_nDev
+            TempArr.Item(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                TempArr.Item(2) = 0
+                TempArr.Item(idxCARD) = 0
             Else
-                TempArr.Item(2) = 1
+                TempArr.Item(idxCARD) = 1
             End If
-            TempArr.Item(3) = XFader - 1
-            TempArr.Item(4) = 0
+            TempArr.Item(idxCHANNEL) = XFader - 1
+            TempArr.Item(idxCLUSTER) = 0
             Dim TempName As String = "Int_LVL0"
 
             J = DatGet(TempName, TempArr)
@@ -494,14 +494,14 @@ Public Class GainMatrix
             ' reads only the leading number and ignores the " dB" suffix, and text with no number
             ' reads as 0, which sends 160 (0 dB).
             J = (Val(sender.text) + 40) * 4
-            TempArr.Item(1) = m_nDev
+            TempArr.Item(idxDEVICE) = m_nDev
             If Chan < 8 Then
-                TempArr.Item(2) = 0
+                TempArr.Item(idxCARD) = 0
             Else
-                TempArr.Item(2) = 1
+                TempArr.Item(idxCARD) = 1
             End If
-            TempArr.Item(3) = XFader - 1
-            TempArr.Item(4) = 0
+            TempArr.Item(idxCHANNEL) = XFader - 1
+            TempArr.Item(idxCLUSTER) = 0
             Dim TempName As String = "Int_LVL0"
             DatSet(93, TempArr, J)
             GainEdit = 0

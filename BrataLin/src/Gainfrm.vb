@@ -72,11 +72,11 @@ Public Class Gainfrm
             For work3 = 0 To 4
                 Var2.Add(-1)
             Next
-            Var2(1) = m_nDev
-            Var2(2) = 1
+            Var2(idxDEVICE) = m_nDev
+            Var2(idxCARD) = 1
             ' Coordinates are device, 1, output 0-7 and input 0-7. Index 0 stays -1.
-            Var2(3) = Chan Mod 8
-            Var2(4) = ninput - 1
+            Var2(idxCHANNEL) = Chan Mod 8
+            Var2(idxCLUSTER) = ninput - 1
             Dim symbol As String = "Int_MIX0"
             GainEdit = 0
             Dim ngain As Integer = DatGet(symbol, Var2)
@@ -105,10 +105,10 @@ Public Class Gainfrm
             For work3 = 0 To 4
                 Var2.Add(-1)
             Next
-            Var2(1) = m_nDev
-            Var2(2) = 1
-            Var2(3) = Chan Mod 8
-            Var2(4) = ninput - 1
+            Var2(idxDEVICE) = m_nDev
+            Var2(idxCARD) = 1
+            Var2(idxCHANNEL) = Chan Mod 8
+            Var2(idxCLUSTER) = ninput - 1
             Dim symbol As String = "Int_MIX0"
             GainEdit = 0
             DatSet(ninput + 31, Var2, ngain)
@@ -318,10 +318,10 @@ Public Class Gainfrm
         For work3 = 0 To 4                      ' make an array with the coordinates
             Var2.Add(-1)
         Next
-        Var2(1) = m_nDev
-        Var2(2) = 1
-        Var2(3) = Chan Mod 8
-        Var2(4) = sender.tag - 1
+        Var2(idxDEVICE) = m_nDev
+        Var2(idxCARD) = 1
+        Var2(idxCHANNEL) = Chan Mod 8
+        Var2(idxCLUSTER) = sender.tag - 1
         Dim symbol As String = "Int_MIX0"
         ngain = DatGet(symbol, Var2)
         If ngain > 0 Then
@@ -488,10 +488,10 @@ Public Class Gainfrm
         For work3 = 0 To 4                      ' make an array with the coordinates
             Var2.Add(-1)
         Next
-        Var2(1) = m_nDev
-        Var2(2) = 1
-        Var2(3) = Chan Mod 8
-        Var2(4) = index - 1
+        Var2(idxDEVICE) = m_nDev
+        Var2(idxCARD) = 1
+        Var2(idxCHANNEL) = Chan Mod 8
+        Var2(idxCLUSTER) = index - 1
         Dim symbol As String = "Int_MIX0"
         DatSet(index + 31, Var2, Value)
         UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 2048
@@ -545,15 +545,15 @@ Public Class Gainfrm
         If Me.CheckMixUpdate(UpdateFlags) = True Then
             If UpdateFlags And 2048 Then
                 For work1 As Integer = 0 To 7
-                    Var2(1) = m_nDev
-                    Var2(2) = 1
+                    Var2(idxDEVICE) = m_nDev
+                    Var2(idxCARD) = 1
                     ' Chan Mod 8 written out. Chan values 8 to 15 map to the same outputs 0 to 7.
                     If Chan < 8 Then
-                        Var2(3) = Chan
+                        Var2(idxCHANNEL) = Chan
                     Else
-                        Var2(3) = Chan - 8
+                        Var2(idxCHANNEL) = Chan - 8
                     End If
-                    Var2(4) = work1
+                    Var2(idxCLUSTER) = work1
                     Dim TempHold As Integer
                     GetFaderHandle(work1 + 1)
                     ' GainEdit 0 gives -1 here, which never matches, so every strip is reloaded.
@@ -590,14 +590,14 @@ Public Class Gainfrm
             Var2.Add(-1)
         Next
         For work2 = 0 To 7
-            Var2(3) = work2
-            Var2(2) = 0
-            Var2(1) = m_nDev
+            Var2(idxCHANNEL) = work2
+            Var2(idxCARD) = 0
+            Var2(idxDEVICE) = m_nDev
             SYMBOL = "Int_CHN0"
             GetDatFlags = DatGet(SYMBOL, Var2)
             msg = ""
             For w2 = 0 To DatGetCount(SYMBOL, Var2) - 1
-                Var2(4) = w2
+                Var2(idxCLUSTER) = w2
                 ' The + 1 makes a stored 0 select the first character of the table, a space,
                 ' because Mid$ counts from 1. A stored 1 selects "A".
                 DVInfo(w2) = DatGet(SYMBOL, Var2) + 1
@@ -615,19 +615,19 @@ Public Class Gainfrm
 
         Next work2
         For work2 = 0 To 7
-            Var2(3) = work2
-            Var2(2) = 1
-            Var2(1) = m_nDev
+            Var2(idxCHANNEL) = work2
+            Var2(idxCARD) = 1
+            Var2(idxDEVICE) = m_nDev
             SYMBOL = "Int_CHN0"
             GetDatFlags = DatGet(SYMBOL, Var2)
             msg = ""
             For w2 = 0 To DatGetCount(SYMBOL, Var2) - 1
-                Var2(4) = w2
+                Var2(idxCLUSTER) = w2
                 DVInfo(w2) = DatGet(SYMBOL, Var2) + 1
                 msg += Mid$(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", CInt(DVInfo(w2)), 1)
             Next w2
             If Trim(msg) = "" Then
-                If Var2(2) = 0 Then
+                If Var2(idxCARD) = 0 Then
                     msg = "In " & work2 + 1
                 Else
                     msg = "Out " & ((work2 Mod 8) + 1)
