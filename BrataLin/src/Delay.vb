@@ -123,16 +123,16 @@ Public Class Delay
         For i = 0 To 4
             m_datParam.Add(-1)
         Next i
-        m_datParam(1) = m_nDev
+        m_datParam(idxDEVICE) = m_nDev
         If index < 8 Then
-            m_datParam(2) = 0
-            m_datParam(3) = index
+            m_datParam(idxCARD) = 0
+            m_datParam(idxCHANNEL) = index
         Else
-            m_datParam(2) = 1
+            m_datParam(idxCARD) = 1
             ' For example, index 11 becomes output channel 3.
-            m_datParam(3) = index - 8
+            m_datParam(idxCHANNEL) = index - 8
         End If
-        m_datParam(4) = 0
+        m_datParam(idxCLUSTER) = 0
         Dim bpstr As String = "Int_BPDY"
         ' This toggles the value read from the device rather than BPVal. Any value other than 1 is
         ' written as 1.
@@ -157,15 +157,15 @@ Public Class Delay
         For i = 0 To 4
             m_datParam.Add(-1)
         Next i
-        m_datParam(1) = m_nDev      'device
+        m_datParam(idxDEVICE) = m_nDev      'device
         If Index < 8 Then
-            m_datParam(2) = 0       'input
-            m_datParam(3) = Index
+            m_datParam(idxCARD) = 0       'input
+            m_datParam(idxCHANNEL) = Index
         Else
-            m_datParam(2) = 1       'output
-            m_datParam(3) = Index - 8
+            m_datParam(idxCARD) = 1       'output
+            m_datParam(idxCHANNEL) = Index - 8
         End If
-        m_datParam(4) = 0
+        m_datParam(idxCLUSTER) = 0
         ' The parameter number rises with the control index, for example index 9 writes parameter
         ' 119.
         DatSet(110 + Index, m_datParam, DVal)
@@ -268,15 +268,15 @@ Public Class Delay
         Next i
         If updatemask = 0 Then GoTo OverUpdate      'if no update required, skip it
         For i = 0 To 15     'for all delay controls
-            m_datParam(1) = m_nDev      'fill in the parameters
+            m_datParam(idxDEVICE) = m_nDev      'fill in the parameters
             If i < 8 Then
-                m_datParam(2) = 0       'input
-                m_datParam(3) = i
+                m_datParam(idxCARD) = 0       'input
+                m_datParam(idxCHANNEL) = i
             Else
-                m_datParam(2) = 1       'output
-                m_datParam(3) = i - 8
+                m_datParam(idxCARD) = 1       'output
+                m_datParam(idxCHANNEL) = i - 8
             End If
-            m_datParam(4) = 0           '1st element
+            m_datParam(idxCLUSTER) = 0           '1st element
             TabHandle = GetDelayHandle(i)   'find the specific delay control
 
             If (updatemask And 64) <> 0 Then
@@ -299,7 +299,7 @@ Public Class Delay
             If (updatemask And 32) <> 0 Then
                 'set the polarity
                 str = "Int_POL0"
-                m_datParam(4) = 0       'update polarity bits in element 0
+                m_datParam(idxCLUSTER) = 0       'update polarity bits in element 0
                 tval = DatGet(str, m_datParam)       'see if it's changed
                 ' The control is written only when the device value differs.
                 If TabHandle.GetPolarity <> tval Then
@@ -332,20 +332,20 @@ ErrorOut:
         Next i
         For j = 0 To 15     'this is the control count
             ' For example, j = 12 gives output channel 4, which is labelled "Out 5".
-            m_datParam(3) = j Mod 8
+            m_datParam(idxCHANNEL) = j Mod 8
             If j > 7 Then
-                m_datParam(2) = 1       'output
+                m_datParam(idxCARD) = 1       'output
             Else
-                m_datParam(2) = 0       'input
+                m_datParam(idxCARD) = 0       'input
             End If
-            m_datParam(1) = m_nDev
+            m_datParam(idxDEVICE) = m_nDev
             str = "Int_CHN0"
             Dim cnt As Integer
             cnt = DatGet(str, m_datParam)
             tstr = ""
             ' bytcrap holds seven entries, 0 to 6, so a count above seven raises an index error.
             For i = 0 To DatGetCount(str, m_datParam) - 1
-                m_datParam(4) = i
+                m_datParam(idxCLUSTER) = i
                 ' Mid is 1-based, so code 0 picks the first character of the table.
                 bytcrap(i) = DatGet(str, m_datParam) + 1
                 tstr = tstr & Mid(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", bytcrap(i), 1)
@@ -378,15 +378,15 @@ ErrorOut:
         For i = 0 To 4
             m_datParam.Add(-1)
         Next i
-        m_datParam(1) = m_nDev      'device
+        m_datParam(idxDEVICE) = m_nDev      'device
         If Index < 8 Then
-            m_datParam(2) = 0       'input
-            m_datParam(3) = Index
+            m_datParam(idxCARD) = 0       'input
+            m_datParam(idxCHANNEL) = Index
         Else
-            m_datParam(2) = 1       'output
-            m_datParam(3) = Index - 8
+            m_datParam(idxCARD) = 1       'output
+            m_datParam(idxCHANNEL) = Index - 8
         End If
-        m_datParam(4) = 0
+        m_datParam(idxCLUSTER) = 0
         DatSet(16, m_datParam, val)         'set the polarity
         ' Bit 32 makes the next tick re-read the polarity.
         UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 32
