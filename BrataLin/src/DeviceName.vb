@@ -14,10 +14,10 @@ Public Class DeviceName
             For i = 0 To 4
                 ArrayL.Add(-1)
             Next
-            ArrayL(1) = m_nDev
-            ArrayL(2) = 0
-            ArrayL(3) = 0
-            ArrayL(4) = 0
+            ArrayL(idxDEVICE) = m_nDev
+            ArrayL(idxCARD) = 0
+            ArrayL(idxCHANNEL) = 0
+            ArrayL(idxCLUSTER) = 0
             Dim newstr As String
             ' Padding runs from Len to 16 inclusive, so a 3-character name such as "Amp" gets 14
             ' spaces and becomes 17 characters before it is encoded.
@@ -34,7 +34,7 @@ Public Class DeviceName
             ' Only positions 1 to 15 are written. The store uses the one-based position in
             ' ArrayL(4), while SendDeviceName gets the zero-based index i - 1.
             For i = 1 To 15
-                ArrayL(4) = i
+                ArrayL(idxCLUSTER) = i
                 ' Positions past the end of the encoded text are stored as spaces.
                 If i < newstr.Length Then
                     DatSet("Str_DevName", ArrayL, AscW(CChar(Mid(newstr, i, 1))))
@@ -62,14 +62,14 @@ Public Class DeviceName
             ArrayL.Add(-1)
         Next
 
-        ArrayL(1) = m_nDev
-        ArrayL(2) = 0
-        ArrayL(3) = 0
-        ArrayL(4) = 0
+        ArrayL(idxDEVICE) = m_nDev
+        ArrayL(idxCARD) = 0
+        ArrayL(idxCHANNEL) = 0
+        ArrayL(idxCLUSTER) = 0
 
         Dim s As System.Drawing.Size
         For j As Integer = 0 To 15
-            ArrayL(1) = j
+            ArrayL(idxDEVICE) = j
             If m_bComOnline(j) = 1 Then
                 GetNameHandle(j).Text = DatSys(j).GetParamStr("Str_DevName", 0)
                 ' The model column shows at most the first 8 characters of the product name.
@@ -275,10 +275,10 @@ Public Class DeviceName
                     For i = 0 To 4
                         ArrayL.Add(-1)
                     Next
-                    ArrayL(1) = dev
-                    ArrayL(2) = 0
-                    ArrayL(3) = 0
-                    ArrayL(4) = 0
+                    ArrayL(idxDEVICE) = dev
+                    ArrayL(idxCARD) = 0
+                    ArrayL(idxCHANNEL) = 0
+                    ArrayL(idxCLUSTER) = 0
                     Dim newstr As String
                     If Len(mystr) < 16 Then
                         newstr = mystr
@@ -291,7 +291,7 @@ Public Class DeviceName
                     'Encode the string
                     newstr = sys.StrEncode(newstr, 16)
                     For i = 1 To 15
-                        ArrayL(4) = i
+                        ArrayL(idxCLUSTER) = i
                         If i < newstr.Length Then
                             DatSet("Str_DevName", ArrayL, AscW(CChar(Mid(newstr, i, 1))))
                         Else

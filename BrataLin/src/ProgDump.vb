@@ -97,10 +97,10 @@ Public Class ProgDump
             i = i + 1
         Loop Until i > 4
         ' Entries 0 to 4 all start at -1, and entry 0 is never changed.
-        Parameters.Item(1) = m_nDev
-        Parameters.Item(2) = 0
-        Parameters.Item(3) = 0
-        Parameters.Item(4) = 0
+        Parameters.Item(idxDEVICE) = m_nDev
+        Parameters.Item(idxCARD) = 0
+        Parameters.Item(idxCHANNEL) = 0
+        Parameters.Item(idxCLUSTER) = 0
         Dim Index As Integer
         Dim WordBreakIndex As Integer
 
@@ -124,7 +124,7 @@ Public Class ProgDump
         End If
         TempName = sys.StrEncode(TempName, 12)
         For Index = 1 To 12
-            Parameters.Item(4) = Index
+            Parameters.Item(idxCLUSTER) = Index
             Dim NameChar As Char
             ' A position at or past the string's length sends a space to DatSet.
             If Index < TempName.Length Then

@@ -48,7 +48,7 @@ Public Class ProgSave
 
         Dim Lst As New ArrayList(), i As Integer
         For i = 0 To 4 : Lst.Add(-1) : Next i
-        Lst(1) = m_nDev : Lst(2) = 0 : Lst(3) = 0 : Lst(4) = 0
+        Lst(idxDEVICE) = m_nDev : Lst(idxCARD) = 0 : Lst(idxCHANNEL) = 0 : Lst(idxCLUSTER) = 0
         TextBox1.Text = Trim(TextBox1.Text)
         Dim strA As String = TextBox1.Text
         ' Pads short names with spaces, so "Live" (4 characters) gains 9 and becomes 13 long.
@@ -60,7 +60,7 @@ Public Class ProgSave
         End If
         strA = sys.StrEncode(strA, 12)
         For i = 1 To 12
-            Lst(4) = i
+            Lst(idxCLUSTER) = i
             Dim n As Char
             ' Positions past the end of the string are stored as spaces.
             If i < strA.Length Then n = CChar(Mid(strA, i, 1)) Else n = " "c
