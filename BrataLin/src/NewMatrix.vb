@@ -359,15 +359,15 @@ Public Class NewMatrix
         For i = 0 To 4
             iIndex.Add(-1)
         Next
-        iIndex(2) = 1
-        iIndex(1) = m_nDev
+        iIndex(idxCARD) = 1
+        iIndex(idxDEVICE) = m_nDev
         Dim strAddr As String = "Int_MIX0"
         ' Input strips carry Index 1 to 8 and pass the output as ChanNum. Output strips carry 9 to
         ' 16 and pass the input. Example: input strip 3 with ChanNum 5 toggles output 5 against
         ' input 2 (zero-based).
         If Index < 9 Then
-            iIndex(3) = ChanNum
-            iIndex(4) = Index - 1
+            iIndex(idxCHANNEL) = ChanNum
+            iIndex(idxCLUSTER) = Index - 1
 
             ' Toggles the cell: an unrouted cell gets 137 and a routed one gets 0. Readers treat
             ' any value above zero as routed.
@@ -377,8 +377,8 @@ Public Class NewMatrix
                 DatSet(32, iIndex, 0)
             End If
         Else
-            iIndex(3) = Index - 9
-            iIndex(4) = ChanNum
+            iIndex(idxCHANNEL) = Index - 9
+            iIndex(idxCLUSTER) = ChanNum
             If DatGet(strAddr, iIndex) = 0 Then
                 DatSet(32, iIndex, 137)
             Else
@@ -402,14 +402,14 @@ Public Class NewMatrix
         For i = 0 To 4
             iIndex.Add(-1)
         Next
-        iIndex(2) = 1
-        iIndex(1) = m_nDev
+        iIndex(idxCARD) = 1
+        iIndex(idxDEVICE) = m_nDev
         Dim strAddr As String = "Int_MIX0"
         For i = 0 To 7
-            iIndex(4) = i
+            iIndex(idxCLUSTER) = i
             w = GetChanstripHandle(i + 1)
             For j = 0 To 7
-                iIndex(3) = j
+                iIndex(idxCHANNEL) = j
                 iVal = DatGet(strAddr, iIndex)
                 If iVal > 0 Then
                     w.SetChanSel(j, True) = True
@@ -420,9 +420,9 @@ Public Class NewMatrix
         Next
         For i = 0 To 7
             w = GetChanstripHandle(i + 9)
-            iIndex(3) = i
+            iIndex(idxCHANNEL) = i
             For j = 0 To 7
-                iIndex(4) = j
+                iIndex(idxCLUSTER) = j
                 iVal = DatGet(strAddr, iIndex)
                 If iVal > 0 Then
                     w.SetChanSel(j, True) = True
@@ -643,16 +643,16 @@ Public Class NewMatrix
         For i = 0 To 4
             iIndex.Add(-1)
         Next
-        iIndex(1) = m_nDev
+        iIndex(idxDEVICE) = m_nDev
 
         If Index < 9 Then
-            iIndex(2) = 0
-            iIndex(3) = Index - 1
+            iIndex(idxCARD) = 0
+            iIndex(idxCHANNEL) = Index - 1
         Else
-            iIndex(2) = 1
-            iIndex(3) = Index - 9
+            iIndex(idxCARD) = 1
+            iIndex(idxCHANNEL) = Index - 9
         End If
-        iIndex(4) = 0
+        iIndex(idxCLUSTER) = 0
         ' Passes Index - 1 (0 to 15) as the first DatSet argument rather than a fixed value.
         DatSet(Index - 1, iIndex, val)
 
@@ -718,17 +718,17 @@ Public Class NewMatrix
         For i = 0 To 4
             iIndex.Add(-1)
         Next
-        iIndex(1) = m_nDev
+        iIndex(idxDEVICE) = m_nDev
 
 
         If Index < 9 Then
-            iIndex(2) = 0
-            iIndex(3) = Index - 1
+            iIndex(idxCARD) = 0
+            iIndex(idxCHANNEL) = Index - 1
         Else
-            iIndex(2) = 1
-            iIndex(3) = Index - 9
+            iIndex(idxCARD) = 1
+            iIndex(idxCHANNEL) = Index - 9
         End If
-        iIndex(4) = 0
+        iIndex(idxCLUSTER) = 0
 
         ' Pads short names with spaces. The send loop below uses only positions 1 to 6.
         If Len(sNameChange) < 6 Then
@@ -745,7 +745,7 @@ Public Class NewMatrix
 
         ' Any position past the encoded string's length is sent as a space.
         For i = 1 To 6
-            iIndex(4) = i - 1
+            iIndex(idxCLUSTER) = i - 1
             If i <= SendStr.Length Then
                 XX = Mid$(SendStr, i, 1)
             Else
@@ -786,18 +786,18 @@ Public Class NewMatrix
         For i = 0 To 4
             iIndex.Add(-1)
         Next
-        iIndex(2) = 1
-        iIndex(1) = m_nDev
+        iIndex(idxCARD) = 1
+        iIndex(idxDEVICE) = m_nDev
         Dim strAddr As String = "Int_MIX0"
         Dim iVal1 As Integer, iVal2 As Integer, x1 As Integer, y2 As Integer
 
         ' Only channels present on the device are drawn, one colour per input.
         For i = 0 To InChCount(m_nDev) - 1
             MyPen.Color = Colors(i)
-            iIndex(4) = i
+            iIndex(idxCLUSTER) = i
             w = GetChanstripHandle(i + 1)
             For j = 0 To OutChCount(m_nDev) - 1
-                iIndex(3) = j
+                iIndex(idxCHANNEL) = j
                 iVal = DatGet(strAddr, iIndex)
                 If iVal > 0 Then
                     iVal1 = 3
@@ -957,16 +957,16 @@ Public Class NewMatrix
             ' 1 for outputs, slot 3 is the channel within that side and slot 4 is the sub-entry.
             ' Slot 0 stays -1.
             For x = 0 To 15
-                iIndex(1) = m_nDev
+                iIndex(idxDEVICE) = m_nDev
                 If x < 8 Then
-                    iIndex(2) = 0
-                    iIndex(3) = x
+                    iIndex(idxCARD) = 0
+                    iIndex(idxCHANNEL) = x
                 Else
-                    iIndex(2) = 1
-                    iIndex(3) = x - 8
+                    iIndex(idxCARD) = 1
+                    iIndex(idxCHANNEL) = x - 8
                 End If
 
-                iIndex(4) = 0
+                iIndex(idxCLUSTER) = 0
 
                 If (Updateflags And &H2&) = &H2& Then
                     sstr = "Int_MUT0"
@@ -994,7 +994,7 @@ Public Class NewMatrix
                     ' MeterVals is reused here as scratch space for character codes, so it holds
                     ' at most seven characters.
                     For j = 0 To DatGetCount(sstr, iIndex) - 1
-                        iIndex(4) = j
+                        iIndex(idxCLUSTER) = j
                         ' Stored codes are zero-based positions in the table, and adding 1 suits
                         ' Mid$, so code 0 gives a space. NameChanged subtracts 1 when writing, and
                         ' the two must stay paired.
@@ -1059,7 +1059,7 @@ Public Class NewMatrix
                     sstr = "Int_EQL0"
                     ival1 = 0
                     For i = 0 To 7
-                        iIndex(4) = i
+                        iIndex(idxCLUSTER) = i
                         nControl = DatGet(sstr, iIndex)
                         ' Counts the eight band entries whose value differs from 120 and shows,
                         ' for example, "3 EQ".
@@ -1072,7 +1072,7 @@ Public Class NewMatrix
                 End If
                 If (Updateflags And &H20&) = &H20& Then    ' polarity
                     sstr = "Int_POL0"
-                    iIndex(4) = 0
+                    iIndex(idxCLUSTER) = 0
                     nControl = DatGet(sstr, iIndex)
                     GetStripHandle(x).setpolarity = nControl
                     iVal = iVal Or &H20&
@@ -1080,7 +1080,7 @@ Public Class NewMatrix
 
                 End If
                 If (Updateflags And &H8000&) = &H8000& Or (Updateflags And &H40000&) = &H40000& Then ' Comp
-                    iIndex(4) = 0
+                    iIndex(idxCLUSTER) = 0
                     sstr = "Int_CMX0"
                     nControl = DatGet(sstr, iIndex)
                     ival1 = nControl
@@ -1102,7 +1102,7 @@ Public Class NewMatrix
                         sstr = "Int_FFRQ"
                         ival1 = 0
                         For i = 0 To 7
-                            iIndex(4) = i
+                            iIndex(idxCLUSTER) = i
                             nControl = DatGet(sstr, iIndex)
                             If nControl > 0 Then
                                 ival1 = ival1 + 1
@@ -1122,7 +1122,7 @@ Public Class NewMatrix
                         ' input 4. Inputs 1, 2 and 5 give "1 2 " and then "5 ". With no routed
                         ' input the label reads NONE.
                         For i = 0 To m_nChInNum(m_nDev) - 1
-                            iIndex(4) = i
+                            iIndex(idxCLUSTER) = i
                             nControl = DatGet(sstr, iIndex)
                             If nControl > 0 Then
                                 sVal = sVal & (i + 1) & " "
@@ -1143,9 +1143,9 @@ Public Class NewMatrix
                     End If
                     If (Updateflags And &H2000&) = &H2000& Then
                         sstr = "Int_XRT0"
-                        iIndex(4) = 0
+                        iIndex(idxCLUSTER) = 0
                         ival1 = DatGet(sstr, iIndex)
-                        iIndex(4) = 1
+                        iIndex(idxCLUSTER) = 1
                         ival2 = DatGet(sstr, iIndex)
                         ' Sub-entry 0 alone gives HP, 1 alone gives LP, and both give BP.
                         If ival1 > 0 And ival2 > 0 Then
@@ -1184,16 +1184,16 @@ ErrorHandler:
         For i = 0 To 4
             iIndex.Add(-1)
         Next
-        iIndex(1) = m_nDev
+        iIndex(idxDEVICE) = m_nDev
 
         If Index < 9 Then
-            iIndex(2) = 0
-            iIndex(3) = Index - 1
+            iIndex(idxCARD) = 0
+            iIndex(idxCHANNEL) = Index - 1
         Else
-            iIndex(2) = 1
-            iIndex(3) = Index - 9
+            iIndex(idxCARD) = 1
+            iIndex(idxCHANNEL) = Index - 9
         End If
-        iIndex(4) = 0
+        iIndex(idxCLUSTER) = 0
         DatSet(16, iIndex, val)
 
         ' 32 is the polarity bit (&H20) that the timer handles.
@@ -1217,15 +1217,15 @@ ErrorHandler:
         Next
 
         For x = 0 To 15
-            iIndex(1) = m_nDev
+            iIndex(idxDEVICE) = m_nDev
             If x < 8 Then
-                iIndex(2) = 0
-                iIndex(3) = x
+                iIndex(idxCARD) = 0
+                iIndex(idxCHANNEL) = x
             Else
-                iIndex(2) = 1
-                iIndex(3) = x - 8
+                iIndex(idxCARD) = 1
+                iIndex(idxCHANNEL) = x - 8
             End If
-            iIndex(4) = 0
+            iIndex(idxCLUSTER) = 0
 
             int = DatGet(sstr, iIndex)
             int = int - 22
@@ -1466,10 +1466,10 @@ ErrorHandler:
             For i = 0 To 4
                 iIndex.Add(-1)
             Next
-            iIndex(1) = m_nDev
-            iIndex(2) = 0
-            iIndex(3) = index - 1
-            iIndex(4) = 0
+            iIndex(idxDEVICE) = m_nDev
+            iIndex(idxCARD) = 0
+            iIndex(idxCHANNEL) = index - 1
+            iIndex(idxCLUSTER) = 0
             DatSet(&H9D, iIndex, val)
             If m_strProductName(m_nDev) = "NAV240" Or m_strProductName(m_nDev) = "NAV360" Or m_strProductName(m_nDev) = "NAV480" Or m_strProductName(m_nDev) = "NAV240S" Or m_strProductName(m_nDev) = "NAV360S" Or m_strProductName(m_nDev) = "NAV480S" Then
                 MicPreWarning.Visible = True
