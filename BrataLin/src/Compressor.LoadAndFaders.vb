@@ -1,4 +1,3 @@
-Imports Dsp = System.Drawing
 Partial Public Class Compressor
     Inherits System.Windows.Forms.Form
 
@@ -445,9 +444,9 @@ Partial Public Class Compressor
     ''' becomes Tag - 1.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click, Button13.Click, Button14.Click, Button15.Click, Button16.Click, Button17.Click
-        Dim myPen As New Dsp.Pen(Dsp.Color.White, 1)
-        Dim myFont As New Dsp.Font("Arial", 10)
-        Dim myBrush As New Dsp.SolidBrush(Dsp.Color.Aquamarine)
+        Dim myPen As New Pen(Color.White, 1)
+        Dim myFont As New Font("Arial", 10)
+        Dim myBrush As New SolidBrush(Color.Aquamarine)
         Dim t As Integer
 
         Chan = sender.tag - 1
