@@ -324,7 +324,7 @@ Partial Public Class Compressor
     Private Sub relFad_valuechange(ByVal index As Integer, ByVal Value As Integer) Handles RelFad.valuechange
         Dim s As New ArrayList
         Dim t As Integer
-        Dim ff As Single
+        Dim attackMs As Single
         Dim vv As Single
 
 
@@ -348,28 +348,28 @@ Partial Public Class Compressor
         If vv < 7 Then
             Select Case vv
                 Case 0
-                    ff = 0.3
+                    attackMs = 0.3
                 Case 1
-                    ff = 0.4
+                    attackMs = 0.4
                 Case 2
-                    ff = 0.5
+                    attackMs = 0.5
                 Case 3
-                    ff = 0.6
+                    attackMs = 0.6
                 Case 4
-                    ff = 0.7
+                    attackMs = 0.7
                 Case 5
-                    ff = 0.8
+                    attackMs = 0.8
                 Case 6
-                    ff = 0.9
+                    attackMs = 0.9
             End Select
         Else
-            ff = vv - 6
+            attackMs = vv - 6
         End If
 
         ' Release time in ms is 2^(Value+1) times a factor taken from the attack index. Index 0..6
         ' gives 0.3..0.9, and 7 and up gives index - 6. Example: Value 3 with attack index 8 gives
         ' 16 * 2 = 32.0 mS.
-        vv = (2 ^ (Value + 1)) * ff
+        vv = (2 ^ (Value + 1)) * attackMs
         RelX.Text = Format(vv, "0.0") & " mS"
         Rellbl.Text = 2 ^ (Value + 1)
         For i As Integer = 0 To 4
@@ -637,8 +637,8 @@ L0:
         Dim s As New ArrayList
         Dim t As Integer
         Dim nChIn As String
-        Dim ff As Single
-        Dim vv, lrr, lgg, lb, lt, lc As Integer
+        Dim attackMs As Single
+        Dim vv, raw, threshold, releaseIndex, attackIndex, ratioIndex As Integer
         GRChannel = Chan
         For i As Integer = 0 To 4
             s.Add(-1)
@@ -653,68 +653,68 @@ L0:
         End If
         s(idxCLUSTER) = 0
         nChIn = "Int_CMX0"
-        lrr = DatGet(nChIn, s)
-        RatioFad.SetValue(lrr) = lrr
-        lc = lrr
+        raw = DatGet(nChIn, s)
+        RatioFad.SetValue(raw) = raw
+        ratioIndex = raw
         nChIn = "Int_CMT0"
-        lrr = DatGet(nChIn, s)
-        ThreshFad.SetValue(lrr) = lrr
-        lgg = lrr
+        raw = DatGet(nChIn, s)
+        ThreshFad.SetValue(raw) = raw
+        threshold = raw
         nChIn = "Int_CMA0"
-        lrr = DatGet(nChIn, s)
-        AttackFad.SetValue(lrr) = lrr
-        lt = lrr
+        raw = DatGet(nChIn, s)
+        AttackFad.SetValue(raw) = raw
+        attackIndex = raw
 
         nChIn = "Int_CMR0"
-        lrr = DatGet(nChIn, s)
-        RelFad.SetValue(lrr) = (lrr)
-        lb = lrr
+        raw = DatGet(nChIn, s)
+        RelFad.SetValue(raw) = (raw)
+        releaseIndex = raw
 
         nChIn = "Int_BPCP"
-        lrr = DatGet(nChIn, s)
-        If lrr = 1 Then
+        raw = DatGet(nChIn, s)
+        If raw = 1 Then
             BypassBtn.Image = fbypon.Image
         Else
             BypassBtn.Image = fbypoff.Image
         End If
 
         ' Attack index 0..6 reads 0.3..0.9. From 7 up it reads index - 6, so 7 is 1 and 8 is 2.
-        If lt < 7 Then
-            Select Case lt
+        If attackIndex < 7 Then
+            Select Case attackIndex
                 Case 0
                     Attacklbl.Text = "0.3"
-                    ff = 0.3
+                    attackMs = 0.3
                 Case 1
                     Attacklbl.Text = "0.4"
-                    ff = 0.4
+                    attackMs = 0.4
                 Case 2
                     Attacklbl.Text = "0.5"
-                    ff = 0.5
+                    attackMs = 0.5
                 Case 3
                     Attacklbl.Text = "0.6"
-                    ff = 0.6
+                    attackMs = 0.6
                 Case 4
                     Attacklbl.Text = "0.7"
-                    ff = 0.7
+                    attackMs = 0.7
                 Case 5
                     Attacklbl.Text = "0.8"
-                    ff = 0.8
+                    attackMs = 0.8
                 Case 6
                     Attacklbl.Text = "0.9"
-                    ff = 0.9
+                    attackMs = 0.9
             End Select
         Else
-            Attacklbl.Text = lt - 6
-            ff = lt - 6
+            Attacklbl.Text = attackIndex - 6
+            attackMs = attackIndex - 6
         End If
 
-        ' lrr is Integer, so the release time is rounded to whole ms before formatting. For
+        ' raw is Integer, so the release time is rounded to whole ms before formatting. For
         ' example, 2 * 0.3 shows 1.0 mS here.
-        lrr = (2 ^ (lb + 1)) * ff
-        RelX.Text = Format(lrr, "0.0") & " mS"
-        Rellbl.Text = 2 ^ (lb + 1)
-        Ratiolbl.Text = lc + 1
-        Threshlbl.Text = Format(lgg / 2 - 20, "0.0")
+        raw = (2 ^ (releaseIndex + 1)) * attackMs
+        RelX.Text = Format(raw, "0.0") & " mS"
+        Rellbl.Text = 2 ^ (releaseIndex + 1)
+        Ratiolbl.Text = ratioIndex + 1
+        Threshlbl.Text = Format(threshold / 2 - 20, "0.0")
         CompPlot.Refresh()
     End Sub
     ''' <summary>

@@ -224,21 +224,21 @@ Partial Public Class Compressor
 
         If Not CompOpen Then Exit Sub
         Dim Temp As Integer
-        Dim tempX As Single
+        Dim attackMs As Single
         Dim tempR As Integer
         Dim tempT As Integer
         Dim UpdatedFlags As Int64
         Dim IntParamsX As String
-        Dim Incomming As Int64
+        Dim pendingFlags As Int64
         Dim data As ArrayList
         data = New ArrayList
 
 
-        Incomming = UpdateComp(m_nDev)
+        pendingFlags = UpdateComp(m_nDev)
         If UpsyncLoadedCompressor(m_nDev) = False Then
             ' On the first tick after a load, every flag bit is forced on so each control is
             ' refreshed from the device, not just those reported as changed.
-            Incomming = &HFFFFFFFFFFFFFFFFL
+            pendingFlags = &HFFFFFFFFFFFFFFFFL
             UpsyncLoadedCompressor(m_nDev) = True
         End If
 
@@ -249,7 +249,7 @@ Partial Public Class Compressor
             UpdateCompMeter = False
         End If
 
-        If CheckCompUpdate(Incomming) Then
+        If CheckCompUpdate(pendingFlags) Then
             ' The idx constants must fall within these five slots. Any slot left unset stays -1.
             For i As Integer = 0 To 4
                 data.Add(-1)
@@ -266,7 +266,7 @@ Partial Public Class Compressor
             End If
             data(idxCLUSTER) = 0
 
-            If CBool(Incomming And &H40000) Then
+            If CBool(pendingFlags And &H40000) Then
 
                 IntParamsX = "Int_CMX0"
                 Temp = DatGet(IntParamsX, data)
@@ -279,7 +279,7 @@ Partial Public Class Compressor
             End If
 
             'return thresh
-            If CBool(Incomming And &H8000) Then
+            If CBool(pendingFlags And &H8000) Then
 
                 IntParamsX = "Int_CMT0"
                 Temp = DatGet(IntParamsX, data)
@@ -293,7 +293,7 @@ Partial Public Class Compressor
             End If
 
             'return attack value
-            If CBool(Incomming And &H10000) Then
+            If CBool(pendingFlags And &H10000) Then
 
                 IntParamsX = "Int_CMA0"
                 Temp = DatGet(IntParamsX, data)
@@ -305,40 +305,40 @@ Partial Public Class Compressor
                     Select Case tempR
                         Case 0
                             Attacklbl.Text = "0.3"
-                            tempX = 0.3
+                            attackMs = 0.3
                         Case 1
                             Attacklbl.Text = "0.4"
-                            tempX = 0.4
+                            attackMs = 0.4
                         Case 2
                             Attacklbl.Text = "0.5"
-                            tempX = 0.5
+                            attackMs = 0.5
                         Case 3
                             Attacklbl.Text = "0.6"
-                            tempX = 0.6
+                            attackMs = 0.6
                         Case 4
                             Attacklbl.Text = "0.7"
-                            tempX = 0.7
+                            attackMs = 0.7
                         Case 5
                             Attacklbl.Text = "0.8"
-                            tempX = 0.8
+                            attackMs = 0.8
                         Case 6
                             Attacklbl.Text = "0.9"
-                            tempX = 0.9
+                            attackMs = 0.9
 
                     End Select
                 Else
                     Attacklbl.Text = tempR - 6
-                    tempX = tempR - 6
+                    attackMs = tempR - 6
                 End If
                 UpdatedFlags = UpdatedFlags Or &H10000
                 ' The release time is a multiple of the attack time, so an attack change also
                 ' forces the release block below to run.
-                Incomming = Incomming Or &H20000
+                pendingFlags = pendingFlags Or &H20000
                 Attacklbl.Refresh()
             End If
 
             'return release and re-draw release marker
-            If CBool(Incomming And &H20000) Then
+            If CBool(pendingFlags And &H20000) Then
                 '"2","4","8","16","32","64","128","256","512","1024","2048","4096"
                 IntParamsX = "Int_CMR0"
                 Temp = DatGet(IntParamsX, data)
@@ -347,7 +347,7 @@ Partial Public Class Compressor
                 tempR = Temp
                 ' Release time in ms is 2^(index+1) times the attack time. For example, index 3
                 ' with attack 2 ms gives 16 * 2 = 32 ms.
-                Temp = (2 ^ (tempR + 1)) * tempX
+                Temp = (2 ^ (tempR + 1)) * attackMs
                 RelX.Text = Format(Temp, "0.0") & " mS"
                 Rellbl.Text = 2 ^ (tempR + 1)
                 UpdatedFlags = UpdatedFlags Or &H20000
@@ -355,7 +355,7 @@ Partial Public Class Compressor
             End If
 
             'update bypass
-            If CBool(Incomming And &H2000000000L) Then
+            If CBool(pendingFlags And &H2000000000L) Then
 
                 IntParamsX = "Int_BPCP"
                 Temp = DatGet(IntParamsX, data)
@@ -404,15 +404,15 @@ Bye:
         End If
         data(idxCLUSTER) = 0
         Dim IntParamsX As String
-        Dim Outgoing As Integer
+        Dim bypassed As Integer
 
         IntParamsX = "Int_BPCP"
 
         ' The current bypass state is read from the device, not from the button image, so a click
         ' always toggles the real state.
-        Outgoing = DatGet(IntParamsX, data)
+        bypassed = DatGet(IntParamsX, data)
 
-        If Outgoing = 1 Then
+        If bypassed = 1 Then
             DatSet(87, data, 0)
             BypassBtn.Image = fbypoff.Image
         Else
@@ -460,7 +460,7 @@ Bye:
         Dim DotPen As Pen = New Pen(Color.Gray, 1)
         Dim YellowDotPen As Pen = New Pen(Color.Yellow, 1)
         Dim BlackFadPen As Pen = New Pen(Color.Black, 1)
-        Dim GreenLinePen As Pen = New Pen(Color.Red, 1)
+        Dim channelPen As Pen = New Pen(Color.Red, 1)
         Dim GoldenRodlinePen As Pen = New Pen(Color.Goldenrod)
         Dim GraphRectangle As Rectangle = New Rectangle(0, 0, 200, 200)
         Dim FaderRect As Rectangle
@@ -508,7 +508,7 @@ Bye:
             If View(ViewChan) Then
                 Dim nChan As Integer = ViewChan
                 ' Colours repeat every eight channels, so channel 8 shares channel 0's colour.
-                GreenLinePen.Color = ChanColor(ViewChan Mod 8)
+                channelPen.Color = ChanColor(ViewChan Mod 8)
                 If nChan < 8 Then
                     data(idxCARD) = 0
                     data(idxCHANNEL) = nChan
@@ -541,25 +541,25 @@ Bye:
 
                 'Draws the Threshold for each channel on the graph.
                 Dim x As Integer
-                Dim X2 As Integer
+                Dim yEnd As Integer
                 Dim y As Integer
                 ' Bypassed channels and ratio index 0 (1:1) have no knee, so the curve is drawn as
                 ' a single unity line.
                 If (Bypass = 1 Or Ratio = 0) Then
-                    e.Graphics.DrawLine(GreenLinePen, cRectPlot.Left, cRectPlot.Bottom, cRectPlot.Right - 23, cRectPlot.Top)
+                    e.Graphics.DrawLine(channelPen, cRectPlot.Left, cRectPlot.Bottom, cRectPlot.Right - 23, cRectPlot.Top)
                 Else
                     ' Knee position: Thresh is in half-dB steps, so (Thresh + 40) / 20 grid
                     ' intervals equals (dB + 40) / 10. For example, Thresh 40 (0 dB) gives 80 * 48
                     ' / 20 = 192 px, four intervals from the left.
                     x = CInt(cRectPlot.Left + ((Thresh + 40) * nPlotIntervalX / 20))
                     y = CInt(cRectPlot.Bottom - ((Thresh + 40) * nPlotIntervalY / 20))
-                    e.Graphics.DrawLine(GreenLinePen, cRectPlot.Left, cRectPlot.Bottom, x, y)
+                    e.Graphics.DrawLine(channelPen, cRectPlot.Left, cRectPlot.Bottom, x, y)
                     ' End of the slope at the right edge: the input span still left above the
                     ' knee, (80 - Thresh) half-dB steps, is scaled to pixels and divided by the
                     ' ratio. For example, Thresh 40 at 2:1 rises 40 * 36 / 20 / 2 = 36 px above
                     ' the knee.
-                    X2 = CInt((cRectPlot.Bottom - (Thresh + 40) * nPlotIntervalY / 20) - (nDatThreshMax - Thresh) * nPlotIntervalY / 20 / (Ratio + 1))
-                    e.Graphics.DrawLine(GreenLinePen, x, y, cRectPlot.Right - 23, X2)
+                    yEnd = CInt((cRectPlot.Bottom - (Thresh + 40) * nPlotIntervalY / 20) - (nDatThreshMax - Thresh) * nPlotIntervalY / 20 / (Ratio + 1))
+                    e.Graphics.DrawLine(channelPen, x, y, cRectPlot.Right - 23, yEnd)
                 End If
 
                 ' A horizontal line marks the threshold of the channel being edited across the
@@ -576,7 +576,7 @@ Bye:
         DotPen.Dispose()
         BlackFadPen.Dispose()
         YellowDotPen.Dispose()
-        GreenLinePen.Dispose()
+        channelPen.Dispose()
         TextBrush.Dispose()
         BkGndBrush.Dispose()
 
