@@ -95,34 +95,34 @@ Public Class FBXGlobal
         If Updating Then Exit Sub
 
         Dim Index As Integer
-        Dim DoIt As ArrayList = New ArrayList
+        Dim target As ArrayList = New ArrayList
 
         ' Slot 0 stays -1. Slots 1 to 4 address the device and channel in the same way that
         ' NewFBXTimer reads them.
         For Index = 0 To 4
-            DoIt.Add(-1)
+            target.Add(-1)
         Next
-        DoIt.Item(idxDEVICE) = m_nDev
-        DoIt.Item(idxCARD) = 0
-        DoIt.Item(idxCHANNEL) = Chan
-        DoIt.Item(idxCLUSTER) = 0
-        DatSet(45, DoIt, CmbWidth.SelectedIndex)
+        target.Item(idxDEVICE) = m_nDev
+        target.Item(idxCARD) = 0
+        target.Item(idxCHANNEL) = Chan
+        target.Item(idxCLUSTER) = 0
+        DatSet(45, target, CmbWidth.SelectedIndex)
     End Sub
 
     Private Sub CmbDepth_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDepth.SelectedIndexChanged
         If Updating Then Exit Sub
 
         Dim Index As Integer
-        Dim DoIt As ArrayList = New ArrayList
+        Dim target As ArrayList = New ArrayList
 
         For Index = 0 To 4
-            DoIt.Add(-1)
+            target.Add(-1)
         Next
-        DoIt.Item(idxDEVICE) = m_nDev
-        DoIt.Item(idxCARD) = 0
-        DoIt.Item(idxCHANNEL) = Chan
-        DoIt.Item(idxCLUSTER) = 0
-        DatSet(44, DoIt, CmbDepth.SelectedIndex)
+        target.Item(idxDEVICE) = m_nDev
+        target.Item(idxCARD) = 0
+        target.Item(idxCHANNEL) = Chan
+        target.Item(idxCLUSTER) = 0
+        DatSet(44, target, CmbDepth.SelectedIndex)
     End Sub
 
 
@@ -130,32 +130,32 @@ Public Class FBXGlobal
         If Updating Then Exit Sub
 
         Dim Index As Integer
-        Dim DoIt As ArrayList = New ArrayList
+        Dim target As ArrayList = New ArrayList
 
         For Index = 0 To 4
-            DoIt.Add(-1)
+            target.Add(-1)
         Next
-        DoIt.Item(idxDEVICE) = m_nDev
-        DoIt.Item(idxCARD) = 0
-        DoIt.Item(idxCHANNEL) = Chan
-        DoIt.Item(idxCLUSTER) = 0
-        DatSet(46, DoIt, CmbSens.SelectedIndex)
+        target.Item(idxDEVICE) = m_nDev
+        target.Item(idxCARD) = 0
+        target.Item(idxCHANNEL) = Chan
+        target.Item(idxCLUSTER) = 0
+        DatSet(46, target, CmbSens.SelectedIndex)
     End Sub
 
     Private Sub CmbPers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbPers.SelectedIndexChanged
         If Updating Then Exit Sub
 
         Dim Index As Integer
-        Dim DoIt As ArrayList = New ArrayList
+        Dim target As ArrayList = New ArrayList
 
         For Index = 0 To 4
-            DoIt.Add(-1)
+            target.Add(-1)
         Next
-        DoIt.Item(idxDEVICE) = m_nDev
-        DoIt.Item(idxCARD) = 0
-        DoIt.Item(idxCHANNEL) = Chan
-        DoIt.Item(idxCLUSTER) = 0
-        DatSet(47, DoIt, CmbPers.SelectedIndex)
+        target.Item(idxDEVICE) = m_nDev
+        target.Item(idxCARD) = 0
+        target.Item(idxCHANNEL) = Chan
+        target.Item(idxCLUSTER) = 0
+        DatSet(47, target, CmbPers.SelectedIndex)
     End Sub
 
     Private Sub FBXGlobal_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
@@ -173,7 +173,7 @@ Public Class FBXGlobal
         Dim Index As Integer
         Dim Dummy As Byte() = New Byte(6) {}
         Dim GetVals As ArrayList = New ArrayList
-        Dim Packet As Long
+        Dim pendingFlags As Long
         Dim Temp1Str As String
         Dim Temp As Integer
 
@@ -181,10 +181,10 @@ Public Class FBXGlobal
         ' True and the flags stay set, so the next tick tries again.
         On Error GoTo L0
 
-        Packet = UpdateScreen(m_nDev)
+        pendingFlags = UpdateScreen(m_nDev)
         If UpsyncLoadedGlobal(m_nDev) = False Then
             ' All bits are set, so CheckGlobalUpdate returns True.
-            Packet = -1 ' Force all to update
+            pendingFlags = -1 ' Force all to update
             UpsyncLoadedGlobal(m_nDev) = True
         End If
 
@@ -192,7 +192,7 @@ Public Class FBXGlobal
         For Index = 0 To 4
             GetVals.Add(-1)
         Next
-        If CheckGlobalUpdate(Packet) Then
+        If CheckGlobalUpdate(pendingFlags) Then
             Updating = True
             GetVals.Item(idxDEVICE) = m_nDev
             GetVals.Item(idxCARD) = 0
@@ -233,16 +233,16 @@ L0:
         If Updating Then Exit Sub
 
         Dim Index As Integer
-        Dim DoIt As ArrayList = New ArrayList
+        Dim target As ArrayList = New ArrayList
 
         For Index = 0 To 4
-            DoIt.Add(-1)
+            target.Add(-1)
         Next
-        DoIt.Item(idxDEVICE) = m_nDev
-        DoIt.Item(idxCARD) = 0
-        DoIt.Item(idxCHANNEL) = Chan
-        DoIt.Item(idxCLUSTER) = 0
-        DatSet(48, DoIt, cmbThresh.SelectedIndex)
+        target.Item(idxDEVICE) = m_nDev
+        target.Item(idxCARD) = 0
+        target.Item(idxCHANNEL) = Chan
+        target.Item(idxCLUSTER) = 0
+        DatSet(48, target, cmbThresh.SelectedIndex)
     End Sub
 
     Private Sub Label8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label8.Click

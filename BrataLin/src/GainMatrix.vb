@@ -360,13 +360,13 @@ Public Class GainMatrix
         Dim I, X As Integer
         Dim DataName, TempName2 As String
         Dim DataValue As Integer
-        Dim TempDiv As Long
+        Dim updateFlags As Long
 
-        TempDiv = UpdateScreen(m_nDev)
+        updateFlags = UpdateScreen(m_nDev)
         ' A cleared sync flag forces one full refresh even when UpdateScreen reports nothing new.
         ' The flag is set again so the next tick goes back to UpdateScreen.
         If UpsyncLoadedGainMatrix(m_nDev) = False Then
-            TempDiv = -1
+            updateFlags = -1
             UpsyncLoadedGainMatrix(m_nDev) = True
         End If
         Dim BeginTime As Long = 0
@@ -375,7 +375,7 @@ Public Class GainMatrix
         For I = 0 To 4
             TempArr.Add(-1)
         Next I
-        If Not TempDiv = 0 Then
+        If Not updateFlags = 0 Then
             For I = 0 To 7
                 TempArr.Item(idxDEVICE) = m_nDev
                 If Chan < 8 Then

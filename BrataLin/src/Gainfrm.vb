@@ -62,7 +62,7 @@ Public Class Gainfrm
     End Sub
     Private Sub Gain1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Gain1.KeyDown, Gain2.KeyDown, Gain3.KeyDown, Gain4.KeyDown, Gain5.KeyDown, Gain6.KeyDown, Gain7.KeyDown, Gain8.KeyDown
         Dim ninc As Integer
-        Dim Var2 As New ArrayList
+        Dim target As New ArrayList
         Dim ninput As Integer = sender.tabindex - 20
         GetFaderHandle(ninput)
         ' Arrow keys read the stored gain, step it and write it back. Setting GainEdit to 0 first
@@ -70,16 +70,16 @@ Public Class Gainfrm
         If e.KeyValue = Keys.Up Or e.KeyValue = Keys.Down Then
             Dim work3 As Integer
             For work3 = 0 To 4
-                Var2.Add(-1)
+                target.Add(-1)
             Next
-            Var2(idxDEVICE) = m_nDev
-            Var2(idxCARD) = 1
+            target(idxDEVICE) = m_nDev
+            target(idxCARD) = 1
             ' Coordinates are device, 1, output 0-7 and input 0-7. Index 0 stays -1.
-            Var2(idxCHANNEL) = Chan Mod 8
-            Var2(idxCLUSTER) = ninput - 1
+            target(idxCHANNEL) = Chan Mod 8
+            target(idxCLUSTER) = ninput - 1
             Dim symbol As String = "Int_MIX0"
             GainEdit = 0
-            Dim ngain As Integer = DatGet(symbol, Var2)
+            Dim ngain As Integer = DatGet(symbol, target)
             If ControlDown = True Then
                 ninc = 12
             Else
@@ -91,7 +91,7 @@ Public Class Gainfrm
                 ngain -= ninc
             End If
             ' The first argument is 32 for input 1 up to 39 for input 8.
-            DatSet(ninput + 31, Var2, ngain)
+            DatSet(ninput + 31, target, ngain)
             UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 2048
             TempFader.refresh()
             UpsyncLoadedGain(m_nDev) = False
@@ -103,15 +103,15 @@ Public Class Gainfrm
             If ngain = 0 Then TempValue.Text = "OFF"
             Dim work3 As Integer
             For work3 = 0 To 4
-                Var2.Add(-1)
+                target.Add(-1)
             Next
-            Var2(idxDEVICE) = m_nDev
-            Var2(idxCARD) = 1
-            Var2(idxCHANNEL) = Chan Mod 8
-            Var2(idxCLUSTER) = ninput - 1
+            target(idxDEVICE) = m_nDev
+            target(idxCARD) = 1
+            target(idxCHANNEL) = Chan Mod 8
+            target(idxCLUSTER) = ninput - 1
             Dim symbol As String = "Int_MIX0"
             GainEdit = 0
-            DatSet(ninput + 31, Var2, ngain)
+            DatSet(ninput + 31, target, ngain)
             UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 2048
             TempFader.refresh()
             If ngain = 0 Then
@@ -314,24 +314,24 @@ Public Class Gainfrm
     Private Sub mute1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mute1.Click, mute2.Click, mute3.Click, mute4.Click, mute5.Click, mute6.Click, mute7.Click, mute8.Click
         GetFaderHandle(sender.tag)
         Dim ngain, work3 As Integer
-        Dim Var2 As New ArrayList               'used for the new way of doing all the parameters
+        Dim target As New ArrayList               'used for the new way of doing all the parameters
         For work3 = 0 To 4                      ' make an array with the coordinates
-            Var2.Add(-1)
+            target.Add(-1)
         Next
-        Var2(idxDEVICE) = m_nDev
-        Var2(idxCARD) = 1
-        Var2(idxCHANNEL) = Chan Mod 8
-        Var2(idxCLUSTER) = sender.tag - 1
+        target(idxDEVICE) = m_nDev
+        target(idxCARD) = 1
+        target(idxCHANNEL) = Chan Mod 8
+        target(idxCLUSTER) = sender.tag - 1
         Dim symbol As String = "Int_MIX0"
-        ngain = DatGet(symbol, Var2)
+        ngain = DatGet(symbol, target)
         If ngain > 0 Then
             TempValue.Text = "OFF"
-            DatSet(Chan Mod 8 + 32, Var2, 0)
+            DatSet(Chan Mod 8 + 32, target, 0)
             TempFader.setvalue(0) = 0
             sender.Image = muteoff.Image
         Else
             TempValue.Text = Format((-40), "0.00") & " dB"
-            DatSet(Chan Mod 8 + 32, Var2, 1)
+            DatSet(Chan Mod 8 + 32, target, 1)
             TempFader.setvalue(1) = 1
             sender.Image = muteon.Image
         End If
@@ -484,16 +484,16 @@ Public Class Gainfrm
         ' For example, value 161 gives 161 / 4 - 40.25 = 0.00 dB, and 1 gives -40.00 dB.
         TempValue.Text = Format((Value / 4 - 40.25), "0.00") & " dB"
         If Value = 0 Then TempValue.Text = "OFF"
-        Dim Var2 As New ArrayList               'used for the new way of doing all the parameters
+        Dim target As New ArrayList               'used for the new way of doing all the parameters
         For work3 = 0 To 4                      ' make an array with the coordinates
-            Var2.Add(-1)
+            target.Add(-1)
         Next
-        Var2(idxDEVICE) = m_nDev
-        Var2(idxCARD) = 1
-        Var2(idxCHANNEL) = Chan Mod 8
-        Var2(idxCLUSTER) = index - 1
+        target(idxDEVICE) = m_nDev
+        target(idxCARD) = 1
+        target(idxCHANNEL) = Chan Mod 8
+        target(idxCLUSTER) = index - 1
         Dim symbol As String = "Int_MIX0"
-        DatSet(index + 31, Var2, Value)
+        DatSet(index + 31, target, Value)
         UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 2048
         TempFader.refresh()
         TempValue.refresh()
@@ -530,7 +530,7 @@ Public Class Gainfrm
         If GainOpen = False Then Exit Sub
         Dim OutState(6) As Byte
         Dim SYMBOL As String
-        Dim Var2 As New ArrayList
+        Dim target As New ArrayList
         Dim UpdateFlags As Long = UpdateScreen(m_nDev)
         If UpsyncLoadedGain(m_nDev) = False Then
             UpdateFlags = -1
@@ -540,26 +540,26 @@ Public Class Gainfrm
         Dim work3 As Integer
         Upscreenvar = 0
         For work3 = 0 To 4                      ' make an array with the coordinates
-            Var2.Add(-1)
+            target.Add(-1)
         Next
         If Me.CheckMixUpdate(UpdateFlags) = True Then
             If UpdateFlags And 2048 Then
                 For work1 As Integer = 0 To 7
-                    Var2(idxDEVICE) = m_nDev
-                    Var2(idxCARD) = 1
+                    target(idxDEVICE) = m_nDev
+                    target(idxCARD) = 1
                     ' Chan Mod 8 written out. Chan values 8 to 15 map to the same outputs 0 to 7.
                     If Chan < 8 Then
-                        Var2(idxCHANNEL) = Chan
+                        target(idxCHANNEL) = Chan
                     Else
-                        Var2(idxCHANNEL) = Chan - 8
+                        target(idxCHANNEL) = Chan - 8
                     End If
-                    Var2(idxCLUSTER) = work1
+                    target(idxCLUSTER) = work1
                     Dim TempHold As Integer
                     GetFaderHandle(work1 + 1)
                     ' GainEdit 0 gives -1 here, which never matches, so every strip is reloaded.
                     If GainEdit - 1 <> work1 Then
                         SYMBOL = "Int_MIX0"
-                        TempHold = DatGet(SYMBOL, Var2)
+                        TempHold = DatGet(SYMBOL, target)
                         TempFader.setvalue(TempHold) = TempHold
                         TempValue.text = Format((TempHold / 4 - 40.25), "0.00") & " dB"
                         If TempHold = 0 Then
@@ -575,7 +575,7 @@ Public Class Gainfrm
         End If
     End Sub
     ''' <summary>
-    ''' Fills the input labels (Var2(2) = 0) and the output selector captions (Var2(2) = 1) from the
+    ''' Fills the input labels (target(2) = 0) and the output selector captions (target(2) = 1) from the
     ''' Int_CHN0 characters.
     ''' </summary>
     Public Sub UpdateNames()
@@ -583,24 +583,24 @@ Public Class Gainfrm
         Dim GetDatFlags As Integer
         Dim SYMBOL As String
         Dim msg As String
-        Dim Var2 As New ArrayList               'used for the new way of doing all the parameters
+        Dim target As New ArrayList               'used for the new way of doing all the parameters
         Dim DVInfo() As Byte
         ReDim DVInfo(6)
         For work3 = 0 To 4                      ' make an array with the coordinates
-            Var2.Add(-1)
+            target.Add(-1)
         Next
         For work2 = 0 To 7
-            Var2(idxCHANNEL) = work2
-            Var2(idxCARD) = 0
-            Var2(idxDEVICE) = m_nDev
+            target(idxCHANNEL) = work2
+            target(idxCARD) = 0
+            target(idxDEVICE) = m_nDev
             SYMBOL = "Int_CHN0"
-            GetDatFlags = DatGet(SYMBOL, Var2)
+            GetDatFlags = DatGet(SYMBOL, target)
             msg = ""
-            For w2 = 0 To DatGetCount(SYMBOL, Var2) - 1
-                Var2(idxCLUSTER) = w2
+            For w2 = 0 To DatGetCount(SYMBOL, target) - 1
+                target(idxCLUSTER) = w2
                 ' The + 1 makes a stored 0 select the first character of the table, a space,
                 ' because Mid$ counts from 1. A stored 1 selects "A".
-                DVInfo(w2) = DatGet(SYMBOL, Var2) + 1
+                DVInfo(w2) = DatGet(SYMBOL, target) + 1
                 msg += Mid$(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", CInt(DVInfo(w2)), 1)
             Next w2
             ' A name that is blank or all spaces falls back to its number, for example "In 3".
@@ -615,19 +615,19 @@ Public Class Gainfrm
 
         Next work2
         For work2 = 0 To 7
-            Var2(idxCHANNEL) = work2
-            Var2(idxCARD) = 1
-            Var2(idxDEVICE) = m_nDev
+            target(idxCHANNEL) = work2
+            target(idxCARD) = 1
+            target(idxDEVICE) = m_nDev
             SYMBOL = "Int_CHN0"
-            GetDatFlags = DatGet(SYMBOL, Var2)
+            GetDatFlags = DatGet(SYMBOL, target)
             msg = ""
-            For w2 = 0 To DatGetCount(SYMBOL, Var2) - 1
-                Var2(idxCLUSTER) = w2
-                DVInfo(w2) = DatGet(SYMBOL, Var2) + 1
+            For w2 = 0 To DatGetCount(SYMBOL, target) - 1
+                target(idxCLUSTER) = w2
+                DVInfo(w2) = DatGet(SYMBOL, target) + 1
                 msg += Mid$(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", CInt(DVInfo(w2)), 1)
             Next w2
             If Trim(msg) = "" Then
-                If Var2(idxCARD) = 0 Then
+                If target(idxCARD) = 0 Then
                     msg = "In " & work2 + 1
                 Else
                     msg = "Out " & ((work2 Mod 8) + 1)
