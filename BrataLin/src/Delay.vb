@@ -245,9 +245,9 @@ Public Class Delay
     Public Sub NewDelayTimer()
         'takes care of all updating in the delay window
         Dim i, tval As Integer
-        Dim TabHandle As Object
+        Dim delayControl As Object
         Dim m_datParam As New ArrayList
-        Dim bytcrap(6) As Byte
+        Dim charCodes(6) As Byte
         Dim updatemask As Long
         Dim DoneMask As Long
         Dim str As String
@@ -277,13 +277,13 @@ Public Class Delay
                 m_datParam(idxCHANNEL) = i - 8
             End If
             m_datParam(idxCLUSTER) = 0           '1st element
-            TabHandle = GetDelayHandle(i)   'find the specific delay control
+            delayControl = GetDelayHandle(i)   'find the specific delay control
 
             If (updatemask And 64) <> 0 Then
                 'it's time to set the value
                 str = "Int_DLY3"
                 tval = DatGet(str, m_datParam)
-                TabHandle.setvalue(tval) = tval
+                delayControl.setvalue(tval) = tval
                 DoneMask = DoneMask Or 64
             End If
 
@@ -292,7 +292,7 @@ Public Class Delay
                 'it's time to set the bypass
                 str = "Int_BPDY"
                 tval = DatGet(str, m_datParam)
-                TabHandle.setbypass(tval) = tval
+                delayControl.setbypass(tval) = tval
                 DoneMask = DoneMask Or 68719476736
             End If
 
@@ -302,8 +302,8 @@ Public Class Delay
                 m_datParam(idxCLUSTER) = 0       'update polarity bits in element 0
                 tval = DatGet(str, m_datParam)       'see if it's changed
                 ' The control is written only when the device value differs.
-                If TabHandle.GetPolarity <> tval Then
-                    TabHandle.SetPolarity = tval
+                If delayControl.GetPolarity <> tval Then
+                    delayControl.SetPolarity = tval
                 End If
                 DoneMask = DoneMask Or 32
             End If
@@ -325,7 +325,7 @@ ErrorOut:
         Dim i, j As Integer
         Dim m_datParam As New ArrayList
         Dim str As String
-        Dim bytcrap(6) As Byte
+        Dim charCodes(6) As Byte
         Dim tstr As String
         For i = 0 To 4      'build a base parameter array
             m_datParam.Add(-1)
@@ -343,12 +343,12 @@ ErrorOut:
             Dim cnt As Integer
             cnt = DatGet(str, m_datParam)
             tstr = ""
-            ' bytcrap holds seven entries, 0 to 6, so a count above seven raises an index error.
+            ' charCodes holds seven entries, 0 to 6, so a count above seven raises an index error.
             For i = 0 To DatGetCount(str, m_datParam) - 1
                 m_datParam(idxCLUSTER) = i
                 ' Mid is 1-based, so code 0 picks the first character of the table.
-                bytcrap(i) = DatGet(str, m_datParam) + 1
-                tstr = tstr & Mid(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", bytcrap(i), 1)
+                charCodes(i) = DatGet(str, m_datParam) + 1
+                tstr = tstr & Mid(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", charCodes(i), 1)
             Next i
             ' An all-blank name counts as unset.
             If Trim(tstr) = "" Then     'change the default names
