@@ -463,28 +463,28 @@ Public Class Copy
         Dim J As Integer
         Dim strMessage As String
         Dim nCh As Integer
-        Dim Index As New ArrayList
+        Dim sourceTarget As New ArrayList
         Dim D As Integer
-        Dim ModVar1 As String
+        Dim moduleName As String
         Dim [Type] As Integer
 
         Dim Source = SourceDev
 
-        Dim TmpArray = Module1.SetTarget(-1, 0, 0, 0, 0)
+        Dim destTarget = Module1.SetTarget(-1, 0, 0, 0, 0)
 
         ' Source key: type 0 is an input and type 1 an output, each with a 0-based channel. For
         ' example, SourceChan 11 (Output 3) gives type 1 and nCh 2.
         If SourceChan < 9 Then
             nCh = SourceChan - 1
-            Index = SetTarget(-1, Source, 0, nCh, 0)
+            sourceTarget = SetTarget(-1, Source, 0, nCh, 0)
         Else
             nCh = SourceChan - 9
-            Index = SetTarget(-1, Source, 1, nCh, 0)
+            sourceTarget = SetTarget(-1, Source, 1, nCh, 0)
         End If
 
         For I = 0 To 15
             If CopyFn(I) Then
-                ModVar1 = GetModName(I)
+                moduleName = GetModName(I)
 
                 For D = 0 To 15
                     If ButtonStateDest(D) Then
@@ -505,21 +505,21 @@ Public Class Copy
 
                                 ' The destination key is rebuilt for every device and channel
                                 ' pair. Only element 4 is changed later.
-                                TmpArray = SetTarget(-1, D, [Type], nCh, 0)
+                                destTarget = SetTarget(-1, D, [Type], nCh, 0)
 
                                 ' Every module whose Str_Module equals the selected name is
                                 ' copied. Titles equal to "Int_MTR0" are skipped.
                                 For J = 0 To nModCount - 1
-                                    If ModVar1 = Modu(J).GetParamStr("Str_Module") Then
-                                        Dim title = DatInfo.GetTitleFromMod(ModVar1)
+                                    If moduleName = Modu(J).GetParamStr("Str_Module") Then
+                                        Dim title = DatInfo.GetTitleFromMod(moduleName)
                                         If title <> "Int_MTR0" Then
                                             ' The entry count comes from the source key. Element 4
                                             ' of both keys is set to k, so source entry k is
                                             ' written to destination entry k.
-                                            For k = 0 To DatGetCount(title, Index) - 1
-                                                Index(4) = k
-                                                TmpArray(4) = k
-                                                DatSet(GetTitleIndex(title), TmpArray, DatGet(title, Index))
+                                            For k = 0 To DatGetCount(title, sourceTarget) - 1
+                                                sourceTarget(4) = k
+                                                destTarget(4) = k
+                                                DatSet(GetTitleIndex(title), destTarget, DatGet(title, sourceTarget))
                                             Next
                                         End If
                                     End If
