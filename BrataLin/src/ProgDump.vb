@@ -5,30 +5,30 @@ Public Class ProgDump
     End Sub
     Private Sub b1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b1.Click, b2.Click, b3.Click, b4.Click, b5.Click, b6.Click, b7.Click, b8.Click, b9.Click, b10.Click, b11.Click, b12.Click, b13.Click, b14.Click, b15.Click, b16.Click, b17.Click, b18.Click, b19.Click, b20.Click, b21.Click, b22.Click, b23.Click, b24.Click, b25.Click, b26.Click, b27.Click, b28.Click, b29.Click, b30.Click
         Dim selectfile As New OpenFileDialog
-        Dim strDir As String
+        Dim strFile As String
         selectfile.InitialDirectory = My.Application.Info.DirectoryPath
         selectfile.Filter = "ndat files (*.ndat)|*.ndat|All files (*.*)|*.*"
         selectfile.FilterIndex = 1
         selectfile.RestoreDirectory = True
         If selectfile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            strDir = selectfile.FileName()
+            strFile = selectfile.FileName()
             ' Tag holds "1" to "30" and is converted at run time, so slots map to indices 0 to 29.
-            m_strListProgramFullName(sender.tag - 1) = strDir
+            m_strListProgramFullName(sender.tag - 1) = strFile
             ' For now this holds the full path. It is replaced by the short name below, while the
             ' FullName list keeps the path.
-            m_strListProgram(sender.tag - 1) = strDir
+            m_strListProgram(sender.tag - 1) = strFile
             Dim i As Integer = 1
             Dim j As Integer
-            While InStr(i, strDir, IO.Path.DirectorySeparatorChar) > 0
-                j = InStr(i, strDir, IO.Path.DirectorySeparatorChar)
+            While InStr(i, strFile, IO.Path.DirectorySeparatorChar) > 0
+                j = InStr(i, strFile, IO.Path.DirectorySeparatorChar)
                 i = j + 1
             End While
             ' If the path has no folder separator, j stays 0 and the whole string is kept.
-            strDir = Mid(strDir, j + 1)
+            strFile = Mid(strFile, j + 1)
             ' Drops the last five characters. For example, "C:\p\Lead.ndat" becomes "Lead".
-            strDir = Mid(strDir, 1, Len(strDir) - 5)
-            sender.text = strDir
-            m_strListProgram(sender.tag - 1) = strDir
+            strFile = Mid(strFile, 1, Len(strFile) - 5)
+            sender.text = strFile
+            m_strListProgram(sender.tag - 1) = strFile
         End If
     End Sub
 
@@ -144,28 +144,28 @@ Public Class ProgDump
 
     Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         Dim savefile As New SaveFileDialog
-        Dim strDir As String
+        Dim strFile As String
         savefile.InitialDirectory = My.Application.Info.DirectoryPath
         savefile.Filter = "nlt files (*.nlt)|*.nlt|All files (*.*)|*.*"
         savefile.FilterIndex = 1
         savefile.RestoreDirectory = True
         If savefile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            strDir = savefile.FileName()
-            SaveListFile(strDir)
+            strFile = savefile.FileName()
+            SaveListFile(strFile)
         End If
     End Sub
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
         Dim selectfile As New OpenFileDialog
-        Dim strDir As String
+        Dim strFile As String
         Dim n As Integer
         selectfile.InitialDirectory = My.Application.Info.DirectoryPath
         selectfile.Filter = "nlt files (*.nlt)|*.nlt|All files (*.*)|*.*"
         selectfile.FilterIndex = 1
         selectfile.RestoreDirectory = True
         If selectfile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            strDir = selectfile.FileName()
-            OpenListFile(strDir)
+            strFile = selectfile.FileName()
+            OpenListFile(strFile)
             For n = 0 To 29
                 GetButtonHandle(n).text = m_strListProgram(n)
             Next
