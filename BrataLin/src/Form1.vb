@@ -410,9 +410,9 @@ Public Class Form1
 
         DoConnect = False
 
-        Dim RecallForm As New Welcome
-        RecallForm.Show()
-        RecallForm.BringToFront()
+        Dim welcomeForm As New Welcome
+        welcomeForm.Show()
+        welcomeForm.BringToFront()
         WelcomeOpen = True
         ' Load does not return until the Welcome form clears WelcomeOpen. DoEvents keeps the UI
         ' and the timers running while it waits. m_bLiveMode may be changed there, and it picks
