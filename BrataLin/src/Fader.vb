@@ -15,7 +15,7 @@ Public Class Fader
     ''' <summary>
     ''' Default property, so fader(n) = x sets the maximum to n; the assigned x is not read.
     ''' </summary>
-    Default Public Property FaderValue(ByVal val As Integer)
+    Default Public Property SetMax(ByVal val As Integer)
         Get
 
         End Get

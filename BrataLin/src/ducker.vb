@@ -72,17 +72,17 @@ Public Class Ducker
         cmbPresets.Items.Add("Default (disabled)")
         cmbPresets.Items.Add("In 1: Hi Priority")
 
-        Fader1.FaderValue(20) = 20
+        Fader1.SetMax(20) = 20
         Fader1.SetMin(0) = 0
-        Fader2.FaderValue(26) = 26
+        Fader2.SetMax(26) = 26
         Fader2.SetMin(0) = 0
-        Fader3.FaderValue(253) = 253
+        Fader3.SetMax(253) = 253
         Fader3.SetMin(0) = 0
-        Fader4.FaderValue(13) = 13
+        Fader4.SetMax(13) = 13
         Fader4.SetMin(0) = 0
-        Fader5.FaderValue(63) = 63
+        Fader5.SetMax(63) = 63
         Fader5.SetMin(0) = 0
-        Fader6.FaderValue(253) = 253
+        Fader6.SetMax(253) = 253
         Fader6.SetMin(0) = 0
 
         ' An N-input device gets items 1..N in each combo. Any count other than 2, 3 or 4 gets all
