@@ -99,7 +99,7 @@ Public Class DeviceName
         Me.MaximumSize = s
         Me.MinimumSize = s
     End Sub
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         ' Edited names are pushed for every online unit before UpdateName runs and the form
         ' closes.
         UpdateNames()

@@ -131,7 +131,7 @@ Partial Public Class Setup
 #End Region
 
 #Region "Connect Button"
-    Private Sub Button17_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Connect.Click
+    Private Sub Connect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Connect.Click
         ' A closed port makes any leftover status count as offline. Otherwise any status other
         ' than "Offline" blocks a second connect.
         If Comm1.IsOpen = False Then
@@ -262,7 +262,7 @@ L_Error:
 #End Region
 
 #Region "Commcheck"
-    Private Sub Button17_Click_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button20.Click, Button19.Click, Button18.Click, Button31.Click, Button30.Click, Button25.Click, Button24.Click, Button23.Click, Button22.Click, Button21.Click, Button29.Click, Button28.Click, Button27.Click, Button26.Click, Button17.Click, Button32.Click
+    Private Sub Button17_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button20.Click, Button19.Click, Button18.Click, Button31.Click, Button30.Click, Button25.Click, Button24.Click, Button23.Click, Button22.Click, Button21.Click, Button29.Click, Button28.Click, Button27.Click, Button26.Click, Button17.Click, Button32.Click
 
         Dim TestDevice As Integer
         Dim i As Integer
