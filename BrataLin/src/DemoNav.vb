@@ -37,7 +37,7 @@ Public Class DemoNav
         intHalfScreenHeight = Screen.PrimaryScreen.Bounds.Height / 2 : intHalfScreenWidth = Screen.PrimaryScreen.Bounds.Width / 2
         ' This centres on the whole primary screen, taskbar included. For example, a 1920 wide
         ' screen and a 340 wide form give Left = 960 - 170 = 790.
-        Me.Left = CInt(intHalfScreenWidth - CDbl(Me.Width / 2))
-        Me.Top = CInt(intHalfScreenHeight - CDbl(Me.Height / 2))
+        Me.Left = CInt(intHalfScreenWidth - Me.Width / 2)
+        Me.Top = CInt(intHalfScreenHeight - Me.Height / 2)
     End Sub
 End Class
