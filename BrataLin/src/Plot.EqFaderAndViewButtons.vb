@@ -505,7 +505,7 @@ Partial Public Class Plot
             End If
             CellObj.refresh()
             addr2(idxCLUSTER) = ActiveCell - 25
-            DatSet(76, addr2, Value)
+            DatSet(FTYPid, addr2, Value)
             UpdateP = True
             ' The filter type changes how the other cells of the band are labelled, so the channel
             ' is reloaded after the type is written.

@@ -544,7 +544,7 @@ Partial Public Class Plot
            ' values starting at 25.
            EQIdx(idxCLUSTER) = sender.tabindex - 25
            Validator = "Int_EQT0"
-           DatSet(76, EQIdx, Val)
+           DatSet(FTYPid, EQIdx, Val)
        End If
        ' The plot flags are set even when Updating blocks the write.
        UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or &H80&
