@@ -768,7 +768,7 @@ Partial Module Module1
 
                 ElseIf nTx(1) = 37 And nTx(4) = 37 And nTx(5) = 68 And nTx(6) = 71 Then
 
-                ElseIf nTx(4) = 77 And nTx(5) = EBYPid And nTx(6) = nDatFBXLevelMax Then
+                ElseIf nTx(4) = 77 And nTx(5) = 85 And nTx(6) = 84 Then
 
                 End If
 

@@ -279,7 +279,7 @@ ErrorHandler:
 
         If (strCmd.Count <= 0) Then Exit Sub
 
-        ' Frame layout: 1, then &H25 for write or &H24 for read, then XFRQid, then records each
+        ' Frame layout: 1, then &H25 for write or &H24 for read, then &H7F, then records each
         ' ending in 31, then a checksum byte and 2.
         nPtr = 0
         nRes(nPtr) = 1
@@ -291,7 +291,7 @@ ErrorHandler:
             nRes(nPtr) = &H24
             nPtr = nPtr + 1
         End If
-        nRes(nPtr) = XFRQid
+        nRes(nPtr) = &H7F
         nPtr = nPtr + 1
         ' Each pass builds one record from the head of every list that still has entries; a list
         ' that runs out drops its field from later records. Data left after the other lists empty

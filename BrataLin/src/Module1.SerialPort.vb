@@ -151,10 +151,10 @@ DumpError:
         Next i
 
         ' Removes 32 for every character past the first two, undoing the +32 field offsets before
-        ' masking with XFRQid.
+        ' masking with &H7F.
         nCS = nCS - (Asc(" ") * (Len(str) - 2))
 
-        nCS = nCS And XFRQid
+        nCS = nCS And &H7F
         CalcCS = CByte(nCS)
     End Function
 

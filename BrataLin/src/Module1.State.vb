@@ -653,7 +653,7 @@ Partial Module Module1
         End If
 
         If tempInput < 10 Then
-            tempInput += FTHRid
+            tempInput += 48
         Else
             tempInput += 65 - 10
         End If

@@ -69,13 +69,11 @@ Partial Module Module1
         ElseIf nHex0 = "C" Or nHex0 = "c" Then
             nNum = nNum + 12
         ElseIf nHex0 = "D" Or nHex0 = "d" Then
-            ' SECURITY_BTN_OUTCOMP, OUTMIX and OUTNAME equal 13, 14 and 15, the digit values of D,
-            ' E and F. Changing those constants changes this decoding.
-            nNum = nNum + SECURITY_BTN_OUTCOMP
+            nNum = nNum + 13
         ElseIf nHex0 = "E" Or nHex0 = "e" Then
-            nNum = nNum + SECURITY_BTN_OUTMIX
+            nNum = nNum + 14
         ElseIf nHex0 = "F" Or nHex0 = "f" Then
-            nNum = nNum + SECURITY_BTN_OUTNAME
+            nNum = nNum + 15
         End If
         HexToNum = nNum
         Exit Function
