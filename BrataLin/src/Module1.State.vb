@@ -135,7 +135,7 @@ Partial Module Module1
     '********************************************************************
     ' Graphics Plot Storage
     '********************************************************************
-    Public Filter_G(nGraphChMax, SECURITY_BTN_OUTCOMP - 1, 200) As Single
+    Public Filter_G(nGraphChMax, 12, 200) As Single
     Public FBX_H(nGraphChMax, 200) As Single
     Public SFR_GH_Old(nGraphChMax, 200) As Single
     Public Total_GH(nGraphChMax, 200) As Single
@@ -317,7 +317,7 @@ Partial Module Module1
 
     Public MicPreVal(nDevMax, 19) As Integer
     Public DigitalIOVal(nDevMax, 8) As Integer
-    Public EnetSetupVal(nDevMax, SECURITY_BTN_MUTE - 1) As Integer
+    Public EnetSetupVal(nDevMax, 18) As Integer
     Public WPSetupVal(nDevMax, 2) As Integer
 
     Public DuckerGlobals(nDevMax, 6) As Integer
@@ -695,7 +695,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
 
         m_nMode(nDev) = nMode
-        m_nTime(nDev) = nSec * nCtlMax
+        m_nTime(nDev) = nSec * 1000
 
         Exit Sub
 
