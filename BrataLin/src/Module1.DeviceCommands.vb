@@ -401,7 +401,7 @@ PasswordErr:
         Next
         nOpp.Item(4) = 0
 
-        For i = 0 To nDatFBXWidthMax
+        For i = 0 To nLinkMax - 1
             nArray(i) = m_strLinkName(i)
             If nArray(i) <> "" Then
                 bLinked(i) = True

@@ -464,7 +464,7 @@ DbgErr:
             Next m
         Next n
 
-        For n = 0 To nDatFBXWidthMax
+        For n = 0 To nLinkMax - 1
 
             ' Truncates the stored link name in place, so the module-level m_strLinkName also
             ' loses everything past 32 characters.

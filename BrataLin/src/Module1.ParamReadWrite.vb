@@ -20,8 +20,8 @@ Partial Module Module1
 		Dim i, j As Integer
 		' i runs over devices and j over channels, 0 to 15 each. Each pair that IsLinked accepts
 		' for nID receives the value.
-		For i = 0 To SECURITY_BTN_OUTNAME
-			For j = 0 To SECURITY_BTN_OUTNAME
+		For i = 0 To nDevMax - 1
+			For j = 0 To nChInOutMax - 1
 				If IsLinked(nID, nDev, nCh, i, j) Then
 					If nID = 1 Then
 						' nDat is overwritten by each clamp, so every linked channel after the

@@ -18,7 +18,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
     ndev = m_ndev 'specifies the matrix to program.
     ' The per-channel parameters are scanned for every channel first. The matrix, crossover and
     ' FBX sections below only cover indices 0 to 7.
-    For nChan = 0 To SECURITY_BTN_OUTNAME
+    For nChan = 0 To nChInOutMax - 1
         If (m_nDatMuteSent(ndev, nChan) <> m_nDatMute(ndev, nChan)) Then 'This destination's mute flag changed; program it!
             ' The sent copy is updated before SendControl is called. If the send raises an error,
             ' the value still counts as sent and will not be retried.
@@ -32,7 +32,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             ' value, giving one command with mask 1 + 4 + 32 = 37. 2 ^ n is a Double, so with one
             ' bit per channel the index must stay at or below 30 for the mask to fit an Integer
             ' without overflow.
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatMuteSent(ndev, i) <> m_nDatMute(ndev, i)) And (m_nDatMute(ndev, nChan) = m_nDatMute(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatMuteSent(ndev, i) = m_nDatMute(ndev, i)
@@ -47,7 +47,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatLevelSent(ndev, nChan) = m_nDatLevel(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatLevelSent(ndev, i) <> m_nDatLevel(ndev, i)) And (m_nDatLevel(ndev, nChan) = m_nDatLevel(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatLevelSent(ndev, i) = m_nDatLevel(ndev, i)
@@ -62,7 +62,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatPolaritySent(ndev, nChan) = m_nDatPolarity(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatPolaritySent(ndev, i) <> m_nDatPolarity(ndev, i)) And (m_nDatPolarity(ndev, nChan) = m_nDatPolarity(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatPolaritySent(ndev, i) = m_nDatPolarity(ndev, i)
@@ -77,7 +77,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatDelaySent(ndev, nChan) = m_nDatDelay(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatDelaySent(ndev, i) <> m_nDatDelay(ndev, i)) And (m_nDatDelay(ndev, nChan) = m_nDatDelay(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatDelaySent(ndev, i) = m_nDatDelay(ndev, i)
@@ -92,7 +92,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatBypDelaySent(ndev, nChan) = m_nDatBypDelay(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatBypDelaySent(ndev, i) <> m_nDatBypDelay(ndev, i)) And (m_nDatBypDelay(ndev, nChan) = m_nDatBypDelay(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatBypDelaySent(ndev, i) = m_nDatBypDelay(ndev, i)
@@ -115,7 +115,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                 m_nDatEQTypeSent(ndev, nChan, i) = m_nDatEQType(ndev, nChan, i)
                 'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
                 nFlagIndex = 2 ^ nChan
-                For Ch = nChan + 1 To SECURITY_BTN_OUTNAME
+                For Ch = nChan + 1 To nChInOutMax - 1
                     If ((m_nDatEQFreqSent(ndev, Ch, i) <> m_nDatEQFreq(ndev, Ch, i)) And (m_nDatEQFreq(ndev, nChan, i) = m_nDatEQFreq(ndev, Ch, i))) Or _
                        ((m_nDatEQLevelSent(ndev, Ch, i) <> m_nDatEQLevel(ndev, Ch, i)) And (m_nDatEQLevel(ndev, nChan, i) = m_nDatEQLevel(ndev, Ch, i))) Or _
                        ((m_nDatEQBWSent(ndev, Ch, i) <> m_nDatEQBW(ndev, Ch, i)) And (m_nDatEQBW(ndev, nChan, i) = m_nDatEQBW(ndev, Ch, i))) Or _
@@ -157,7 +157,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                 m_nDatBypEQSent(ndev, nChan, i) = m_nDatBypEQ(ndev, nChan, i)
                 'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
                 nFlagIndex = 2 ^ nChan
-                For Ch = nChan + 1 To SECURITY_BTN_OUTNAME
+                For Ch = nChan + 1 To nChInOutMax - 1
                     ' A joined channel's flag equals the lead's by the first test, so writing the
                     ' lead's value into its sent copy is the same as writing its own.
                     If (m_nDatBypEQ(ndev, nChan, i) = m_nDatBypEQ(ndev, Ch, i)) And (m_nDatBypEQ(ndev, Ch, i) <> m_nDatBypEQSent(ndev, Ch, i)) Then
@@ -188,7 +188,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatCompThreshSent(ndev, nChan) = m_nDatCompThresh(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatCompThreshSent(ndev, i) <> m_nDatCompThresh(ndev, i)) And (m_nDatCompThresh(ndev, nChan) = m_nDatCompThresh(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatCompThreshSent(ndev, i) = m_nDatCompThresh(ndev, i)
@@ -203,7 +203,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatCompAttackSent(ndev, nChan) = m_nDatCompAttack(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatCompAttackSent(ndev, i) <> m_nDatCompAttack(ndev, i)) And (m_nDatCompAttack(ndev, nChan) = m_nDatCompAttack(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatCompAttackSent(ndev, i) = m_nDatCompAttack(ndev, i)
@@ -218,7 +218,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatCompReleaseSent(ndev, nChan) = m_nDatCompRelease(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatCompReleaseSent(ndev, i) <> m_nDatCompRelease(ndev, i)) And (m_nDatCompRelease(ndev, nChan) = m_nDatCompRelease(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatCompReleaseSent(ndev, i) = m_nDatCompRelease(ndev, i)
@@ -233,7 +233,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatCompRatioSent(ndev, nChan) = m_nDatCompRatio(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatCompRatioSent(ndev, i) <> m_nDatCompRatio(ndev, i)) And (m_nDatCompRatio(ndev, nChan) = m_nDatCompRatio(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatCompRatioSent(ndev, i) = m_nDatCompRatio(ndev, i)
@@ -248,7 +248,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             m_nDatBypCompSent(ndev, nChan) = m_nDatBypComp(ndev, nChan)
             'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
             nFlagIndex = 2 ^ nChan
-            For i = nChan + 1 To SECURITY_BTN_OUTNAME
+            For i = nChan + 1 To nChInOutMax - 1
                 If ((m_nDatBypCompSent(ndev, i) <> m_nDatBypComp(ndev, i)) And (m_nDatBypComp(ndev, nChan) = m_nDatBypComp(ndev, i))) Then
                     nFlagIndex = nFlagIndex Or 2 ^ i
                     m_nDatBypCompSent(ndev, i) = m_nDatBypComp(ndev, i)

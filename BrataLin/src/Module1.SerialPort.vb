@@ -469,7 +469,7 @@ DumpError:
         ' is the file layout, so reordering any read shifts every later field.
         If Mid(m_strProductVer(m_nDev), 1, 1) = "5" Then
 
-            For nIndex = 0 To SECURITY_BTN_OUTNAME
+            For nIndex = 0 To nChInOutMax - 1
 
                 m_nDatLevel(m_nDev, nIndex) = FileReadByte(m_nDev)
                 m_nDatPolarity(m_nDev, nIndex) = FileReadByte(m_nDev)
@@ -568,7 +568,7 @@ DumpError:
             ' The mute table starts at fixed offset 3584, no matter where the preceding reads
             ' ended.
             m_nFilePtr = 3584
-            For nIndex = 0 To SECURITY_BTN_OUTNAME
+            For nIndex = 0 To nChInOutMax - 1
 
                 m_nDatMute(m_nDev, nIndex) = FileReadByte(m_nDev)
 

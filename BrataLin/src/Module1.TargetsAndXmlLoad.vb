@@ -810,9 +810,9 @@ EndSub:
             strData = Application.StartupPath & "\\NStartup_" & Config.GetParamStr("Str_Product") & ".ncad"
         End If
 
-        ' Window slots 0 to SECURITY_BTN_MUTE (0 to 19) are reset before reading. Wnd must
+        ' Window slots 0 to nWndMax - 1 (0 to 19) are reset before reading. Wnd must
         ' therefore hold at least 20 entries.
-        For a As Integer = 0 To SECURITY_BTN_MUTE
+        For a As Integer = 0 To nWndMax - 1
             Wnd(a).Init(a)
         Next
 
