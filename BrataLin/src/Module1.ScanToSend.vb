@@ -166,7 +166,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                     End If
                 Next Ch
                 'Now program this destination's EQ bypass flag to all appropriate destinations
-                SendControl(SECURITY_BTN_MUTE, 2 ^ ndev, nFlagIndex, i, m_nDatBypEQ(ndev, nChan, i), 0, 0, 0)
+                SendControl(19, 2 ^ ndev, nFlagIndex, i, m_nDatBypEQ(ndev, nChan, i), 0, 0, 0)
             End If
         Next i
         ' The name comparison is made on the stored strings before encoding, so only a change in
@@ -195,7 +195,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                 End If
             Next i
             'Now program this destination's COMP THRESH value to all appropriate destinations
-            SendControl(SECURITY_BTN_OUTMIX, 2 ^ ndev, nFlagIndex, 0, m_nDatCompThresh(ndev, nChan), 0, 0, 0)
+            SendControl(14, 2 ^ ndev, nFlagIndex, 0, m_nDatCompThresh(ndev, nChan), 0, 0, 0)
             bTrig = True
         End If
 
@@ -210,7 +210,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                 End If
             Next i
             'Now program this destination's COMP ATTACK value to all appropriate destinations
-            SendControl(SECURITY_BTN_OUTNAME, 2 ^ ndev, nFlagIndex, 0, m_nDatCompAttack(ndev, nChan), 0, 0, 0)
+            SendControl(15, 2 ^ ndev, nFlagIndex, 0, m_nDatCompAttack(ndev, nChan), 0, 0, 0)
             bTrig = True
         End If
 
@@ -341,7 +341,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                     End If
                 Next nOut
                 'Now program this destination's x-pen SLOPE value to all appropriate destinations
-                SendControl(SECURITY_BTN_OUTCOMP, 2 ^ ndev, nFlagIndex, i, m_nDatXSlope(ndev, nChan, i), 0, 0, 0)
+                SendControl(13, 2 ^ ndev, nFlagIndex, i, m_nDatXSlope(ndev, nChan, i), 0, 0, 0)
                 bTrig = True
             End If
 

@@ -498,13 +498,13 @@ ErrorHandler:
         Dim MF As Double
         Dim xWidth As Double
 
-        xKreso = DatRd(nAccessFuncNum, m_nDev, nCh, nFBX)
+        xKreso = DatRd(25, m_nDev, nCh, nFBX)
         'make sure its ok
 
-        xK = 2 ^ ((DatRd(COMMAND_TX_BLOCK, m_nDev, nCh, nFBX) + 1) / 200)
+        xK = 2 ^ ((DatRd(26, m_nDev, nCh, nFBX) + 1) / 200)
         ' The raw bandwidth plus one is in hundredths of an octave and becomes Q = 2^(N/2) / (2^N
         ' - 1). Raw 99 gives N = 1 and Q about 1.414, and the default 9 gives Q about 14.4.
-        xK = xK / ((2 ^ ((DatRd(COMMAND_TX_BLOCK, m_nDev, nCh, nFBX) + 1) / 100)) - 1)
+        xK = xK / ((2 ^ ((DatRd(26, m_nDev, nCh, nFBX) + 1) / 100)) - 1)
         xKk = xK ^ 2
         ' At nFreq equal to xKreso the response below reduces to the level minus 84 dB. So 84 is
         ' flat and returns 0 at once, and 60 gives a 24 dB cut.

@@ -142,8 +142,8 @@ Partial Module Module1
 				End If
 				
 				'xover slope
-				If m_nDatXSlope(nDev, i, j) > DatMaxs(SECURITY_BTN_OUTCOMP, nDev, i, j) Then
-					m_nDatXSlope(nDev, i, j) = DatMaxs(SECURITY_BTN_OUTCOMP, nDev, i, j)
+				If m_nDatXSlope(nDev, i, j) > DatMaxs(13, nDev, i, j) Then
+					m_nDatXSlope(nDev, i, j) = DatMaxs(13, nDev, i, j)
 				ElseIf m_nDatXSlope(nDev, i, j) < 0 Then 
 					m_nDatXSlope(nDev, i, j) = 0
 				End If
