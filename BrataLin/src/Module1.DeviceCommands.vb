@@ -35,8 +35,8 @@ Partial Module Module1
         xmlDoc.Load(New IO.StringReader(sTemp))
 
         XmlCreateElement(xmlDoc, "Format", "NConfig", xmlDoc.DocumentElement)
-        XmlCreateElement(xmlDoc, strUsrVersion, "1.00", xmlDoc.DocumentElement)
-        root = XmlCreateElement(xmlDoc, strUsrSystem, "", xmlDoc.DocumentElement)
+        XmlCreateElement(xmlDoc, cSys.strVersion, "1.00", xmlDoc.DocumentElement)
+        root = XmlCreateElement(xmlDoc, cSys.strSystem, "", xmlDoc.DocumentElement)
         ' Each config parameter becomes one child of System, named by its title and holding its
         ' raw value.
         For n = 0 To Config.strParam.Count - 1
@@ -76,8 +76,8 @@ Partial Module Module1
         xmlDoc.Load(New IO.StringReader(sTemp))
 
         XmlCreateElement(xmlDoc, "Format", "NData", xmlDoc.DocumentElement)
-        XmlCreateElement(xmlDoc, strUsrVersion, "1.00", xmlDoc.DocumentElement)
-        temp_System = XmlCreateElement(xmlDoc, strUsrSystem, "", xmlDoc.DocumentElement)
+        XmlCreateElement(xmlDoc, cSys.strVersion, "1.00", xmlDoc.DocumentElement)
+        temp_System = XmlCreateElement(xmlDoc, cSys.strSystem, "", xmlDoc.DocumentElement)
         temp_Audio = XmlCreateElement(xmlDoc, "Audio", "", xmlDoc.DocumentElement)
         ' Layout is Format, Version, System (device parameters), then Audio with one element per
         ' input and then per output.
@@ -86,13 +86,13 @@ Partial Module Module1
         Next n
         ' Channel elements are numbered from 1 (In1, In2, ...) while Dat indexes from 0.
         For nCh = 0 To DatSys(nDev).GetParamInt("Int_ChInCount") - 1
-            root = XmlCreateElement(xmlDoc, strUsrIn & sys.NumToStr(nCh + 1), "", temp_Audio)
+            root = XmlCreateElement(xmlDoc, cSys.strIn & sys.NumToStr(nCh + 1), "", temp_Audio)
             For n = 0 To Dat(nDev, 0, nCh).strParam.Count - 1
                 XmlCreateElement(xmlDoc, Dat(nDev, 0, nCh).GetParamTitle(n), Dat(nDev, 0, nCh).GetParamRaw(n), root)
             Next n
         Next nCh
         For nCh = 0 To DatSys(nDev).GetParamInt("Int_ChOutCount") - 1
-            temp = XmlCreateElement(xmlDoc, strUsrOut & sys.NumToStr(nCh + 1), "", temp_Audio)
+            temp = XmlCreateElement(xmlDoc, cSys.strOut & sys.NumToStr(nCh + 1), "", temp_Audio)
             For n = 0 To Dat(nDev, 1, nCh).strParam.Count - 1
                 XmlCreateElement(xmlDoc, Dat(nDev, 1, nCh).GetParamTitle(n), Dat(nDev, 1, nCh).GetParamRaw(n), temp)
             Next n

@@ -714,7 +714,7 @@ EndSub:
                             ' Channel element names are "In" or "Out" followed by a 1-based
                             ' channel number. "In3" gives IO 0, channel 2, and "Out12" gives IO 1,
                             ' channel 11. A bare "In" or "Out" with no number does not match.
-                            If CType(strPath.Item(2), String).Length >= 3 And sys.SubString(CType(strPath.Item(2), String), 0, 2) = strUsrIn Then
+                            If CType(strPath.Item(2), String).Length >= 3 And sys.SubString(CType(strPath.Item(2), String), 0, 2) = cSys.strIn Then
                                 nIO = 0
                                 nCh = sys.StrToInt32(sys.SubString(CType(strPath.Item(2), String), 2, -1)) - 1
                                 ' Parameters whose module is not loaded are ignored. Those that
@@ -728,7 +728,7 @@ EndSub:
                                     bAudioData = True
                                 End If
                             End If
-                            If CType(strPath.Item(2), String).Length >= 4 And sys.SubString(CType(strPath.Item(2), String), 0, 3) = strUsrOut Then
+                            If CType(strPath.Item(2), String).Length >= 4 And sys.SubString(CType(strPath.Item(2), String), 0, 3) = cSys.strOut Then
                                 nIO = 1
                                 nCh = sys.StrToInt32(sys.SubString(CType(strPath.Item(2), String), 3, -1)) - 1
                                 If ModIdx(DatInfo.GetModFromTitle(CType(strPath.Item(3), String))) >= 0 Then
@@ -972,7 +972,7 @@ EndSub:
         elem = XmlCreateElement(doc, "Format", "NCAD", root)
         ' These Format and Version values are the ones XmlCADOpen requires when reading the file
         ' back.
-        elem = XmlCreateElement(doc, strUsrVersion, "1.00", root)
+        elem = XmlCreateElement(doc, cSys.strVersion, "1.00", root)
 
         elemWindows = XmlCreateElement(doc, "Own", "", root)
         elemControls = XmlCreateElement(doc, "Child", "", root)
