@@ -26,20 +26,20 @@ Partial Module Module1
 					If nID = 1 Then
 						' nDat is overwritten by each clamp, so every linked channel after the
 						' first receives the already clamped value.
-						If CDbl(nDat) > 1 Then nDat = "1"
+						If CDbl(nDat) > nDatMuteMax Then nDat = CStr(nDatMuteMax)
 						m_nDatMute(i, j) = CInt(nDat)
 					End If
 					If nID = 2 Then
 						If CDbl(nDat) > nDatLevelMax Then nDat = CStr(nDatLevelMax)
 						m_nDatLevel(i, j) = CInt(nDat)
 					ElseIf nID = 3 Then 
-						If CDbl(nDat) > 1 Then nDat = "1"
+						If CDbl(nDat) > nDatPolarityMax Then nDat = CStr(nDatPolarityMax)
 						m_nDatPolarity(i, j) = CInt(nDat)
 					ElseIf nID = 4 Then 
 						If CDbl(nDat) > DatMaxs(4, nDev) Then nDat = CStr(DatMaxs(4, nDev))
 						m_nDatDelay(i, j) = CInt(nDat)
 					ElseIf nID = 5 Then 
-						If CDbl(nDat) > 2 Then nDat = "2"
+						If CDbl(nDat) > nDatEQTypeMax Then nDat = CStr(nDatEQTypeMax)
 						m_nDatEQType(i, j, nSubCh) = CInt(nDat)
 					ElseIf nID = 6 Then 
 						If CDbl(nDat) > nDatEQLevelMax Then nDat = CStr(nDatEQLevelMax)
@@ -51,13 +51,13 @@ Partial Module Module1
 						If CDbl(nDat) > nDatEQBWMax Then nDat = CStr(nDatEQBWMax)
 						m_nDatEQBW(i, j, nSubCh) = CInt(nDat)
 					ElseIf nID = 14 Then 
-						If CDbl(nDat) > 80 Then nDat = CStr(80)
+						If CDbl(nDat) > nDatThreshMax Then nDat = CStr(nDatThreshMax)
 						m_nDatCompThresh(i, j) = CInt(nDat)
 					ElseIf nID = 15 Then 
 						If CDbl(nDat) > nDatAttackMax Then nDat = CStr(nDatAttackMax)
 						m_nDatCompAttack(i, j) = CInt(nDat)
 					ElseIf nID = 16 Then 
-						If CDbl(nDat) > 4 Then nDat = CStr(4)
+						If CDbl(nDat) > nDatReleaseMax Then nDat = CStr(nDatReleaseMax)
 						m_nDatCompRelease(i, j) = CInt(nDat)
 					ElseIf nID = 17 Then 
 						If CDbl(nDat) > nDatRatioMax Then nDat = CStr(nDatRatioMax)
@@ -72,7 +72,7 @@ Partial Module Module1
 						If CDbl(nDat) > 1 Then nDat = "1"
 						m_nDatBypComp(i, j) = CInt(nDat)
 					ElseIf nID = 23 Then 
-						If CDbl(nDat) > 1 Then nDat = "1"
+						If CDbl(nDat) > nDatFBXTypeMax Then nDat = CStr(nDatFBXTypeMax)
 						m_nDatFBXType(i, j, nSubCh) = CInt(nDat)
 					ElseIf nID = 24 Then 
 						If CDbl(nDat) > nDatFBXLevelMax Then nDat = CStr(nDatFBXLevelMax)
@@ -87,16 +87,16 @@ Partial Module Module1
 						If CDbl(nDat) > 1 Then nDat = "1"
 						m_nDatBypFBX(i, j) = CInt(nDat)
 					ElseIf nID = 28 Then 
-						If CDbl(nDat) > 5 Then nDat = CStr(5)
+						If CDbl(nDat) > nDatFBXThreshMax Then nDat = CStr(nDatFBXThreshMax)
 						m_nDatFBXThresh(i, j) = CInt(nDat)
 					ElseIf nID = 29 Then 
-						If CDbl(nDat) > 4 Then nDat = CStr(4)
+						If CDbl(nDat) > nDatFBXSenseMax Then nDat = CStr(nDatFBXSenseMax)
 						m_nDatFBXSense(i, j) = CInt(nDat)
 					ElseIf nID = 30 Then 
-						If CDbl(nDat) > 4 Then nDat = CStr(4)
+						If CDbl(nDat) > nDatFBXPersistMax Then nDat = CStr(nDatFBXPersistMax)
 						m_nDatFBXPersist(i, j) = CInt(nDat)
 					ElseIf nID = 32 Then 
-						If CDbl(nDat) > 80 Then nDat = CStr(80)
+						If CDbl(nDat) > nDatFBXDepthMax Then nDat = CStr(nDatFBXDepthMax)
 						m_nDatFBXDepth(i, j) = CInt(nDat)
 					ElseIf nID = 33 Then 
 						If CDbl(nDat) > nDatFBXWidthMax Then nDat = CStr(nDatFBXWidthMax)
@@ -188,9 +188,9 @@ ErrHand:
 			DatMaxs = nDatSourceMax
 		ElseIf nID = 11 Then 
 			If ProductStr(nDev) = "DHP" Then
-				DatMaxs = 4
+				DatMaxs = nDatDHPXTypeMax
 			Else
-				DatMaxs = 3
+				DatMaxs = nDatXTypeMax
 			End If
 		ElseIf nID = 13 Then 
 			' The 23-step slope range applies only to a "DHP" unit set to an FIR crossover. All
@@ -198,7 +198,7 @@ ErrHand:
 			If ProductStr(nDev) = "DHP" And DatRd(11, nDev, nCh, nSubCh) = XTYPE.XTYPE_FIR Then
 				DatMaxs = nDatFIRXSlopeMax
 			Else 
-				DatMaxs = 7
+				DatMaxs = nDatXSlopeMax
 			End If
 		End If
 		Exit Function
@@ -232,19 +232,19 @@ ErrHand:
 			nVal = m_nDatPeak(nDev, nCh)
 		ElseIf nID = 1 Then 
 			nVal = m_nDatMute(nDev, nCh)
-			If nVal > 1 Then nVal = 1
+			If nVal > nDatMuteMax Then nVal = nDatMuteMax
 		ElseIf nID = 2 Then 
 			nVal = m_nDatLevel(nDev, nCh)
 			If nVal > nDatLevelMax Then nVal = nDatLevelMax
 		ElseIf nID = 3 Then 
 			nVal = m_nDatPolarity(nDev, nCh)
-			If nVal > 1 Then nVal = 1
+			If nVal > nDatPolarityMax Then nVal = nDatPolarityMax
 		ElseIf nID = 4 Then 
 			nVal = m_nDatDelay(nDev, nCh)
 			If nVal > DatMaxs(4, nDev) Then nVal = DatMaxs(4, nDev)
 		ElseIf nID = 5 Then 
 			nVal = m_nDatEQType(nDev, nCh, nSubCh)
-			If nVal > 2 Then nVal = 2
+			If nVal > nDatEQTypeMax Then nVal = nDatEQTypeMax
 		ElseIf nID = 6 Then 
 			nVal = m_nDatEQLevel(nDev, nCh, nSubCh)
 			If nVal > nDatEQLevelMax Then nVal = nDatEQLevelMax
@@ -265,13 +265,13 @@ ErrHand:
 			End If
 		ElseIf nID = 14 Then 
 			nVal = m_nDatCompThresh(nDev, nCh)
-			If nVal > 80 Then nVal = 80
+			If nVal > nDatThreshMax Then nVal = nDatThreshMax
 		ElseIf nID = 15 Then 
 			nVal = m_nDatCompAttack(nDev, nCh)
 			If nVal > nDatAttackMax Then nVal = nDatAttackMax
 		ElseIf nID = 16 Then 
 			nVal = m_nDatCompRelease(nDev, nCh)
-			If nVal > 4 Then nVal = 4
+			If nVal > nDatReleaseMax Then nVal = nDatReleaseMax
 		ElseIf nID = 17 Then 
 			nVal = m_nDatCompRatio(nDev, nCh)
 			If nVal > nDatRatioMax Then nVal = nDatRatioMax
@@ -283,7 +283,7 @@ ErrHand:
 			nVal = m_nDatBypComp(nDev, nCh)
 		ElseIf nID = 23 Then 
 			nVal = m_nDatFBXType(nDev, nCh, nSubCh)
-			If nVal > 1 Then nVal = 1
+			If nVal > nDatFBXTypeMax Then nVal = nDatFBXTypeMax
 		ElseIf nID = 24 Then 
 			nVal = m_nDatFBXLevel(nDev, nCh, nSubCh)
 			If nVal > nDatFBXLevelMax Then nVal = nDatFBXLevelMax
@@ -297,16 +297,16 @@ ErrHand:
 			nVal = m_nDatBypFBX(nDev, nCh)
 		ElseIf nID = 28 Then 
 			nVal = m_nDatFBXThresh(nDev, nCh)
-			If nVal > 5 Then nVal = 5
+			If nVal > nDatFBXThreshMax Then nVal = nDatFBXThreshMax
 		ElseIf nID = 29 Then 
 			nVal = m_nDatFBXSense(nDev, nCh)
-			If nVal > 4 Then nVal = 4
+			If nVal > nDatFBXSenseMax Then nVal = nDatFBXSenseMax
 		ElseIf nID = 30 Then 
 			nVal = m_nDatFBXPersist(nDev, nCh)
-			If nVal > 4 Then nVal = 4
+			If nVal > nDatFBXPersistMax Then nVal = nDatFBXPersistMax
 		ElseIf nID = 32 Then 
 			nVal = m_nDatFBXDepth(nDev, nCh)
-			If nVal > 80 Then nVal = 80
+			If nVal > nDatFBXDepthMax Then nVal = nDatFBXDepthMax
 		ElseIf nID = 33 Then 
 			nVal = m_nDatFBXWidth(nDev, nCh)
 			If nVal > nDatFBXWidthMax Then nVal = nDatFBXWidthMax
@@ -331,7 +331,7 @@ ErrHand:
 			nVal = m_nDatXSlope(nDev, nCh, nSubCh)
 			If nVal > DatMaxs(13, nDev, nCh, nSubCh) Then nVal = DatMaxs(13, nDev, nCh, nSubCh)
 			' Crossover type 2 forces the slope read back to be odd. A stored 6 reads as 7.
-			If m_nDatXType(nDev, nCh, nSubCh) = 2 Then nVal = nVal Or 1
+			If m_nDatXType(nDev, nCh, nSubCh) = XTYPE.XTYPE_LR Then nVal = nVal Or 1
 		ElseIf nID = 21 Then 
 			nVal = m_nDatBypXOver(nDev, nCh, nSubCh)
 		End If
