@@ -25,8 +25,8 @@ Partial Module Module1
 			Next j
 			
 			'mute
-			If m_nDatMute(nDev, i) > 1 Then
-				m_nDatMute(nDev, i) = 1
+			If m_nDatMute(nDev, i) > nDatMuteMax Then
+				m_nDatMute(nDev, i) = nDatMuteMax
 			ElseIf m_nDatMute(nDev, i) < 0 Then 
 				m_nDatMute(nDev, i) = 0
 			End If
@@ -39,8 +39,8 @@ Partial Module Module1
 			End If
 			
 			'polarity
-			If m_nDatPolarity(nDev, i) > 1 Then
-				m_nDatPolarity(nDev, i) = 1
+			If m_nDatPolarity(nDev, i) > nDatPolarityMax Then
+				m_nDatPolarity(nDev, i) = nDatPolarityMax
 			ElseIf m_nDatPolarity(nDev, i) < 0 Then 
 				m_nDatPolarity(nDev, i) = 0
 			End If
@@ -54,8 +54,8 @@ Partial Module Module1
 			
 			For j = 0 To 8
 				'EQ type
-				If m_nDatEQType(nDev, i, j) > 2 Then
-					m_nDatEQType(nDev, i, j) = 2
+				If m_nDatEQType(nDev, i, j) > nDatEQTypeMax Then
+					m_nDatEQType(nDev, i, j) = nDatEQTypeMax
 				ElseIf m_nDatEQType(nDev, i, j) < 0 Then 
 					m_nDatEQType(nDev, i, j) = 0
 				End If
@@ -88,8 +88,8 @@ Partial Module Module1
 			Next j
 			
 			'comp thresh
-			If m_nDatCompThresh(nDev, i) > 80 Then
-				m_nDatCompThresh(nDev, i) = 80
+			If m_nDatCompThresh(nDev, i) > nDatThreshMax Then
+				m_nDatCompThresh(nDev, i) = nDatThreshMax
 			ElseIf m_nDatCompThresh(nDev, i) < 0 Then 
 				m_nDatCompThresh(nDev, i) = 0
 			End If
@@ -102,8 +102,8 @@ Partial Module Module1
 			End If
 			
 			'comp release
-			If m_nDatCompRelease(nDev, i) > 4 Then
-				m_nDatCompRelease(nDev, i) = 4
+			If m_nDatCompRelease(nDev, i) > nDatReleaseMax Then
+				m_nDatCompRelease(nDev, i) = nDatReleaseMax
 			ElseIf m_nDatCompRelease(nDev, i) < 0 Then 
 				m_nDatCompRelease(nDev, i) = 0
 			End If
@@ -153,8 +153,8 @@ Partial Module Module1
 		For i = 0 To 8
 			For j = 0 To 8
 				'fbx type
-				If m_nDatFBXType(nDev, i, j) > 1 Then
-					m_nDatFBXType(nDev, i, j) = 1
+				If m_nDatFBXType(nDev, i, j) > nDatFBXTypeMax Then
+					m_nDatFBXType(nDev, i, j) = nDatFBXTypeMax
 				ElseIf m_nDatFBXType(nDev, i, j) < 0 Then 
 					m_nDatFBXType(nDev, i, j) = 0
 				End If
@@ -167,15 +167,15 @@ Partial Module Module1
 				End If
 				
 				'fbx freq
-				If m_nDatFBXFreq(nDev, i, j) > 20000 Then
-					m_nDatFBXFreq(nDev, i, j) = 20000
+				If m_nDatFBXFreq(nDev, i, j) > nDatFBXFreqMax Then
+					m_nDatFBXFreq(nDev, i, j) = nDatFBXFreqMax
 				ElseIf m_nDatFBXFreq(nDev, i, j) < 20 Then 
 					m_nDatFBXFreq(nDev, i, j) = 0
 				End If
 				
 				'fbx type
-				If m_nDatFBXType(nDev, i, j) > 1 Then
-					m_nDatFBXType(nDev, i, j) = 1
+				If m_nDatFBXType(nDev, i, j) > nDatFBXTypeMax Then
+					m_nDatFBXType(nDev, i, j) = nDatFBXTypeMax
 				ElseIf m_nDatFBXType(nDev, i, j) < 0 Then 
 					m_nDatFBXType(nDev, i, j) = 0
 				End If
@@ -188,29 +188,29 @@ Partial Module Module1
 				End If
 				
 				'fbx thresh
-				If m_nDatFBXThresh(nDev, i) > 5 Then
-					m_nDatFBXThresh(nDev, i) = 5
+				If m_nDatFBXThresh(nDev, i) > nDatFBXThreshMax Then
+					m_nDatFBXThresh(nDev, i) = nDatFBXThreshMax
 				ElseIf m_nDatFBXThresh(nDev, i) < 0 Then 
 					m_nDatFBXThresh(nDev, i) = 0
 				End If
 				
 				'fbx sense
-				If m_nDatFBXSense(nDev, i) > 4 Then
-					m_nDatFBXSense(nDev, i) = 4
+				If m_nDatFBXSense(nDev, i) > nDatFBXSenseMax Then
+					m_nDatFBXSense(nDev, i) = nDatFBXSenseMax
 				ElseIf m_nDatFBXSense(nDev, i) < 0 Then 
 					m_nDatFBXSense(nDev, i) = 0
 				End If
 				
 				'fbx persist
-				If m_nDatFBXPersist(nDev, i) > 4 Then
-					m_nDatFBXPersist(nDev, i) = 4
+				If m_nDatFBXPersist(nDev, i) > nDatFBXPersistMax Then
+					m_nDatFBXPersist(nDev, i) = nDatFBXPersistMax
 				ElseIf m_nDatFBXPersist(nDev, i) < 0 Then 
 					m_nDatFBXPersist(nDev, i) = 0
 				End If
 				
 				'fbx depth
-				If m_nDatFBXDepth(nDev, i) > 80 Then
-					m_nDatFBXDepth(nDev, i) = 80
+				If m_nDatFBXDepth(nDev, i) > nDatFBXDepthMax Then
+					m_nDatFBXDepth(nDev, i) = nDatFBXDepthMax
 				ElseIf m_nDatFBXDepth(nDev, i) < 0 Then 
 					m_nDatFBXDepth(nDev, i) = 0
 				End If
