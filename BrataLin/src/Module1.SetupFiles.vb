@@ -325,11 +325,11 @@ ErrorHandler:
                 m_nDatEQType(nDev, i, j) = 0
                 m_nDatEQLevel(nDev, i, j) = nDatEQLevelNull
                 m_nDatEQFreq(nDev, i, j) = nDatFreqNull
-                m_nDatEQBW(nDev, i, j) = 31
+                m_nDatEQBW(nDev, i, j) = nDatEQBWNull
             Next j
-            m_nDatCompThresh(nDev, i) = 40
-            m_nDatCompAttack(nDev, i) = 16
-            m_nDatCompRelease(nDev, i) = 2
+            m_nDatCompThresh(nDev, i) = nDatThreshNull
+            m_nDatCompAttack(nDev, i) = nDatAttackNull
+            m_nDatCompRelease(nDev, i) = nDatReleaseNull
             m_nDatCompRatio(nDev, i) = 0
             m_nDatBypComp(nDev, i) = 0
         Next i
@@ -344,7 +344,7 @@ ErrorHandler:
                 m_nDatBypXOver(nDev, i, j) = 0
                 m_nDatXType(nDev, i, j) = 0
                 m_nDatXFreq(nDev, i, j) = nDatFreqNull
-                m_nDatXSlope(nDev, i, j) = 3
+                m_nDatXSlope(nDev, i, j) = nDatXSlopeNull
             Next j
         Next i
         For i = 0 To 7
@@ -353,16 +353,16 @@ ErrorHandler:
                 If j < 6 Then m_nDatFBXType(nDev, i, j) = 0 Else m_nDatFBXType(nDev, i, j) = 1
                 m_nDatFBXLevel(nDev, i, j) = nDatFBXLevelMax
                 m_nDatFBXFreq(nDev, i, j) = 0
-                m_nDatFBXBW(nDev, i, j) = 9
+                m_nDatFBXBW(nDev, i, j) = nDatFBXBWNull
                 ' The sent type starts equal to the type.
                 m_nDatFBXTypeSent(nDev, i, j) = m_nDatFBXType(nDev, i, j)
                 m_bFBXSetup(nDev, i) = False
             Next j
-            m_nDatFBXWidth(nDev, i) = 9
-            m_nDatFBXDepth(nDev, i) = 20
-            m_nDatFBXThresh(nDev, i) = 3
-            m_nDatFBXSense(nDev, i) = 2
-            m_nDatFBXPersist(nDev, i) = 2
+            m_nDatFBXWidth(nDev, i) = nDatFBXWidthNull
+            m_nDatFBXDepth(nDev, i) = nDatFBXDepthNull
+            m_nDatFBXThresh(nDev, i) = nDatFBXThreshNull
+            m_nDatFBXSense(nDev, i) = nDatFBXSenseNull
+            m_nDatFBXPersist(nDev, i) = nDatFBXPersistNull
             m_nDatFBXLock(nDev, i) = 1
             m_nDatBypFBX(nDev, i) = 1
         Next i
