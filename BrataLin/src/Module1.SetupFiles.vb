@@ -589,7 +589,7 @@ ErrorHandler:
             alphaK2 = alpha ^ 2
             ' Peaking levels are in quarter-decibel steps about 120. 160 gives a +10 dB peak at
             ' xKreso, and 120 is flat.
-            xAv = 10 ^ ((xWidth - 120) / 4 / 20)
+            xAv = 10 ^ ((xWidth - nDatEQLevelNull) / 4 / 20)
         Else
             'use shelf
             If DatRd(8, m_nDev, nCh, nEQ) Then
@@ -599,7 +599,7 @@ ErrorHandler:
             End If
             ' The shelf factor is squared in the response, so shelves use the same quarter-decibel
             ' scale: 160 gives +10 dB on the shelved side.
-            xAv = 10 ^ ((xWidth - 120) / 4 / 40)
+            xAv = 10 ^ ((xWidth - nDatEQLevelNull) / 4 / 40)
         End If
 
         ' Unity gain is flat at every frequency, and returning here also skips the logarithm.
