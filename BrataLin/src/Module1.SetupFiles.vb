@@ -547,8 +547,8 @@ ErrorHandler:
         Dim xW As Double
         Dim xWphi As Double
         Dim xGain As Double
-        Dim xGainBW As Double
-        Dim xWidth As Double
+        Dim xBW As Double
+        Dim xLevel As Double
         Dim alpha As Double
         Dim alphaK2 As Double
         Dim arg As ArrayList
@@ -578,18 +578,16 @@ ErrorHandler:
         ' evaluated at 1000.
         xKreso = DatGet(strData, arg) + 20 'make sure its right frequency
         strData = "Int_EQB0"
-        xGainBW = DatGet(strData, arg)
+        xBW = DatGet(strData, arg)
         strData = "Int_EQL0"
-        ' xGainBW holds the bandwidth read and xWidth the level read, and the formulas below use
-        ' them that way.
-        xWidth = DatGet(strData, arg)
+        xLevel = DatGet(strData, arg)
         If nType = 0 Then
-            alpha = 2 ^ ((xGainBW + 1) / 200)
-            alpha = alpha / (2 ^ ((xGainBW + 1) / 100) - 1)
+            alpha = 2 ^ ((xBW + 1) / 200)
+            alpha = alpha / (2 ^ ((xBW + 1) / 100) - 1)
             alphaK2 = alpha ^ 2
             ' Peaking levels are in quarter-decibel steps about 120. 160 gives a +10 dB peak at
             ' xKreso, and 120 is flat.
-            xAv = 10 ^ ((xWidth - nDatEQLevelNull) / 4 / 20)
+            xAv = 10 ^ ((xLevel - nDatEQLevelNull) / 4 / 20)
         Else
             'use shelf
             If DatRd(8, m_nDev, nCh, nEQ) Then
@@ -599,7 +597,7 @@ ErrorHandler:
             End If
             ' The shelf factor is squared in the response, so shelves use the same quarter-decibel
             ' scale: 160 gives +10 dB on the shelved side.
-            xAv = 10 ^ ((xWidth - nDatEQLevelNull) / 4 / 40)
+            xAv = 10 ^ ((xLevel - nDatEQLevelNull) / 4 / 40)
         End If
 
         ' Unity gain is flat at every frequency, and returning here also skips the logarithm.
