@@ -122,7 +122,7 @@ Partial Module Module1
                 'find the beginning of the first packet of data
                 nSentBytes = 0
                 For i = 0 To nTxPtr - 1
-                    If nTx(i) = 2 Then
+                    If nTx(i) = nPortEndHeader Then
                         nStartByte = i + 1
 
                         PortTx(nStartByte) 'send command
@@ -198,7 +198,7 @@ Partial Module Module1
             nReplyIO = nReplyCh = nAux = nMute = nVol = 0
 
             For i = 0 To nRxPtr - 1
-                If (nRx(i) = 2) Then
+                If (nRx(i) = nPortEndHeader) Then
                     If bCommError Then
                         bCommError = False
                         If ResetAllDone Then
@@ -212,7 +212,7 @@ Partial Module Module1
                     nStartByte = i + 1
 
                     'handle multiple startbytes for now
-                    If nRx(0) = 1 Then
+                    If nRx(0) = nPortStartHeader Then
                         'block below proc valid reply from unit
                         ConnectStatus = 1
 
@@ -246,10 +246,10 @@ Partial Module Module1
                                 cmdTokenVal = nRx(s)
                                 s = s + 1
 
-                                If (cmdTokenVal >= 3 And cmdTokenVal < 8) Then
+                                If (cmdTokenVal >= nPortCmdHeader And cmdTokenVal < nPortTargetDevHeader) Then
 
                                     Dim nCmdLen As Integer
-                                    nCmdLen = (cmdTokenVal - 3) + 4
+                                    nCmdLen = (cmdTokenVal - nPortCmdHeader) + 4
 
                                     If s + nCmdLen - 1 > UBound(nRx) Then Exit Do
                                     strResp = "" 'clear it out so it won't hang around as in ACON!
@@ -272,26 +272,26 @@ Partial Module Module1
 
 
 
-                                ElseIf (cmdTokenVal >= 9 And cmdTokenVal <= 12 And s > UBound(nRx)) Then
+                                ElseIf (cmdTokenVal >= nPortTargetIOHeader And cmdTokenVal <= nPortTargetColHeader And s > UBound(nRx)) Then
                                     Exit Do
-                                ElseIf (cmdTokenVal = 9) Then
+                                ElseIf (cmdTokenVal = nPortTargetIOHeader) Then
                                     nReplyIO = sys.ConvAscToNum(nRx, s, 1)
                                     s = s + 1
-                                ElseIf (cmdTokenVal = 10) Then
+                                ElseIf (cmdTokenVal = nPortTargetChHeader) Then
                                     nReplyCh = sys.ConvAscToNum(nRx, s, 1)
                                     s = s + 1
 
-                                ElseIf (cmdTokenVal = 11) Then
+                                ElseIf (cmdTokenVal = nPortTargetAuxHeader) Then
                                     nAux = sys.ConvAscToNum(nRx, s, 1)
                                     s = s + 1
 
-                                ElseIf (cmdTokenVal = 12) Then
+                                ElseIf (cmdTokenVal = nPortTargetColHeader) Then
                                     nMute = sys.ConvAscToNum(nRx, s, 1)
                                     s = s + 1
 
-                                ElseIf (cmdTokenVal >= 16 And cmdTokenVal < 31) Then 'VOL, show as Int
+                                ElseIf (cmdTokenVal >= nPortDatHeader And cmdTokenVal < nPortProcHeader) Then 'VOL, show as Int
                                     Dim nDataLen As Integer
-                                    nDataLen = cmdTokenVal - 16 + 1
+                                    nDataLen = cmdTokenVal - nPortDatHeader + 1
                                     If s + nDataLen - 1 > UBound(nRx) Then Exit Do
                                     nVol = sys.ConvAscToNum(nRx, s, nDataLen)
                                     s = s + nDataLen
@@ -300,7 +300,7 @@ Partial Module Module1
                                         LastLoadRX = nVol
 
                                     End If
-                                ElseIf (cmdTokenVal = 31) Then 'VOL, show as Str
+                                ElseIf (cmdTokenVal = nPortProcHeader) Then 'VOL, show as Str
                                     If (strResp = "%PN0") Then
                                         If nAux >= 0 AndAlso nAux < Len(strProgNameReg) Then
                                             strProgNameReg = strProgNameReg.Insert(nAux, Convert.ToString(sys.CharDecode(nVol)))
@@ -686,22 +686,22 @@ Partial Module Module1
         End If
 
         For i = 0 To nTxPtr - 1
-            If nTx(i) = 1 Then
+            If nTx(i) = nPortStartHeader Then
                 nStartByte = i
             End If
 
             'find end of command
-            If nTx(i) = 2 Then
+            If nTx(i) = nPortEndHeader Then
                 If i - nStartByte + 1 = nSize And [Chr](nTx(4)) <> "%" Then
                     'its the same size
                     bPasses = True
                     For j = 0 To nSize - 1
                         nByte = nTxBuf(j)
-                        If nByte < 32 And nByte <> 16 Then
+                        If nByte < 32 And nByte <> nPortDatHeader Then
                             bActive = True
                         End If
 
-                        If nByte >= 16 And nByte <= 31 Then
+                        If nByte >= nPortDatHeader And nByte <= nPortProcHeader Then
                             bActive = False
                         End If
 
@@ -753,7 +753,7 @@ Partial Module Module1
 
             For i = 0 To nCount - 1
 
-                If nTx(i) = 8 Then
+                If nTx(i) = nPortTargetDevHeader Then
 
                     nDev = nTx(i + 1) - 32
                     Exit For

@@ -282,7 +282,7 @@ ErrorHandler:
         ' Frame layout: 1, then &H25 for write or &H24 for read, then &H7F, then records each
         ' ending in 31, then a checksum byte and 2.
         nPtr = 0
-        nRes(nPtr) = 1
+        nRes(nPtr) = nPortStartHeader
         nPtr = nPtr + 1
         If (bWrite) Then
             nRes(nPtr) = &H25
@@ -301,7 +301,7 @@ ErrorHandler:
             If (strCmd.Count > 0) Then
                 strModName = strCmd(0)
                 If (strModName.Length >= 4) Then
-                    nRes(nPtr) = 3
+                    nRes(nPtr) = nPortCmdHeader
                     nPtr = nPtr + 1
                     For i = 0 To 3
                         nRes(nPtr) = AscW(strModName(i))
@@ -314,7 +314,7 @@ ErrorHandler:
                 strTemp = "Sent: nCMD: " + strModName
             End If
             If (nTargetDev.Count > 0) Then
-                nRes(nPtr) = 8
+                nRes(nPtr) = nPortTargetDevHeader
                 nPtr = nPtr + 1
                 nDev = nTargetDev(0)
                 ' Only the lowest base-96 digit of the target is sent.
@@ -324,7 +324,7 @@ ErrorHandler:
                 strTemp = strTemp & ", TargetDev:" + CStr(nDev)
             End If
             If (nTargetIO.Count > 0) Then
-                nRes(nPtr) = 9
+                nRes(nPtr) = nPortTargetIOHeader
                 nPtr = nPtr + 1
                 nIO = nTargetIO(0)
                 nRes(nPtr) = ConvNumToAsc(nIO, 0)
@@ -333,7 +333,7 @@ ErrorHandler:
                 strTemp = strTemp & ", IO:" + CStr(nIO)
             End If
             If (nTargetCh.Count > 0) Then
-                nRes(nPtr) = 10
+                nRes(nPtr) = nPortTargetChHeader
                 nPtr = nPtr + 1
                 nCh = nTargetCh(0)
                 nRes(nPtr) = ConvNumToAsc(nCh, 0)
@@ -342,7 +342,7 @@ ErrorHandler:
                 strTemp = strTemp & ", TargetCh:" + CStr(nCh)
             End If
             If (nTargetAux.Count > 0) Then
-                nRes(nPtr) = 11
+                nRes(nPtr) = nPortTargetAuxHeader
                 nPtr = nPtr + 1
                 nAux = nTargetAux(0)
                 nRes(nPtr) = ConvNumToAsc(nAux, 0)
@@ -351,7 +351,7 @@ ErrorHandler:
                 strTemp = strTemp & ", TargetAux:" + CStr(nAux)
             End If
             If (nTargetCol.Count > 0) Then
-                nRes(nPtr) = 12
+                nRes(nPtr) = nPortTargetColHeader
                 nPtr = nPtr + 1
                 nCol = nTargetCol(0)
                 nRes(nPtr) = ConvNumToAsc(nCol, 0)
@@ -365,7 +365,7 @@ ErrorHandler:
                     strTemp = strTemp & ", DATA:" & nTargetDat(0)
                     ' The tag carries the digit count, 16 for one digit and 17 for two; e.g. 100
                     ' goes out as 17, 33, 36.
-                    nRes(nPtr) = (16 + strTxt.Length - 1)
+                    nRes(nPtr) = (nPortDatHeader + strTxt.Length - 1)
                     nPtr = nPtr + 1
                     For i = 0 To strTxt.Length - 1
                         nRes(nPtr) = AscW(strTxt(i))
@@ -380,7 +380,7 @@ ErrorHandler:
                         nTemp = DatGet(DatInfo.GetTitleFromMod(strModName), SetTarget(-1, nDev, nIO, nCh, nAux))
                         If (nTemp >= 0) Then
                             strTxt = ConvNumToAscStr(nTemp)
-                            nRes(nPtr) = (16 + strTxt.Length - 1)
+                            nRes(nPtr) = (nPortDatHeader + strTxt.Length - 1)
                             nPtr = nPtr + 1
                             For i = 0 To strTxt.Length - 1
                                 nRes(nPtr) = AscW(strTxt(i))
@@ -391,7 +391,7 @@ ErrorHandler:
                     End If
                 End If
             End If
-            nRes(nPtr) = 31
+            nRes(nPtr) = nPortProcHeader
             nPtr = nPtr + 1
             strTemp = strTemp + " END"
         End While
@@ -399,7 +399,7 @@ ErrorHandler:
         nCSb = CalcCSb(nRes, nPtr)
         nRes(nPtr) = (nCSb Mod 96 + 32)
         nPtr = nPtr + 1
-        nRes(nPtr) = 2
+        nRes(nPtr) = nPortEndHeader
         nPtr = nPtr + 1
 
         For i = 0 To nPl.Count - 1
