@@ -80,7 +80,7 @@ Partial Module Module1
                     For n = 0 To 5
                         ' Channel names take a fixed 6 bytes and program names a fixed 12. Each
                         ' byte is a character code of the StrEncode result minus one.
-                        FileWriteByte(m_nDev1, (Asc(Mid(StrEncode(m_strDatChName(m_nDev1, i), 6), n + 1, 1)) - 1))
+                        FileWriteByte(m_nDev1, (Asc(Mid(StrEncode(m_strDatChName(m_nDev1, i), nChNameLen), n + 1, 1)) - 1))
                     Next n
                 Next i
                 For i = 0 To 7
@@ -147,7 +147,7 @@ Partial Module Module1
                 Loop
                 strT = Mid(strT, nDat + 1)
                 For n = 0 To 11
-                    FileWriteByte(m_nDev1, (Asc(Mid(StrEncode(strT, 12), n + 1, 1)) - 1))
+                    FileWriteByte(m_nDev1, (Asc(Mid(StrEncode(strT, nProgramNameLen), n + 1, 1)) - 1))
                 Next n
 
                 ' Fills the rest of the slot with 255 until the pointer reaches the next 4096
@@ -197,7 +197,7 @@ DbgErr: MsgBox("Error in DownloadFileRead, " & Err.Description & "," & CStr(Err.
                     FileWriteByte(m_nDev, m_nDatEQType(m_nDev, i, n))
                 Next
                 For n = 0 To 5
-                    FileWriteByte(m_nDev, (Asc(Mid(StrEncode(m_strDatChName(m_nDev, i), 6), n + 1, 1)) - 1))
+                    FileWriteByte(m_nDev, (Asc(Mid(StrEncode(m_strDatChName(m_nDev, i), nChNameLen), n + 1, 1)) - 1))
                 Next
             Next
             For i = 0 To 7
@@ -237,7 +237,7 @@ DbgErr: MsgBox("Error in DownloadFileRead, " & Err.Description & "," & CStr(Err.
                 FileWriteByte(m_nDev, m_nDatCompRelease(m_nDev, i))
                 FileWriteByte(m_nDev, m_nDatCompRatio(m_nDev, i))
                 For n = 0 To 5
-                    FileWriteByte(m_nDev, (Asc(Mid(StrEncode(m_strDatChName(m_nDev, i), 6), n + 1, 1)) - 1))
+                    FileWriteByte(m_nDev, (Asc(Mid(StrEncode(m_strDatChName(m_nDev, i), nChNameLen), n + 1, 1)) - 1))
                 Next n
             Next i
             For i = 0 To 7

@@ -179,7 +179,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             ' fourth argument.
             For i = 0 To 5
                 'Subtract 1 because our command tables are zero-based but VB strings are 1-based.
-                SendControl(9, 2 ^ ndev, 2 ^ nChan, i, Asc(Mid(StrEncode(m_strDatChName(ndev, nChan), 6), i + 1, 1)) - 1, 0, 0, 0)
+                SendControl(9, 2 ^ ndev, 2 ^ nChan, i, Asc(Mid(StrEncode(m_strDatChName(ndev, nChan), nChNameLen), i + 1, 1)) - 1, 0, 0, 0)
             Next i
             bTrig = True
         End If

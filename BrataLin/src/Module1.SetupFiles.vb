@@ -220,7 +220,7 @@ ErrorHandler:
                 For nEQ = 0 To 5
                     ' The name is encoded to six characters, and each character code is stored
                     ' less one.
-                    FileWriteByte(m_nDev, Asc(Mid(StrEncode(m_strDatChName(m_nDev, nCh), 6), nEQ + 1, 1)) - 1)   '16 to 21
+                    FileWriteByte(m_nDev, Asc(Mid(StrEncode(m_strDatChName(m_nDev, nCh), nChNameLen), nEQ + 1, 1)) - 1)   '16 to 21
                 Next nEQ
             Next nCh
 

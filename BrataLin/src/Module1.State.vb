@@ -494,7 +494,7 @@ Partial Module Module1
 
     Public Function WndNew() As Boolean
 
-        If nWndCount < 20 Then
+        If nWndCount < nWndMax Then
             Wnd(nWndCount).Init(nWndCount)
             nWndCount += 1
             Return True
@@ -520,7 +520,7 @@ Partial Module Module1
     ' MODNEW
     '********************************************************************
     Public Function ModNew() As Boolean
-        If nModCount < 100 Then
+        If nModCount < nModMax Then
             Modu(nModCount).Init(nModCount)
             nModCount += 1
             Return True

@@ -116,7 +116,7 @@ EndSub:
         nDev = sys.GetArrayInt(nTarget, 0)
         ' Slot 0 (the link slot) must be 0 to 99 to index the link settings in Config. Otherwise
         ' the target is returned unchanged.
-        If nDev < 0 Or nDev >= 100 Then
+        If nDev < 0 Or nDev >= nLinkMax Then
             Return nTarget
         End If
         ' Redirection applies only to the one parameter title built from the configured link

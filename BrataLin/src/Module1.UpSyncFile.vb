@@ -98,7 +98,7 @@ HexToNumError:
 
         ' Only ID 9, the channel name, is handled here. Any other ID is ignored.
         If nID = 9 Then
-            m_strDatChName(nDev, nCh) = StrDecode(StrEncode(strDat, 6))
+            m_strDatChName(nDev, nCh) = StrDecode(StrEncode(strDat, nChNameLen))
         End If
 
         Exit Sub
