@@ -376,7 +376,7 @@ PasswordErr:
 
     Public Sub GetLinks(ByVal nCtlID As Integer, ByVal nTarget As ArrayList, ByVal nDat As Integer)
         Dim bLinked(100) As Boolean, n As Integer, n3 As Integer
-        Dim i As Integer, ch As Integer, dev As Integer, nChTarget As Integer, nDevTarget As Integer
+        Dim i As Integer, ch As Integer, dev As Integer, nAux As Integer, nIO As Integer
         Dim nOpp As ArrayList, nOutCount As Integer
         Dim tmpString As String, nModArray(100) As Integer
         Dim nArray(100) As String
@@ -385,14 +385,14 @@ PasswordErr:
 
         dev = CInt(nTarget.Item(1))
         ch = CInt(nTarget.Item(3))
-        nDevTarget = CInt(nTarget.Item(2))
-        nChTarget = CInt(nTarget.Item(4))
+        nIO = CInt(nTarget.Item(2))
+        nAux = CInt(nTarget.Item(4))
         nOpp = New ArrayList
         nOutCount = 10
         nChOff = 0
         ' m_bLink keeps eight channel slots for element 2 = 0, then eight for element 2 = 1. For
         ' example, ch 3 with element 2 = 1 reads slot 11.
-        If nDevTarget = 1 Then nChOff = 8
+        If nIO = 1 Then nChOff = 8
         ' True only while GetLinks is writing linked values. It is reset at the end.
         LinkChecking = True
 
@@ -406,7 +406,7 @@ PasswordErr:
             If nArray(i) <> "" Then
                 bLinked(i) = True
                 nModArray(i) = Config.GetParamInt("Int_LinkIO", i)
-                nOpp.Item(2) = nDevTarget
+                nOpp.Item(2) = nIO
                 strMod(i) = Config.GetParamStr("Str_LinkMod", i)
                 If m_bLink(i, dev, ch + nChOff) = True Then
                     For nn As Integer = 0 To nOutCount - 1
@@ -423,7 +423,7 @@ PasswordErr:
                                     n3 = i2
                                     If m_bLink(i, CInt(nOpp(1)), n3 + nChOff) = True Then
                                         nOpp.Item(3) = i2
-                                        nOpp.Item(4) = nChTarget
+                                        nOpp.Item(4) = nAux
                                         DatSet(nCtlID, nOpp, nDat)
                                     End If
                                 Next

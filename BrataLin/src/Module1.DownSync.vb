@@ -30,7 +30,7 @@ Partial Module Module1
     ''' </summary>
     Public Function DownloadFileRead(ByVal m_nDev As Integer) As Boolean
         On Error GoTo DbgErr
-        Dim n, n1, nDat, m_nNameByte As Integer
+        Dim n, n1, nDat, nProg As Integer
         Dim i, m_nDev1 As Integer
         Dim strT As String
         Dim sFile As String
@@ -39,9 +39,9 @@ Partial Module Module1
         m_nDev1 = m_nDev
 
         If Mid(m_strProductVer(m_nDev), 1, 1) = "5" Then
-            For m_nNameByte = 0 To 29
-                If m_strListProgram(m_nNameByte) <> "" Then
-                    sFile = My.Application.Info.DirectoryPath & "\" & Trim(m_strListProgram(m_nNameByte)) & ".xdt"
+            For nProg = 0 To 29
+                If m_strListProgram(nProg) <> "" Then
+                    sFile = My.Application.Info.DirectoryPath & "\" & Trim(m_strListProgram(nProg)) & ".xdt"
                     ' A listed program with no .xdt file, or an empty list entry, falls back to
                     ' OnNewDocument. That resets all 16 devices, not just this one, before the
                     ' arrays are packed.
@@ -56,7 +56,7 @@ Partial Module Module1
                 ' Each program owns one 4096-character slot in m_nFile, so program k starts at k ×
                 ' 4096. The buffer therefore needs at least 30 × 4096 = 122880 characters for the
                 ' device.
-                m_nFilePtr = (m_nNameByte * (nPortBufferNum))
+                m_nFilePtr = (nProg * (nPortBufferNum))
 
                 ' write out
                 For i = 0 To 15
@@ -128,7 +128,7 @@ Partial Module Module1
                 ' (3 × 4096 − 510 = 11778 for program 2). The settings above take 1544 bytes,
                 ' which is 3088 characters, so this normally writes something; if the layout grew
                 ' past 3586 the loop would write nothing and the mutes would follow straight on.
-                Do While (m_nFilePtr < (((m_nNameByte + 1) * (nPortBufferNum)) - 512 + 2))
+                Do While (m_nFilePtr < (((nProg + 1) * (nPortBufferNum)) - 512 + 2))
                     FileWriteByte(m_nDev1, 0)
                 Loop
                 For i = 0 To 15
@@ -138,7 +138,7 @@ Partial Module Module1
                 ' write name
                 ' strip out path name
                 n1 = 1
-                strT = m_strListProgram(m_nNameByte)
+                strT = m_strListProgram(nProg)
                 ' Leaves nDat at the position of the last backslash so that only the text after it
                 ' is written as the name.
                 Do While InStr(n1, strT, "\") > 0
@@ -156,7 +156,7 @@ Partial Module Module1
                 Do While ((m_nFilePtr Mod (nPortBufferNum)) <> 0)
                     FileWriteByte(m_nDev1, 255)
                 Loop
-            Next m_nNameByte
+            Next nProg
         End If
         DownloadFileRead = True
         Exit Function

@@ -12,15 +12,15 @@ Partial Module Module1
         Dim Wsqrd As Double
         Dim OmegaNorm, OmegaNormsq, OmegaRef, A_lin, A_lin2 As Double
         Dim tmpVal As Double
-        Dim bIsBypass As Integer
+        Dim nEQType As Integer
 
-        bIsBypass = DatRd(5, m_nDev, nCh, nEQ)
+        nEQType = DatRd(5, m_nDev, nCh, nEQ)
 
         OmegaRef = DatRd(7, m_nDev, nCh, nEQ) + 20  'EQ freq. range in module goes from 20 Hz
 
         '''''''''''''''''''''''''''''''''''''''''''''''''''
         'Biquad Bypass when not active
-        If (bIsBypass = 0) Then
+        If (nEQType = 0) Then
 
             '[EQ Level - 120] / [4 * 20]
             ' = ([EQLevel -120]/4) dB
@@ -61,7 +61,7 @@ Partial Module Module1
         ' is returned.
         OmegaNorm = (nFreq / OmegaRef) ^ 2
 
-        If (bIsBypass = 0) Then
+        If (nEQType = 0) Then
             If (A_lin > 1) Then
                 tmpVal = A_lin - 1
             Else
@@ -81,7 +81,7 @@ Partial Module Module1
             OmegaNormsq = OmegaNorm ^ 2
             A_lin2 = A_lin ^ 2
 
-            If (bIsBypass = 1) Then  'Alternative Lowshelf filter
+            If (nEQType = 1) Then  'Alternative Lowshelf filter
                 ' At nFreq 0 this reduces to A_lin^2, the full shelf gain.
                 GetEQdbOLD = A_lin * (A_lin * OmegaNormsq + (((A_lin / Wsqrd) - A_lin2 - 1) * OmegaNorm + A_lin))
                 GetEQdbOLD = GetEQdbOLD / (A_lin2 * OmegaNormsq + ((A_lin / Wsqrd) - 2 * A_lin2) * OmegaNorm + 1)

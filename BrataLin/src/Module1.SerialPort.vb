@@ -323,7 +323,7 @@ DumpError:
     End Sub
 
     ' Counts the receive events.
-    Private f As Integer
+    Private nRxEventCount As Integer
 
     ''' <summary>
     ''' Raised on the port's worker thread, not the UI thread. While ComCheck is True the event
@@ -344,7 +344,7 @@ DumpError:
         If ComCheck = True Then Exit Sub
         On Error GoTo DumpError
 
-        f = f + 1
+        nRxEventCount = nRxEventCount + 1
 
         If sender Is GetComHandle(1) Then
             BytesRead = Comm1.BytesToRead

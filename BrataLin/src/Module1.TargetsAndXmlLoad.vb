@@ -71,27 +71,27 @@ Partial Module Module1
     Public Function DatGet(ByVal strTitle As String, ByVal nTarget As ArrayList) As Integer
         On Error GoTo EndSub
 
+        Dim nLink As Integer
         Dim nDev As Integer
         Dim nIO As Integer
-        Dim nCh As Integer
-        Dim nDat As Integer
         Dim nAux As Integer
+        Dim nCh As Integer
         Dim strModule As String
-        ' The target list is laid out as link, dev, IO, channel, aux (see TargetGetCtl). These
-        ' locals are named one slot along, so Dat is indexed by slots 1 to 3 and slot 4 picks the
-        ' value within that entry. Slot 0 is read but not used.
-        nDev = sys.GetArrayInt(nTarget, 0)
-        nIO = sys.GetArrayInt(nTarget, 1)
-        nCh = sys.GetArrayInt(nTarget, 2)
-        nAux = sys.GetArrayInt(nTarget, 3)
-        nDat = sys.GetArrayInt(nTarget, 4)
+        ' The target list is laid out as link, dev, IO, channel, aux (see TargetGetCtl). Dat is
+        ' indexed by dev, IO and channel, and aux picks the value within that entry. The link slot
+        ' is read but not used.
+        nLink = sys.GetArrayInt(nTarget, 0)
+        nDev = sys.GetArrayInt(nTarget, 1)
+        nIO = sys.GetArrayInt(nTarget, 2)
+        nCh = sys.GetArrayInt(nTarget, 3)
+        nAux = sys.GetArrayInt(nTarget, 4)
         ' -10000 is returned as a marker for an unusable target. Slot 0 is not part of this check.
-        If nIO < 0 Or nCh < 0 Or nAux < 0 Or nDat < 0 Then
+        If nDev < 0 Or nIO < 0 Or nCh < 0 Or nAux < 0 Then
             Return -10000
         End If
 
-        strModule = Dat(nIO, nCh, nAux).GetParamName(strTitle)
-        DatGet = Dat(nIO, nCh, nAux).GetParamInt(strTitle, nDat)
+        strModule = Dat(nDev, nIO, nCh).GetParamName(strTitle)
+        DatGet = Dat(nDev, nIO, nCh).GetParamInt(strTitle, nAux)
         ' A stored value counts only if 0 <= value < ModDatMax. With a max of 64, a stored 63 is
         ' returned and 64 or -1 gives the module default.
         If DatGet >= 0 Then
@@ -108,37 +108,37 @@ EndSub:
         MsgBox("Error in DatGet: " & Err.Number & ", " & Err.Description)
     End Function
     Public Function TargetGetLinked(ByVal strTitle As String, ByVal nTarget As ArrayList) As ArrayList
-        Dim nDev As Integer
+        Dim nLink As Integer
         Dim nIO As Integer
         Dim nCh As Integer
-        Dim nChDev As Integer
+        Dim nDev As Integer
 
-        nDev = sys.GetArrayInt(nTarget, 0)
+        nLink = sys.GetArrayInt(nTarget, 0)
         ' Slot 0 (the link slot) must be 0 to 99 to index the link settings in Config. Otherwise
         ' the target is returned unchanged.
-        If nDev < 0 Or nDev >= nLinkMax Then
+        If nLink < 0 Or nLink >= nLinkMax Then
             Return nTarget
         End If
         ' Redirection applies only to the one parameter title built from the configured link
         ' module.
-        If strTitle <> GetTitleFromMod(Config.GetParamStr("Str_LinkMod", nDev)) Then
+        If strTitle <> GetTitleFromMod(Config.GetParamStr("Str_LinkMod", nLink)) Then
             Return nTarget
         End If
 
         ' The link device and channel are stored 1-based in Config and turned 0-based here.
         ' Int_LinkDev1 = 2 gives 1, and Int_LinkCh1 = 8 gives 7.
-        nChDev = Config.GetParamInt("Int_LinkDev1", nDev) - 1
-        nIO = Config.GetParamInt("Int_LinkIO", nDev)
-        nCh = Config.GetParamInt("Int_LinkCh1", nDev) - 1
+        nDev = Config.GetParamInt("Int_LinkDev1", nLink) - 1
+        nIO = Config.GetParamInt("Int_LinkIO", nLink)
+        nCh = Config.GetParamInt("Int_LinkCh1", nLink) - 1
 
         ' Only device 0 to 3, IO 0 to 1 and channel 0 to 7 are used. Any other link setting leaves
         ' the target as passed.
-        If nChDev < 0 Or nChDev >= 4 Or nIO < 0 Or nIO >= 2 Or nCh < 0 Or nCh >= 8 Then
+        If nDev < 0 Or nDev >= 4 Or nIO < 0 Or nIO >= 2 Or nCh < 0 Or nCh >= 8 Then
             Return nTarget
         End If
         ' ArrayList is a reference type, so these writes change the caller's list as well as the
         ' one returned.
-        nTarget(1) = nChDev
+        nTarget(1) = nDev
         nTarget(2) = nIO
         nTarget(3) = nCh
 
