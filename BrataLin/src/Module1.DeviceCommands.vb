@@ -152,13 +152,11 @@ Partial Module Module1
             End If
         Else
             ' On a password mismatch, the logon form is shown with the device number in Tag.
-            Dim i As New LogOn
-            Dim nn As Integer
-            nn = DevNum
+            Dim frmLogOn As New LogOn
 
-            i.MdiParent = Form1
-            i.Tag = nn
-            i.Show()
+            frmLogOn.MdiParent = Form1
+            frmLogOn.Tag = DevNum
+            frmLogOn.Show()
         End If
         Exit Sub
 PasswordErr:
@@ -375,7 +373,7 @@ PasswordErr:
     End Sub
 
     Public Sub GetLinks(ByVal nCtlID As Integer, ByVal nTarget As ArrayList, ByVal nDat As Integer)
-        Dim bLinked(100) As Boolean, n As Integer, n3 As Integer
+        Dim bLinked(100) As Boolean, n As Integer
         Dim i As Integer, ch As Integer, dev As Integer, nAux As Integer, nIO As Integer
         Dim nOpp As ArrayList, nOutCount As Integer
         Dim tmpString As String, nModArray(100) As Integer
@@ -420,8 +418,7 @@ PasswordErr:
                             For nO As Integer = nMin To 15
                                 nOpp.Item(1) = nO
                                 For i2 As Integer = 0 To 7
-                                    n3 = i2
-                                    If m_bLink(i, CInt(nOpp(1)), n3 + nChOff) = True Then
+                                    If m_bLink(i, CInt(nOpp(1)), i2 + nChOff) = True Then
                                         nOpp.Item(3) = i2
                                         nOpp.Item(4) = nAux
                                         DatSet(nCtlID, nOpp, nDat)

@@ -31,12 +31,11 @@ Partial Module Module1
     Public Function DownloadFileRead(ByVal m_nDev As Integer) As Boolean
         On Error GoTo DbgErr
         Dim n, n1, nDat, nProg As Integer
-        Dim i, m_nDev1 As Integer
+        Dim i As Integer
         Dim strT As String
         Dim sFile As String
 
         ' DATA FILE #######################################################################
-        m_nDev1 = m_nDev
 
         If Mid(m_strProductVer(m_nDev), 1, 1) = "5" Then
             For nProg = 0 To 29
@@ -46,7 +45,7 @@ Partial Module Module1
                     ' OnNewDocument. That resets all 16 devices, not just this one, before the
                     ' arrays are packed.
                     If System.IO.File.Exists(sFile) Then
-                        OpenFile(sFile, m_nDev1)
+                        OpenFile(sFile, m_nDev)
                     Else
                         OnNewDocument()
                     End If
@@ -60,67 +59,67 @@ Partial Module Module1
 
                 ' write out
                 For i = 0 To 15
-                    FileWriteByte(m_nDev1, m_nDatLevel(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatPolarity(m_nDev1, i))
+                    FileWriteByte(m_nDev, m_nDatLevel(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatPolarity(m_nDev, i))
                     ' 16-bit values are written as two bytes: the value divided by 256 first, then
                     ' the value itself.
-                    FileWriteByte(m_nDev1, m_nDatDelay(m_nDev1, i) / 256)
-                    FileWriteByte(m_nDev1, m_nDatDelay(m_nDev1, i))
+                    FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i) / 256)
+                    FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i))
                     For n = 0 To 7
-                        FileWriteByte(m_nDev1, m_nDatEQLevel(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatEQFreq(m_nDev1, i, n) / 256)
-                        FileWriteByte(m_nDev1, m_nDatEQFreq(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatEQBW(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatEQType(m_nDev1, i, n))
+                        FileWriteByte(m_nDev, m_nDatEQLevel(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n) / 256)
+                        FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatEQBW(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatEQType(m_nDev, i, n))
                     Next n
-                    FileWriteByte(m_nDev1, m_nDatCompThresh(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatCompAttack(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatCompRelease(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatCompRatio(m_nDev1, i))
+                    FileWriteByte(m_nDev, m_nDatCompThresh(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatCompAttack(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatCompRelease(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatCompRatio(m_nDev, i))
                     For n = 0 To 5
                         ' Channel names take a fixed 6 bytes and program names a fixed 12. Each
                         ' byte is a character code of the StrEncode result minus one.
-                        FileWriteByte(m_nDev1, (Asc(Mid(StrEncode(m_strDatChName(m_nDev1, i), nChNameLen), n + 1, 1)) - 1))
+                        FileWriteByte(m_nDev, (Asc(Mid(StrEncode(m_strDatChName(m_nDev, i), nChNameLen), n + 1, 1)) - 1))
                     Next n
                 Next i
                 For i = 0 To 7
                     For n = 0 To 7
-                        FileWriteByte(m_nDev1, m_nDatFBXLevel(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatFBXFreq(m_nDev1, i, n) / 256)
-                        FileWriteByte(m_nDev1, m_nDatFBXFreq(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatFBXBW(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatFBXType(m_nDev1, i, n))
+                        FileWriteByte(m_nDev, m_nDatFBXLevel(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n) / 256)
+                        FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatFBXBW(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatFBXType(m_nDev, i, n))
                     Next n
-                    FileWriteByte(m_nDev1, m_nDatFBXLock(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatBypFBX(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatFBXDepth(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatFBXWidth(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatFBXSense(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatFBXPersist(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatFBXThresh(m_nDev1, i))
-                    FileWriteByte(m_nDev1, m_nDatBypDelay(m_nDev1, i))
+                    FileWriteByte(m_nDev, m_nDatFBXLock(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatBypFBX(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatFBXDepth(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatFBXWidth(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatFBXSense(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatFBXPersist(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatFBXThresh(m_nDev, i))
+                    FileWriteByte(m_nDev, m_nDatBypDelay(m_nDev, i))
                     For n = 0 To 7
-                        FileWriteByte(m_nDev1, m_nDatBypEQ(m_nDev1, i, n))
+                        FileWriteByte(m_nDev, m_nDatBypEQ(m_nDev, i, n))
                     Next n
-                    FileWriteByte(m_nDev1, m_nDatBypComp(m_nDev1, i))
+                    FileWriteByte(m_nDev, m_nDatBypComp(m_nDev, i))
                 Next i
                 For i = 0 To 7
                     For n = 0 To 7
-                        FileWriteByte(m_nDev1, m_nDatSource(m_nDev1, i, n))
+                        FileWriteByte(m_nDev, m_nDatSource(m_nDev, i, n))
                     Next n
                     For n = 0 To 1
-                        FileWriteByte(m_nDev1, m_nDatXType(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatXFreq(m_nDev1, i, n) / 256)
-                        FileWriteByte(m_nDev1, m_nDatXFreq(m_nDev1, i, n))
-                        FileWriteByte(m_nDev1, m_nDatXSlope(m_nDev1, i, n))
+                        FileWriteByte(m_nDev, m_nDatXType(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n) / 256)
+                        FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n))
+                        FileWriteByte(m_nDev, m_nDatXSlope(m_nDev, i, n))
                     Next n
-                    FileWriteByte(m_nDev1, m_nDatBypDelay(m_nDev1, i + 8))
+                    FileWriteByte(m_nDev, m_nDatBypDelay(m_nDev, i + 8))
                     For n = 0 To 7
-                        FileWriteByte(m_nDev1, m_nDatBypEQ(m_nDev1, i + 8, n))
+                        FileWriteByte(m_nDev, m_nDatBypEQ(m_nDev, i + 8, n))
                     Next n
-                    FileWriteByte(m_nDev1, m_nDatBypComp(m_nDev1, i + 8))
+                    FileWriteByte(m_nDev, m_nDatBypComp(m_nDev, i + 8))
                     For n = 0 To 1
-                        FileWriteByte(m_nDev1, m_nDatBypXOver(m_nDev1, i, n))
+                        FileWriteByte(m_nDev, m_nDatBypXOver(m_nDev, i, n))
                     Next n
                 Next i
 
@@ -129,10 +128,10 @@ Partial Module Module1
                 ' which is 3088 characters, so this normally writes something; if the layout grew
                 ' past 3586 the loop would write nothing and the mutes would follow straight on.
                 Do While (m_nFilePtr < (((nProg + 1) * (nPortBufferNum)) - 512 + 2))
-                    FileWriteByte(m_nDev1, 0)
+                    FileWriteByte(m_nDev, 0)
                 Loop
                 For i = 0 To 15
-                    FileWriteByte(m_nDev1, m_nDatMute(m_nDev1, i))
+                    FileWriteByte(m_nDev, m_nDatMute(m_nDev, i))
                 Next i
 
                 ' write name
@@ -147,14 +146,14 @@ Partial Module Module1
                 Loop
                 strT = Mid(strT, nDat + 1)
                 For n = 0 To 11
-                    FileWriteByte(m_nDev1, (Asc(Mid(StrEncode(strT, nProgramNameLen), n + 1, 1)) - 1))
+                    FileWriteByte(m_nDev, (Asc(Mid(StrEncode(strT, nProgramNameLen), n + 1, 1)) - 1))
                 Next n
 
                 ' Fills the rest of the slot with 255 until the pointer reaches the next 4096
                 ' boundary. The pointer only moves in steps of 2 from an even start, so this
                 ' always lands exactly on the boundary.
                 Do While ((m_nFilePtr Mod (nPortBufferNum)) <> 0)
-                    FileWriteByte(m_nDev1, 255)
+                    FileWriteByte(m_nDev, 255)
                 Loop
             Next nProg
         End If

@@ -182,8 +182,7 @@ ErrorHandler:
         If (nDigit < StrTemp.Length) Then
             ConvNumToAsc = AscW(StrTemp(StrTemp.Length - nDigit - 1))
         Else
-            StrTemp = CStr(32)
-            ConvNumToAsc = CByte(StrTemp)
+            ConvNumToAsc = 32
         End If
     End Function
 

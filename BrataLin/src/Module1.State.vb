@@ -591,11 +591,7 @@ Partial Module Module1
     ' DATMAX
     '********************************************************************
     Public Function DatMax(ByVal strTitle As String) As Integer
-        Dim strMod As String
-
-        strMod = DatInfo.GetModFromTitle(strTitle)
-
-        Return ModDatMax(strMod)
+        Return ModDatMax(DatInfo.GetModFromTitle(strTitle))
     End Function
 
     '********************************************************************
@@ -617,11 +613,7 @@ Partial Module Module1
     ' DATMIN
     '********************************************************************
     Public Function DatMin(ByVal strTitle As String) As Integer
-        Dim strMod As String
-
-        strMod = DatInfo.GetModFromTitle(strTitle)
-
-        Return ModDatMin(strMod)
+        Return ModDatMin(DatInfo.GetModFromTitle(strTitle))
     End Function
 
 

@@ -382,7 +382,7 @@ UpsyncFileReadError:
 
         ' Each encoded char is two hex digits. A code past the end of strCharCode becomes 0, which
         ' decodes as a space and is trimmed when it is trailing.
-        nCharCode = HexToNum(CChar(m_nFile(nDev, m_nFilePtr)), CChar(m_nFile(nDev, m_nFilePtr + 1)))
+        nCharCode = HexToNum(m_nFile(nDev, m_nFilePtr), m_nFile(nDev, m_nFilePtr + 1))
         If nCharCode >= Len(strCharCode) Then
             nCharCode = 0
         End If
