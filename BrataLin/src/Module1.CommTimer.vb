@@ -533,7 +533,7 @@ Partial Module Module1
             Send(False, "%DI0", nDev, 0, 0, i, 0, 0)
         Next
     End Sub
-    Public Sub ReadWOSetup(ByVal nDev As Object)
+    Public Sub ReadWPSetup(ByVal nDev As Object)
         For i As Integer = 0 To 1
             Send(False, "%XP0", nDev, 0, 0, i, 0, 0)
         Next

@@ -5,7 +5,7 @@ Public Class WPSetup
 
     Private Sub WPSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_bLiveMode = 1 And m_bComOnline(m_nDev) = 1 Then
-            ReadWOSetup(m_nDev)
+            ReadWPSetup(m_nDev)
             ' The comm timer parses the replies into WPSetupVal meanwhile.
             WaitForReplies()
         End If
