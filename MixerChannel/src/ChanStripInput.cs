@@ -1107,8 +1107,6 @@ namespace MixerChannel
             if (newTop > tray.Top + tray.Height - Knob.Height)
                 newTop = tray.Top + tray.Height - Knob.Height;
 
-            // range is also recomputed here on every drag step, alongside set_max and set_min.
-            range = maximum - minimum;
             Knob.Top = newTop;
             // Maps the knob's distance above the bottom of the tray onto minimum..maximum,
             // treating 155 pixels as the full travel. With the tray at top 130, height 188 and a
