@@ -739,7 +739,7 @@ Public Class NewMatrix
         Else
             SendStr = sNameChange
         End If
-        SendStr = sys.StrEncode(SendStr, 6)
+        SendStr = sys.StrEncode(SendStr, nChNameLen)
 
         Dim XX As Char
 

@@ -929,7 +929,7 @@ Public Class NewMixer
             NewName2 = NewName
         End If
 
-        NewName2 = sys.StrEncode(NewName2, 6)
+        NewName2 = sys.StrEncode(NewName2, nChNameLen)
 
         For i = 1 To 6
             ar(4) = i - 1

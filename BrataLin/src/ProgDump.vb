@@ -122,7 +122,7 @@ Public Class ProgDump
         If WordBreakIndex > 0 Then
 
         End If
-        TempName = sys.StrEncode(TempName, 12)
+        TempName = sys.StrEncode(TempName, nProgramNameLen)
         For Index = 1 To 12
             Parameters.Item(idxCLUSTER) = Index
             Dim NameChar As Char

@@ -58,7 +58,7 @@ Public Class ProgSave
                 strA &= " "
             Next i
         End If
-        strA = sys.StrEncode(strA, 12)
+        strA = sys.StrEncode(strA, nProgramNameLen)
         For i = 1 To 12
             Lst(idxCLUSTER) = i
             Dim n As Char
