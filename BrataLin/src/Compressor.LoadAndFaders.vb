@@ -489,6 +489,9 @@ Partial Public Class Compressor
         Else
             Me.Text = Me.Text & " Output " & Chan - 7
         End If
+        myPen.Dispose()
+        myFont.Dispose()
+        myBrush.Dispose()
 
     End Sub
 
