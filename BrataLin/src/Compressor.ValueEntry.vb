@@ -35,6 +35,9 @@ Partial Public Class Compressor
         e.Graphics.DrawString("16", f, myBrush, xx, Meter1.Top + 156)
         e.Graphics.DrawString("20", f, myBrush, xx, Meter1.Top + 169)
         e.Graphics.DrawString("23+", f, myBrush, xx, Meter1.Top + 182)
+        myBrush.Dispose()
+        f.Dispose()
+        gre.Dispose()
 
     End Sub
 
@@ -286,9 +289,9 @@ Partial Public Class Compressor
             UpsyncLoadedCompressor(m_nDev) = False
         ElseIf e.KeyValue = Keys.Enter Then
             ' Release is stored on a square-root scale: an entry v becomes sqrt(v + 1) - 1,
-            ' rounded, so 99 gives 9, 24 gives 4 and 0 gives 0. An entry below -1 makes Sqrt
-            ' return NaN, which CInt cannot convert.
-            newvalue = CInt(Math.Sqrt(Val(sender.text) + 1.0) - 1.0)
+            ' rounded, so 99 gives 9, 24 gives 4 and 0 gives 0. An entry below -1 is taken
+            ' as -1.
+            newvalue = CInt(Math.Sqrt(Math.Max(Val(sender.text) + 1.0, 0.0)) - 1.0)
             For d1 = 0 To 4  ' initialize data locator for compressor stuff
                 dataindex.Add(-1)
             Next d1
