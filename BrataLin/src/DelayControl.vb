@@ -201,6 +201,7 @@ Public Class DelayControl
     Public Property Index(ByVal Val As Integer) As Object
         Get
             Value = ChanIndex
+            Return ChanIndex
         End Get
         Set(ByVal value As Object)
             ChanIndex = Val
@@ -277,14 +278,18 @@ Public Class DelayControl
                 Val = Val / 0.02083333333333
             End If
             DelayVal = Val
+            If (DelayVal < 0) Then DelayVal = 0
             Dim ConVal As Single
 
             If m_strProductName(m_nDev) = "NAV4802" Or m_strProductName(m_nDev) = "NAV8802" Then '40MHz
+                If DelayVal > 62401 Then DelayVal = 62401
                 ConVal = DelayVal * 0.020833333333 / 2 'in half scale
             Else
+                If DelayVal > 3840 Then DelayVal = 3840 'max val for the 240mhz controllers
                 ConVal = DelayVal * 0.020833333333
             End If
             DelayText.Text = Format(ConVal, "000.000") & " mS" 'convert to mS
+            UpdateValues()
             RaiseEvent DelayChange(ChanIndex, DelayVal)
         End If
     End Sub
