@@ -77,7 +77,7 @@ Public Class DeviceName
                 GetNumHandle(j).text = j + 1
                 ' The first two characters are read as a number and the next two are taken as they
                 ' are. For example, "0312" shows as "Version 3.12".
-                GetVerHandle(j).text = "Version " & Val(Mid$(FirmwareVersion(m_nDev), 1, 2)) & "." & Mid$(FirmwareVersion(m_nDev), 3, 2)
+                GetVerHandle(j).text = "Version " & Val(Mid$(FirmwareVersion(j), 1, 2)) & "." & Mid$(FirmwareVersion(j), 3, 2)
             Else
                 GetNameHandle(j).visible = False
                 GetModHandle(j).visible = False
