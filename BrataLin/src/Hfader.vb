@@ -90,7 +90,7 @@ Public Class Hfader
 
         End Set
         Get
-            Value = ChanIndex
+            Return ChanIndex
 
         End Get
     End Property
