@@ -7,6 +7,7 @@ Option Explicit On
 Public Class InGroups
    Dim ButtonOn As Color = Color.LightGreen
    Dim ButtonOff As Color = Color.Gray
+   Dim bRestoring As Boolean = False
 
    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
       Me.Close()
@@ -76,11 +77,14 @@ Public Class InGroups
    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox2.TextChanged, TextBox3.TextChanged, TextBox4.TextChanged, TextBox5.TextChanged, TextBox6.TextChanged, TextBox7.TextChanged, TextBox8.TextChanged
       ' A group may only be renamed or cleared while the group after it is empty. The last box
       ' (TabIndex 8) has no next row, so it skips this check.
+      If bRestoring Then Exit Sub
       If sender.tabindex < 8 Then
          If GetTextHandle(sender.tabindex).text <> "" Then
             MsgBox("Please remove groups starting with the last one")
             ' Undoes the edit by putting back the name last stored for this group.
+            bRestoring = True
             GetTextHandle(sender.tabindex - 1).text = Module1.InGroupName(sender.tabindex - 1)
+            bRestoring = False
             Exit Sub
          End If
       End If
