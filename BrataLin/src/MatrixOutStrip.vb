@@ -454,9 +454,13 @@ Inherits System.Windows.Forms.UserControl
                 ' The delay label uses 7 pt and the others 8 pt. RefreshButtons repeats these
                 ' sizes, so change both together or labels will change size between a repaint and
                 ' a refresh.
-                e.Graphics.DrawString(ButtonText(I), New Font("Arial", 7, FontStyle.Bold), New SolidBrush(ValueColor), BTextX(I) + ButtonLabelOffset(I), BTextY)
+                Using f As New Font("Arial", 7, FontStyle.Bold), b As New SolidBrush(ValueColor)
+                    e.Graphics.DrawString(ButtonText(I), f, b, BTextX(I) + ButtonLabelOffset(I), BTextY)
+                End Using
             Else
-                e.Graphics.DrawString(ButtonText(I), New Font("Arial", 8, FontStyle.Bold), New SolidBrush(ValueColor), BTextX(I) + ButtonLabelOffset(I), BTextY)
+                Using f As New Font("Arial", 8, FontStyle.Bold), b As New SolidBrush(ValueColor)
+                    e.Graphics.DrawString(ButtonText(I), f, b, BTextX(I) + ButtonLabelOffset(I), BTextY)
+                End Using
             End If
         Next
 
@@ -664,12 +668,17 @@ Inherits System.Windows.Forms.UserControl
 
             'DrawButton Text
             If I = 3 Then
-                g.DrawString(ButtonText(I), New Font("Arial", 7, FontStyle.Bold), New SolidBrush(ValueColor), BTextX(I) + ButtonLabelOffset(I), BTextY)
+                Using f As New Font("Arial", 7, FontStyle.Bold), b As New SolidBrush(ValueColor)
+                    g.DrawString(ButtonText(I), f, b, BTextX(I) + ButtonLabelOffset(I), BTextY)
+                End Using
             Else
-                g.DrawString(ButtonText(I), New Font("Arial", 8, FontStyle.Bold), New SolidBrush(ValueColor), BTextX(I) + ButtonLabelOffset(I), BTextY)
+                Using f As New Font("Arial", 8, FontStyle.Bold), b As New SolidBrush(ValueColor)
+                    g.DrawString(ButtonText(I), f, b, BTextX(I) + ButtonLabelOffset(I), BTextY)
+                End Using
             End If
 
         Next
+        g.Dispose()
     End Sub
 
     Public Sub RefreshMute()
@@ -739,8 +748,7 @@ Inherits System.Windows.Forms.UserControl
         Set(ByVal value As Integer)
             Dim I As Integer
             MeterVal = value
-            Dim g As Graphics
-            g = Me.CreateGraphics
+            Using g As Graphics = Me.CreateGraphics
             Dim RedRec As Rectangle
             'put in meter level
             RedRec = New Rectangle(MeterStartX, MeterY, MeterW, MeterH)
@@ -813,6 +821,7 @@ Inherits System.Windows.Forms.UserControl
                 RedRec.X = MeterX(I)
                 g.DrawImage(MeterOff, RedRec)
             Next
+            End Using
         End Set
     End Property
 
@@ -935,7 +944,7 @@ Inherits System.Windows.Forms.UserControl
 
     Public ReadOnly Property GetChannelName() As String
         Get
-            Return ChannelName
+            Return ChanName
         End Get
     End Property
 
@@ -950,7 +959,7 @@ Inherits System.Windows.Forms.UserControl
             ChanIndex = Val
         End Set
         Get
-            Value = ChanIndex
+            Return ChanIndex
         End Get
     End Property
 
