@@ -11,7 +11,7 @@ Public Class Meter
     Private MeterW As Integer = 11
     ''' <summary>
     ''' Pixel Y of each segment slot; slot n holds segment n+1. Top-down, slot n is 2 + 13n, so slot
-    ''' 14 is at 184; bottom-up it is 197 - 13n.
+    ''' 14 is at 184; bottom-up it is 184 - 13n.
     ''' </summary>
     Private MeterY(0 To 15) As Integer
     Private MeterStartY As Integer = 2
@@ -39,11 +39,11 @@ Public Class Meter
         Meter15 = My.Resources.Images.red
         MeterOff = My.Resources.Images.MeterOff
 
-        ' This always steps downward from MeterStartY, so it replaces any offsets SetMeterType
-        ' built before Load ran.
+        ' This steps from MeterStartY in the direction MeterType sets, so it rebuilds the same
+        ' offsets SetMeterType built before Load ran.
         MeterY(0) = MeterStartY
         For n As Integer = 1 To 15
-            MeterY(n) = MeterY(n - 1) + MeterSpace
+            MeterY(n) = MeterY(n - 1) + If(MeterType = 1, -MeterSpace, MeterSpace)
         Next
 
         Loaded = True
@@ -56,9 +56,9 @@ Public Class Meter
         Set(ByVal Value)
             MeterType = Value
             ' Only 1 changes the layout; any other value keeps the current offsets. Bottom-up,
-            ' slot 14 lands at 197 - 13*14 = 15.
+            ' slot 14 lands at 184 - 13*14 = 2.
             If Value = 1 Then   '   Meter from bottom to top
-                MeterStartY = 197
+                MeterStartY = 184
                 MeterY(0) = MeterStartY
                 For n As Integer = 1 To 15
                     MeterY(n) = MeterY(n - 1) - MeterSpace
@@ -80,7 +80,7 @@ Public Class Meter
     End Property
 
     Private Sub Meter_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
-        Dim rectSrc As Rectangle = New Rectangle(MeterX - 2, MeterY(14) - 2, MeterW + 3, (MeterH * 17) + 3)
+        Dim rectSrc As Rectangle = New Rectangle(MeterX - 2, Math.Min(MeterY(0), MeterY(14)) - 2, MeterW + 3, (MeterH * 17) + 3)
         ' The grey backing is painted first so the lit and dark segments are drawn over it.
         e.Graphics.FillRectangle(Brushes.Gray, rectSrc)
         rectSrc = New Rectangle(MeterX, MeterStartY, MeterW, MeterH)
