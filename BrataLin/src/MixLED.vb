@@ -115,13 +115,13 @@ Public Class MixLED
     End Sub
 
     Private Sub MixLED_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Dim whitePen As New Pen(Color.White, 2)
-        Dim grayPen As New Pen(Color.DarkGray, 2)
-        ' White top and left edges with gray bottom and right ones give a raised border.
-        e.Graphics.DrawLine(whitePen, 0, 0, Me.Width, 0)
-        e.Graphics.DrawLine(grayPen, Me.Width, 0, Me.Width, Me.Height)
-        e.Graphics.DrawLine(grayPen, Me.Width, Me.Height, 0, Me.Height)
-        e.Graphics.DrawLine(whitePen, 0, Me.Height, 0, 0)
+        Using whitePen As New Pen(Color.White, 2), grayPen As New Pen(Color.DarkGray, 2)
+            ' White top and left edges with gray bottom and right ones give a raised border.
+            e.Graphics.DrawLine(whitePen, 0, 0, Me.Width, 0)
+            e.Graphics.DrawLine(grayPen, Me.Width, 0, Me.Width, Me.Height)
+            e.Graphics.DrawLine(grayPen, Me.Width, Me.Height, 0, Me.Height)
+            e.Graphics.DrawLine(whitePen, 0, Me.Height, 0, 0)
+        End Using
     End Sub
 
     ''' <summary>
