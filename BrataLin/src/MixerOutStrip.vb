@@ -272,7 +272,8 @@ Public Class MixerOutStrip
                 g = CreateGraphics()
                 g.Clip = New Region(New Rectangle(ChanNameX, ChanNameY, ChanNameW, ChanNameH))
                 g.Clear(Color.Black)
-                g.DrawString(ChannelName, New Font("Arial", 10, FontStyle.Bold), New SolidBrush(Color.White), ChanNameX, ChanNameY)
+                DrawText(g, ChannelName, 10, Color.White, ChanNameX, ChanNameY)
+                g.Dispose()
                 RaiseEvent NameChanged(ChanIndex, ChannelName)
 
             ElseIf e.Y > ButtonLocationY(0) And e.Y < (ButtonLocationY(4) + ButtonHeight) Then
@@ -510,8 +511,8 @@ Public Class MixerOutStrip
             Else
                 e.Graphics.DrawImage(ButtonDownImage, ButtonLeft, ButtonTop, ButtonWidth, ButtonHeight)
             End If
-            e.Graphics.DrawString(ButtonLabel(i), New Font("Arial", LabelSize, FontStyle.Bold), New SolidBrush(LabelColor), BTextX + ButtonLabelOffset(i), BTextY(i) - 7)
-            e.Graphics.DrawString(ButtonText(i), New Font("Arial", ValueSize, FontStyle.Bold), New SolidBrush(ValueColor), BTextX, BTextY(i) + 10)
+            DrawText(e.Graphics, ButtonLabel(i), LabelSize, LabelColor, BTextX + ButtonLabelOffset(i), BTextY(i) - 7)
+            DrawText(e.Graphics, ButtonText(i), ValueSize, ValueColor, BTextX, BTextY(i) + 10)
         Next
         r = New Rectangle(MuteX, MuteY, MuteW, MuteH)
         If Muted = 0 Then
@@ -527,7 +528,7 @@ Public Class MixerOutStrip
             e.Graphics.DrawImage(PolMinus, r)
         End If
         ChannelNumberStr = ChannelNumber
-        e.Graphics.DrawString(ChannelNumberStr, New Font("Arial", 12, FontStyle.Bold), New SolidBrush(Color.White), ChanNumX, ChanNumY)
+        DrawText(e.Graphics, ChannelNumberStr, 12, Color.White, ChanNumX, ChanNumY)
         ' This grey backing covers the whole ladder, from Y 350 to 488, before the segments are
         ' drawn.
         r = New Rectangle(MeterX - 2, MeterY(14) - 2, MeterW + 3, MeterH * 17 + 2)
@@ -679,7 +680,8 @@ Done:
         e.Graphics.Clip = New Region(New Rectangle(ChanNameX, ChanNameY, ChanNameW, ChanNameH))
         e.Graphics.Clear(Color.Black)
         ChannelNumberStr = ChannelName
-        e.Graphics.DrawString(ChannelNumberStr, New Font("Arial", 10, FontStyle.Bold), New SolidBrush(Color.White), ChanNameX, ChanNameY)
+        DrawText(e.Graphics, ChannelNumberStr, 10, Color.White, ChanNameX, ChanNameY)
+        mypen.Dispose()
     End Sub
 
     ''' <summary>
@@ -699,9 +701,15 @@ Done:
             Else
                 g.DrawImage(ButtonDownImage, ButtonLeft, TempY, ButtonWidth, ButtonHeight)
             End If
-            g.DrawString(ButtonLabel(i), New Font("Arial", LabelSize, FontStyle.Bold), New SolidBrush(LabelColor), BTextX + ButtonLabelOffset(i), BTextY(i) - 7)
-            g.DrawString(ButtonText(i), New Font("Arial", ValueSize, FontStyle.Bold), New SolidBrush(ValueColor), BTextX, BTextY(i) + 10)
+            DrawText(g, ButtonLabel(i), LabelSize, LabelColor, BTextX + ButtonLabelOffset(i), BTextY(i) - 7)
+            DrawText(g, ButtonText(i), ValueSize, ValueColor, BTextX, BTextY(i) + 10)
         Next
+        g.Dispose()
+    End Sub
+    Private Sub DrawText(ByVal g As Graphics, ByVal s As String, ByVal size As Integer, ByVal c As Color, ByVal x As Single, ByVal y As Single)
+        Using f As New Font("Arial", size, FontStyle.Bold), b As New SolidBrush(c)
+            g.DrawString(s, f, b, x, y)
+        End Using
     End Sub
     ''' <summary>
     ''' Draws only the mute image for the current Muted value.
@@ -716,7 +724,7 @@ Done:
         Else
             g.DrawImage(MuteDown, r)
         End If
-
+        g.Dispose()
     End Sub
     Sub RefreshPolarity()
         Dim g As Graphics
@@ -728,7 +736,7 @@ Done:
         Else
             g.DrawImage(PolMinus, r)
         End If
-
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' Stores the name and draws it at once. No length check is applied here, unlike the click
@@ -741,7 +749,8 @@ Done:
             g = CreateGraphics()
             g.Clip = New Region(New Rectangle(ChanNameX, ChanNameY, ChanNameW, ChanNameH))
             g.Clear(Color.Black)
-            g.DrawString(ChannelName, New Font("Arial", 10, FontStyle.Bold), New SolidBrush(Color.White), ChanNameX, ChanNameY)
+            DrawText(g, ChannelName, 10, Color.White, ChanNameX, ChanNameY)
+            g.Dispose()
         End Set
     End Property
     ''' <summary>
@@ -827,6 +836,7 @@ Done:
                 g.DrawImage(MeterOff, r)
             Next
 Done:
+            g.Dispose()
         End Set
         Get
 
@@ -915,6 +925,7 @@ Done:
                 g.DrawImage(Chan8Off, r)
             End If
         End If
+        g.Dispose()
     End Sub
     Public ReadOnly Property GetMuteValue() As Integer
         Get
@@ -1017,7 +1028,8 @@ Done:
                 g = CreateGraphics()
                 ChannelNumber = value
                 s = ChannelNumber
-                g.DrawString(s, New Font("Arial", 12, FontStyle.Bold), New SolidBrush(Color.White), ChanNumX, ChanNumY)
+                DrawText(g, s, 12, Color.White, ChanNumX, ChanNumY)
+                g.Dispose()
 
                 ' Even channel numbers get the light background and light tray. An odd number
                 ' switches only the tray back to the dark image and leaves the background image
@@ -1052,6 +1064,7 @@ Done:
         g.DrawImage(Tray, r)
         r = New Rectangle(KnobLeft, KnobTop - KnobHeight / 2, KnobWidth, KnobHeight)
         g.DrawImage(Knob, r)
+        g.Dispose()
         GainVal.Text = OutText
 
     End Sub
