@@ -635,7 +635,7 @@ Public Class MixerStrip
             e.Graphics.DrawImage(PolMinus, rect)
         End If
 
-        comma = ChanIndex
+        comma = ChannelNumber
         e.Graphics.DrawString(comma, New Font("Arial", 12, FontStyle.Bold), New SolidBrush(Color.White), ChanNumX, ChanNumY)
         ' Grey backing from MeterY(14) - 2 = 350, 138 px tall, covering all fifteen 8 px segments
         ' down to 486.
@@ -963,6 +963,7 @@ endoflist:
                 g.DrawImage(MeterOff, rect)
             Next
 endoflist:
+            g.Dispose()
         End Set
 
     End Property
@@ -1183,7 +1184,7 @@ endoflist:
 
     Property Index(ByVal Val As Integer) As Object
         Get
-            Value = ChanIndex
+            Return ChanIndex
         End Get
         Set(ByVal value As Object)
             ' The index comes from the argument, as Index(n) = anything; the assigned value is
@@ -1229,6 +1230,7 @@ endoflist:
         rect = New Rectangle(KnobLeft, KnobTop - (KnobHeight / 2), KnobWidth, KnobHeight) 'knob
         g.DrawImage(Knob, rect)
         GainVal.Text = OutText
+        g.Dispose()
 
 
     End Sub
