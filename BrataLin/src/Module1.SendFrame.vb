@@ -128,8 +128,8 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         ' Both channels are marked in the same slot.
         LinkNum = 80 + LinkNum
-        m_bLink(LinkNum, m_nDev, Cha) = True
-        m_bLink(LinkNum, m_nDev, ChB) = True
+        m_bLink(LinkNum, dev, Cha) = True
+        m_bLink(LinkNum, dev, ChB) = True
         Exit Sub
 ErrorHandler:
         MsgBox("Error in AddLink, " & Err.Description & "," & CStr(Err.Number))
@@ -139,7 +139,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         LinkNum = 80 + LinkNum
         ' The other channel of the link keeps its flag.
-        m_bLink(LinkNum, m_nDev, Ch) = False
+        m_bLink(LinkNum, dev, Ch) = False
         Exit Sub
 ErrorHandler:
         MsgBox("Error in RemoveLink, " & Err.Description & "," & CStr(Err.Number))
@@ -248,8 +248,7 @@ ErrorHandler:
         nCol = 0
         strModName = ""
         nPl = New ArrayList
-        ' Taken before the loop below empties nTargetDev; the finished frame is queued once per
-        ' entry here.
+        ' Taken before the loop below empties nTargetDev.
         nPl = CopyArray(nTargetDev)
 
         For i = 0 To strCmd.Count - 1
@@ -270,10 +269,18 @@ ErrorHandler:
             End If
 
             ' Stepping i back makes the entry that slid into slot i get checked too.
-            If (Not bFlg) Then strCmd.RemoveAt(i) : i = i - 1
+            ' A target list that holds one entry per command loses the dropped command's entry; a
+            ' shorter one is carried over to the later records and keeps its entries.
+            If (Not bFlg) Then
+                For Each nList As ArrayList In {nTargetDev, nTargetIO, nTargetCh, nTargetAux, nTargetCol, nTargetDat}
+                    If (nList.Count = strCmd.Count) Then nList.RemoveAt(i)
+                Next
+                strCmd.RemoveAt(i)
+                i = i - 1
+            End If
             ' The For bound was fixed when the loop began, so after removals this check stops the
             ' loop before it reads past the shortened list.
-            If (i >= strCmd.Count) OrElse (strCmd.Count = 0) Then Exit For
+            If (i + 1 >= strCmd.Count) OrElse (strCmd.Count = 0) Then Exit For
         Next
 
         If (strCmd.Count <= 0) Then Exit Sub
@@ -401,9 +408,7 @@ ErrorHandler:
         nRes(nPtr) = nPortEndHeader
         nPtr = nPtr + 1
 
-        For i = 0 To nPl.Count - 1
-            TxAdd(nRes, nPtr)
-        Next
+        TxAdd(nRes, nPtr)
     End Sub
 
     Public Sub SendClear()
