@@ -132,7 +132,7 @@ Partial Module Module1
 
                         nSentBytes += nStartByte
                         'move junk data out of the buffer
-                        For j = 0 To nTxPtr - 1
+                        For j = 0 To nTxPtr - nStartByte - 1
                             nTx(j) = nTx(j + nStartByte)
                         Next j
                         nTxPtr -= nStartByte
@@ -692,7 +692,7 @@ Partial Module Module1
 
             'find end of command
             If nTx(i) = nPortEndHeader Then
-                If i - nStartByte + 1 = nSize And [Chr](nTx(4)) <> "%" Then
+                If i - nStartByte + 1 = nSize And [Chr](nTx(nStartByte + 4)) <> "%" Then
                     'its the same size
                     bPasses = True
                     For j = 0 To nSize - 1
@@ -813,7 +813,7 @@ Partial Module Module1
 
         If bPortSerial Then
 
-            GetComHandle(1).Read(arrbyteLarge, nRxPtr, nCount)
+            GetComHandle(1).Read(arrbyteLarge, 0, nCount)
             For i = 1 To nCount
                 strDisplay = strDisplay & arrbyteLarge(i - 1).ToString()
             Next i
