@@ -311,7 +311,7 @@ EndSub:
     End Function
     Public Function DatGetCount(ByVal nCtlID As Integer, ByVal nTarget As ArrayList) As Integer
         Dim strModule As String
-        strModule = CtlBase.GetParamStr("Str_Module")
+        strModule = Ctl(nCtlID).GetParamStr("Str_Module")
         Return DatGetCount(DatInfo.GetTitleFromMod(strModule), TargetGetCtl(nCtlID, nTarget))
     End Function
 
@@ -435,7 +435,7 @@ EndSub:
             XmlConfigOpen = False
             Exit Function
         Finally
-            If tr.Name <> Nothing Then
+            If tr IsNot Nothing Then
                 tr.Close()
             End If
         End Try
@@ -571,7 +571,7 @@ EndSub:
             XmlModulesOpen = False
             Exit Function
         Finally
-            If tr.Name <> Nothing Then
+            If tr IsNot Nothing Then
                 tr.Close()
             End If
         End Try
@@ -751,7 +751,7 @@ EndSub:
             XmlDatOpen = False
             Exit Function
         Finally
-            If tr.Name <> Nothing Then
+            If tr IsNot Nothing Then
                 tr.Close()
             End If
         End Try
@@ -910,7 +910,7 @@ EndSub:
             XmlCADOpen = False
             Exit Function
         Finally
-            If tr.Name <> Nothing Then
+            If tr IsNot Nothing Then
                 tr.Close()
             End If
         End Try
