@@ -357,7 +357,7 @@ PasswordErr:
     End Sub
 
     Public Sub SendLock(ByVal nDev As Integer, ByVal nLock As Integer, ByVal nData As Integer)
-        SendSecurity(True, "%LK0", nDev, 0, 0, 0, 0, 0)
+        SendSecurity(True, "%LK0", nDev, 0, 0, nLock, 0, nData)
     End Sub
 
     Public Sub SendProgDownload(ByVal nDev As Integer, ByVal nDat As Integer)
@@ -520,9 +520,9 @@ PasswordErr:
         ' 126.
         If CtlID > FRSTid And CtlID < DLYid Then Return "LVL0"
         If CtlID > 109 And CtlID < XFRQid Then Return "DLY0"
-        If CtlID = XFRQid Or CtlID < 128 Then Return "XRF0"
-        If CtlID = XSLPid Or CtlID < 130 Then Return "XRS0"
-        If CtlID = XTYPid Or CtlID < 132 Then Return "XRT0"
+        If CtlID = XFRQid Or (CtlID > XFRQid And CtlID < 128) Then Return "XRF0"
+        If CtlID = XSLPid Or (CtlID >= 128 And CtlID < 130) Then Return "XRS0"
+        If CtlID = XTYPid Or (CtlID >= 130 And CtlID < 132) Then Return "XRT0"
         Return ""
     End Function
 
