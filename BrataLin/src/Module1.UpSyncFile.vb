@@ -210,7 +210,7 @@ DatWrError:
 
             m_nFilePtr = 2560
 
-            For i = 0 To 15
+            For i = 0 To 14
                 strTemp = ""
                 For j = 0 To 12
                     strTemp = strTemp & FileReadEncodedChar(m_nDev)
