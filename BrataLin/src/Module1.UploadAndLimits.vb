@@ -379,12 +379,13 @@ errRxControl:
 		If (m_strList <> "") Then
 			fp = New System.IO.StreamWriter(m_strList)
 			For j = 0 To nProgramNum - 1
-				fp.Write(strList(j), Len(strList(j)))
+				fp.Write(strList(j))
 			Next j
 			fp.Close()
 		End If
 		Exit Sub
 errUploadFileWrite: 
+		If Not fp Is Nothing Then fp.Close()
 		MsgBox("Error in UploadFileWrite, " & Err.Description & "," & CStr(Err.Number))
 	End Sub
 	
