@@ -116,19 +116,19 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                 'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
                 nFlagIndex = 2 ^ nChan
                 For Ch = nChan + 1 To nChInOutMax - 1
-                    If ((m_nDatEQFreqSent(ndev, Ch, i) <> m_nDatEQFreq(ndev, Ch, i)) And (m_nDatEQFreq(ndev, nChan, i) = m_nDatEQFreq(ndev, Ch, i))) Or _
-                       ((m_nDatEQLevelSent(ndev, Ch, i) <> m_nDatEQLevel(ndev, Ch, i)) And (m_nDatEQLevel(ndev, nChan, i) = m_nDatEQLevel(ndev, Ch, i))) Or _
-                       ((m_nDatEQBWSent(ndev, Ch, i) <> m_nDatEQBW(ndev, Ch, i)) And (m_nDatEQBW(ndev, nChan, i) = m_nDatEQBW(ndev, Ch, i))) Or _
-                       ((m_nDatEQTypeSent(ndev, Ch, i) <> m_nDatEQType(ndev, Ch, i)) And (m_nDatEQType(ndev, nChan, i) = m_nDatEQType(ndev, Ch, i))) Then
+                    If ((m_nDatEQFreqSent(ndev, Ch, i) <> m_nDatEQFreq(ndev, Ch, i)) Or (m_nDatEQLevelSent(ndev, Ch, i) <> m_nDatEQLevel(ndev, Ch, i)) Or _
+                        (m_nDatEQBWSent(ndev, Ch, i) <> m_nDatEQBW(ndev, Ch, i)) Or (m_nDatEQTypeSent(ndev, Ch, i) <> m_nDatEQType(ndev, Ch, i))) And _
+                       (m_nDatEQFreq(ndev, nChan, i) = m_nDatEQFreq(ndev, Ch, i)) And (m_nDatEQLevel(ndev, nChan, i) = m_nDatEQLevel(ndev, Ch, i)) And _
+                       (m_nDatEQBW(ndev, nChan, i) = m_nDatEQBW(ndev, Ch, i)) And (m_nDatEQType(ndev, nChan, i) = m_nDatEQType(ndev, Ch, i)) Then
                         nFlagIndex = nFlagIndex Or (2 ^ Ch)
-                        ' A channel joins this band's command when any one of its pending EQ
-                        ' values matches the lead channel's value. The single command carries only
+                        ' A channel joins this band's command only when one of its EQ values is
+                        ' pending and all four match the lead channel's values. The single command carries only
                         ' the lead's frequency, level, width and type. Those four values are
                         ' therefore copied into each joined channel before being marked sent, so
                         ' the current values, the sent copies and what the device receives all
                         ' agree. Example: the lead band is at frequency F and level L, and channel
-                        ' 5 has a pending frequency F but level M. Channel 5 joins, and afterwards
-                        ' holds F and L.
+                        ' 5 has a pending frequency F but level M. Channel 5 does not join, and gets
+                        ' its own command when the outer loop reaches it.
                         m_nDatEQFreq(ndev, Ch, i) = m_nDatEQFreq(ndev, nChan, i)
                         m_nDatEQLevel(ndev, Ch, i) = m_nDatEQLevel(ndev, nChan, i)
                         m_nDatEQBW(ndev, Ch, i) = m_nDatEQBW(ndev, nChan, i)
@@ -311,10 +311,10 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
                 nFlagIndex = 2 ^ nChan
                 For nOut = nChan + 1 To 7
                     ' Any later output whose crossover bypass flag is still pending joins this
-                    ' type command whatever its own type is, and its type is marked sent. The
+                    ' type command when its own type matches the lead's, and its type is marked sent. The
                     ' bypass flag for that band is sent further down in the same pass, so for a
                     ' given band the type command always goes out before the bypass command.
-                    If (m_nDatBypXOver(ndev, nOut, i) <> m_nDatBypXOverSent(ndev, nOut, i)) Or ((m_nDatXTypeSent(ndev, nOut, i) <> m_nDatXType(ndev, nOut, i)) And (m_nDatXType(ndev, nChan, i) = m_nDatXType(ndev, nOut, i))) Then
+                    If ((m_nDatBypXOver(ndev, nOut, i) <> m_nDatBypXOverSent(ndev, nOut, i)) Or (m_nDatXTypeSent(ndev, nOut, i) <> m_nDatXType(ndev, nOut, i))) And (m_nDatXType(ndev, nChan, i) = m_nDatXType(ndev, nOut, i)) Then
                         nFlagIndex = nFlagIndex Or 2 ^ nOut
                         m_nDatXTypeSent(ndev, nOut, i) = m_nDatXType(ndev, nOut, i)
                     End If
@@ -346,7 +346,7 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             End If
 
             ' Grouping here uses the bypass flag alone, per crossover point. The type command
-            ' above has already marked the type of any output with a pending flag as sent.
+            ' above has already marked the type of any output with a pending flag and the lead's type as sent.
             If (m_nDatBypXOverSent(ndev, nChan, i) <> m_nDatBypXOver(ndev, nChan, i)) Then 'This destination's x-pen bypass value changed; program it!
                 m_nDatBypXOverSent(ndev, nChan, i) = m_nDatBypXOver(ndev, nChan, i)
                 'And now look for other destinations with this same value that must be sent to the matrix at the same time. (very common)
@@ -531,11 +531,17 @@ Public Function ScanToSendControl(ByVal m_ndev As Integer) As Boolean
             If m_bFBXRstDyn(ndev, nChan) Then
                 ' As with setup, CInt(True) makes the value argument -1.
                 SendControl(206, 2 ^ ndev, nFlagIndex, 0, CInt(m_bFBXRstDyn(ndev, nChan)), 0, 0, 0)
-                ' Clearing both the flag and its sent copy on the lead output makes the reset
+                ' Clearing both the flag and its sent copy on every output in the command makes the reset
                 ' one-shot. The next pass sees no change and sends nothing, and setting the flag
                 ' again later counts as a new change.
                 m_bFBXRstDyn(ndev, nChan) = False
                 m_bFBXRstDynSent(ndev, nChan) = False
+                For nOut = nChan + 1 To 7
+                    If (nFlagIndex And (2 ^ nOut)) <> 0 Then
+                        m_bFBXRstDyn(ndev, nOut) = False
+                        m_bFBXRstDynSent(ndev, nOut) = False
+                    End If
+                Next nOut
             End If
             bTrig = True
         End If
