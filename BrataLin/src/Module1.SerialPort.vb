@@ -4,6 +4,8 @@ Imports System.IO.Ports
 
 
 Partial Module Module1
+    Private ReadOnly RxLock As New Object()
+
     Public Function InitPort() As Integer
         Dim i As Integer, nIndex As Integer, s As String
         Dim sBaud As String
@@ -115,8 +117,7 @@ DumpError:
         s = s & Chr(nDat0 + 32)
         s = s & Chr(&H1F)
 
-        nCS = 0
-        Call CalcCS(s)
+        nCS = CalcCS(s)
 
         s = s & Chr(nCS)
         s = s & Chr(&H2)
@@ -375,12 +376,14 @@ DumpError:
 
         ' Appends after earlier data, starting at nRxPtr. The pointer only grows here, so whoever
         ' consumes nRx must reset it before the array fills.
-        For i = 0 To BytesRead - 1
-            nRx(i + nRxPtr) = AscW(Buff(i))
-        Next
+        SyncLock RxLock
+            For i = 0 To BytesRead - 1
+                nRx(i + nRxPtr) = AscW(Buff(i))
+            Next
 
 
-        nRxPtr = nRxPtr + BytesRead
+            nRxPtr = nRxPtr + BytesRead
+        End SyncLock
 
 
         Exit Sub
