@@ -204,11 +204,11 @@ ErrorHandler:
                 FileWriteByte(m_nDev, m_nDatPolarity(m_nDev, nCh)) '1
                 ' Values above 255 take two bytes: the value divided by 256 first, then the value
                 ' itself.
-                FileWriteByte(m_nDev, CInt(m_nDatDelay(m_nDev, nCh) / 256)) '2
+                FileWriteByte(m_nDev, CInt(m_nDatDelay(m_nDev, nCh) \ 256)) '2
                 FileWriteByte(m_nDev, m_nDatDelay(m_nDev, nCh)) '3
                 For nEQ = 0 To 7
                     FileWriteByte(m_nDev, m_nDatEQLevel(m_nDev, nCh, nEQ)) '4
-                    FileWriteByte(m_nDev, CInt(m_nDatEQFreq(m_nDev, nCh, nEQ) / 256)) '5
+                    FileWriteByte(m_nDev, CInt(m_nDatEQFreq(m_nDev, nCh, nEQ) \ 256)) '5
                     FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, nCh, nEQ)) '6
                     FileWriteByte(m_nDev, m_nDatEQBW(m_nDev, nCh, nEQ)) '7
                     FileWriteByte(m_nDev, m_nDatEQType(m_nDev, nCh, nEQ)) '8
@@ -228,7 +228,7 @@ ErrorHandler:
             For nCh = 0 To 7
                 For nFBX = 0 To 7
                     FileWriteByte(m_nDev, m_nDatFBXLevel(m_nDev, nCh, nFBX))  '76
-                    FileWriteByte(m_nDev, CInt(m_nDatFBXFreq(m_nDev, nCh, nFBX) / 256))  '77
+                    FileWriteByte(m_nDev, CInt(m_nDatFBXFreq(m_nDev, nCh, nFBX) \ 256))  '77
                     FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, nCh, nFBX))  '78
                     FileWriteByte(m_nDev, m_nDatFBXBW(m_nDev, nCh, nFBX))  '79
                     FileWriteByte(m_nDev, m_nDatFBXType(m_nDev, nCh, nFBX)) '80
@@ -256,7 +256,7 @@ ErrorHandler:
                 Next nEQ
                 For nSw = 0 To 1
                     FileWriteByte(m_nDev, m_nDatXType(m_nDev, nCh, nSw))
-                    FileWriteByte(m_nDev, CInt(m_nDatXFreq(m_nDev, nCh, nSw) / 256))
+                    FileWriteByte(m_nDev, CInt(m_nDatXFreq(m_nDev, nCh, nSw) \ 256))
                     FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, nCh, nSw))
                     FileWriteByte(m_nDev, m_nDatXSlope(m_nDev, nCh, nSw))
                 Next nSw
