@@ -199,6 +199,8 @@ Partial Public Class Plot
 
                 If e.KeyCode = Keys.Up Then s = s + r
                 If e.KeyCode = Keys.Down Then s = s - r
+                If s < 0 Then s = 0
+                If s > nDatEQBWMax Then s = nDatEQBWMax
             Else
                 If s = 0 Then
                     s = 1
@@ -338,6 +340,8 @@ Partial Public Class Plot
 
             If e.KeyCode = Keys.Up Then j = j + k
             If e.KeyCode = Keys.Down Then j = j - k
+            If j > nDatEQLevelMax Then j = nDatEQLevelMax
+            If j < 0 Then j = 0
 
             DatSet(58, TempArray, j)
 
