@@ -274,6 +274,8 @@ Partial Public Class Plot
             End If
             If e.KeyCode = Keys.Up Then temp = temp + temp2
             If e.KeyCode = Keys.Down Then temp = temp - temp2
+            If temp < 0 Then temp = 0
+            If temp > nDatFreqMax Then temp = nDatFreqMax
             DatSet(127, addr2, temp)
             UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or 4096
             Exit Sub
@@ -450,7 +452,7 @@ Partial Public Class Plot
         End If
 
         ' ActiveCell picks the parameter group. 1..8 is band frequency, 9..16 is width or slope,
-        ' 17..23 is gain, 24..32 is filter type and 60..67 is crossover type. Zero means no cell
+        ' 17..24 is gain, 25..32 is filter type and 60..67 is crossover type. Zero means no cell
         ' is selected.
         If ActiveCell < 9 Then
             Dim temp As Integer
@@ -477,7 +479,7 @@ Partial Public Class Plot
             addr2(idxCLUSTER) = ActiveCell - 9
             DatSet(49, addr2, Value)
             UpdateP = True
-        ElseIf ActiveCell < 24 Then
+        ElseIf ActiveCell < 25 Then
             ' Gain is Value / 4 - 30 dB, so only Value above 120 is positive. Value 121 shows
             ' "+0.25 dB", 120 shows "0.00 dB" and 0 shows "-30.00 dB".
             If Value > nDatEQLevelNull Then
