@@ -454,7 +454,7 @@ Partial Public Class Plot
            ' steps, so dragging farther lowers Int_XRS0 and gives a shallower curve.
            XoverSlope = (e.X - rectXCtl(nXCtlNum).Left) / 10
            If XoverSlope < 0 Then XoverSlope = XoverSlope * -1
-           MaxBand = DatMax("Int_XRF0")
+           MaxBand = DatMax("Int_XRS0")
            If XoverSlope > MaxBand Then XoverSlope = MaxBand
            DatSet("Int_XRS0", hXCtl, DatMax("Int_XRS0") - XoverSlope)
            UpdatePlot(m_nDev) = UpdatePlot(m_nDev) Or &H4000&
