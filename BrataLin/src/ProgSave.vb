@@ -63,7 +63,7 @@ Public Class ProgSave
             Lst(idxCLUSTER) = i
             Dim n As Char
             ' Positions past the end of the string are stored as spaces.
-            If i < strA.Length Then n = CChar(Mid(strA, i, 1)) Else n = " "c
+            If i <= strA.Length Then n = CChar(Mid(strA, i, 1)) Else n = " "c
             DatSet("Str_ProgName", Lst, AscW(n))
             ' The device gets the position as 0 to 11 and the character code less one.
             SendProgName(m_nDev, i - 1, AscW(Mid(strA, i, 1)) - 1)
