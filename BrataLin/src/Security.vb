@@ -18,11 +18,15 @@ Public Class Security
         ' an earlier one.
         Gotsecurity = False
         If m_bComOnline(m_nDev) = 1 And m_bLiveMode = 1 Then
+            TimerExp = False
+            ' One second for the reply, as Setup gives a port's read.
+            Timer1.Interval = 1000
+            Timer1.Enabled = True
             ReadLock(m_nDev)
-            ' The loop exits only when Gotsecurity becomes True. DoEvents keeps the message loop
-            ' running meanwhile. When the device is offline, the buttons show the stored
-            ' m_bSecurity values instead.
-            While Not Gotsecurity
+            ' The loop exits when Gotsecurity becomes True or the one-shot timer expires. DoEvents
+            ' keeps the message loop running meanwhile. When the device is offline, the buttons
+            ' show the stored m_bSecurity values instead.
+            While Not Gotsecurity And Not TimerExp
                 Application.DoEvents()
             End While
         End If
@@ -182,14 +186,14 @@ Public Class Security
             For i = 1 To 4
                 arrList(4) = i
                 Dim chValue As Char
-                If (i < strvalue.Length) Then
+                If (i <= strvalue.Length) Then
                     chValue = Mid(strvalue, i, 1)
                 Else
                     chValue = " "c
                 End If
                 DatSet("Str_" & "Password", arrList, AscW(chValue))
 
-                SendPassword(m_nDev, (i - 1), AscW(Mid(strvalue, i, 1)) - 1)
+                SendPassword(m_nDev, (i - 1), AscW(chValue) - 1)
             Next
 
         End If
