@@ -335,12 +335,13 @@ L_Error:
                     ' If COM24 was probed and gave no data, the scan stops here with its own
                     ' message.
                     If i >= 24 Then
+                        GetComHandle(TestDevice).close()
                         MsgBox("No Navigators found")
                         Exit While
                     End If
                     success = False
                     ' no data here so close the port and try the next one
-                    GetComHandle(1).close()
+                    GetComHandle(TestDevice).close()
                     NewNavTimer()
                 End If
             End If
