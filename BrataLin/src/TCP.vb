@@ -78,8 +78,7 @@ Module TCP
 
                 sIP = m_nComIP(nDev, 0) & "." & m_nComIP(nDev, 1) & "." & m_nComIP(nDev, 2) & "." & m_nComIP(nDev, 3)
                 ' Establish the remote endpoint for the socket.
-                Dim ipHostInfo As IPHostEntry = Dns.GetHostEntry(sIP)
-                Dim address As IPAddress = ipHostInfo.AddressList(0)
+                Dim address As IPAddress = IPAddress.Parse(sIP)
                 Dim remoteEP = New IPEndPoint(address, port)
 
                 ' Connect to the remote endpoint.
