@@ -93,7 +93,7 @@ Public Class ViewData
         Dim cellStyle As DataGridViewCellStyle = vDataGridView.ColumnHeadersDefaultCellStyle
         cellStyle.BackColor = Color.Navy
         cellStyle.ForeColor = Color.White
-        cellStyle.Font = New Font(vDataGridView.Font, FontStyle.Bold)
+        If cellStyle.Font Is Nothing OrElse Not cellStyle.Font.Bold Then cellStyle.Font = New Font(vDataGridView.Font, FontStyle.Bold)
         ' Clearing the local only drops this reference, and the style stays attached to the grid's
         ' column headers.
         cellStyle = Nothing
@@ -288,12 +288,10 @@ Public Class ViewData
             ' run first for the same channel.
             ParmStr = "Int_CMR0"                ' Release time
             ivalue = DatGet(ParmStr, Params)
-            ' The product is stored back into the Integer ivalue, which rounds it to a whole
-            ' number before formatting, so the "0.0" format always ends in .0. For example,
+            ' The product is formatted directly to one decimal place. For example,
             ' release raw 2 with a 0.5 mS attack gives 2^3 * 0.5 = 4, shown as "4.0mS", and raw 0
-            ' with 0.3 mS gives 0.6, shown as "1.0mS".
-            ivalue = (2 ^ (ivalue + 1)) * time
-            ColumnStrings1(Ch + 1, 5) = Format(ivalue, "0.0") + "mS"
+            ' with 0.3 mS gives 0.6, shown as "0.6mS".
+            ColumnStrings1(Ch + 1, 5) = Format((2 ^ (ivalue + 1)) * time, "0.0") + "mS"
             ParmStr = "Int_CMX0"                ' Ratio
             ivalue = DatGet(ParmStr, Params)
             ' The stored ratio is one less than the one shown, so raw 3 gives "4:1".
@@ -828,7 +826,7 @@ Public Class ViewData
             ev.Graphics.DrawLine(Pens.Black, begX, lineHeight, ev.MarginBounds.Width + 5, lineHeight)
             Ch = Ch + 1
 
-            Do While Ch < 37        '31 rows of data plus color & header lines =  rows 3-38 of spreadsheet
+            Do While Ch < 38        '32 rows of data plus color & header lines =  rows 3-38 of spreadsheet
 
                 Strn = ""
                 For i = 0 To InChCount(m_nDev)
