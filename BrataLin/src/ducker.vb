@@ -313,6 +313,7 @@ Public Class Ducker
                 PriorityChan = Chan
             End If
         Next
+        OldMeterValues(PriorityChan) = 0
 
         For Chan = 0 To m_nChInNum(m_nDev) - 1
             GetCMB(Chan)
@@ -431,6 +432,7 @@ Public Class Ducker
             a(4) = Chan
             Param = "Int_%DGO"
             Num = DatGet(Param, a)
+            ControlDown = e.Control
             If ControlDown Then
                 Inc = 12
             Else
@@ -653,9 +655,10 @@ Public Class Ducker
         fontPen = New System.Drawing.Pen(Color.Black, 1)
         bpen = New System.Drawing.Pen(Color.Black, 2)
         bluepen = New System.Drawing.Pen(Color.Red, 2)
+        newfont2 = New Drawing.Font("Arial", 10, FontStyle.Bold)
 
         e.Graphics.DrawLine(System.Drawing.Pens.Black, LeftMargin, TopMargin, LeftMargin, BottomMargin)
-        e.Graphics.DrawString("Priority Input Threshold", New Font("Arial", 10, FontStyle.Bold), New SolidBrush(Color.Green), 50, 5)
+        e.Graphics.DrawString("Priority Input Threshold", newfont2, Brushes.Green, 50, 5)
         e.Graphics.DrawString(" dBV", NewFont, Brushes.Black, LeftLabelX - 5, TopMarginW2 + 17)
         e.Graphics.DrawString("+18", NewFont, Brushes.Black, LeftLabelX - 2, TopMarginW2 + 27)
         e.Graphics.DrawString(" +5", NewFont, Brushes.Black, LeftLabelX, TopMarginW2 + 27 + (1 * 28))
@@ -669,7 +672,7 @@ Public Class Ducker
 
         e.Graphics.DrawLine(System.Drawing.Pens.Black, AuxCoord1, AuxCoord2, AuxCoord1, AuxCoord3)
         e.Graphics.DrawLine(System.Drawing.Pens.Black, AuxCoord1, AuxCoord3, RightMargin, AuxCoord3)
-        e.Graphics.DrawString("Ducked Input Attenuation", New Font("Arial", 10, FontStyle.Bold), New SolidBrush(Color.Green), LeftMarginW2 + 42, 5)
+        e.Graphics.DrawString("Ducked Input Attenuation", newfont2, Brushes.Green, LeftMarginW2 + 42, 5)
         e.Graphics.DrawString(" dB", NewFont, Brushes.Black, AuxCoord4, TopMarginW2 + 17)
         e.Graphics.DrawString("  0", NewFont, Brushes.Black, AuxCoord4, TopMarginW2 + 27)
         e.Graphics.DrawString("-10", NewFont, Brushes.Black, AuxCoord4, TopMarginW2 + 27 + (1 * 28))
@@ -720,6 +723,13 @@ Public Class Ducker
         e.Graphics.DrawLine(bluepen, AuxCoord2, HoldingX1on, AuxCoord3, TopMargin)
 
         e.Graphics.DrawLine(bluepen, AuxCoord3, TopMargin, RightMargin, TopMargin)
+
+        NewFont.Dispose()
+        newfont2.Dispose()
+        Font1.Dispose()
+        fontPen.Dispose()
+        bpen.Dispose()
+        bluepen.Dispose()
 
     End Sub
 
@@ -864,6 +874,9 @@ Public Class Ducker
         Next I
 
         e.Graphics.DrawString("mS", NewFont, Brushes.Black, Fader5.Left - 22, Fader5.Top - 4)
+
+        NewFont.Dispose()
+        myPen.Dispose()
 
     End Sub
 
