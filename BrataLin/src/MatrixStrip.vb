@@ -995,7 +995,7 @@ Public Class MatrixStrip
     ''' </summary>
     Public Property Index(ByVal Val As Integer) As Object
         Get
-            Value = ChanIndex
+            Return ChanIndex
         End Get
         Set(ByVal Value)
             ChanIndex = Val
