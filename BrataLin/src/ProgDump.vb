@@ -126,8 +126,8 @@ Public Class ProgDump
         For Index = 1 To 12
             Parameters.Item(idxCLUSTER) = Index
             Dim NameChar As Char
-            ' A position at or past the string's length sends a space to DatSet.
-            If Index < TempName.Length Then
+            ' A position past the string's end sends a space to DatSet.
+            If Index <= TempName.Length Then
                 NameChar = Mid(TempName, Index, 1)
             Else
                 NameChar = " "
