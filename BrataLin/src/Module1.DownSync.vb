@@ -63,11 +63,11 @@ Partial Module Module1
                     FileWriteByte(m_nDev, m_nDatPolarity(m_nDev, i))
                     ' 16-bit values are written as two bytes: the value divided by 256 first, then
                     ' the value itself.
-                    FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i) / 256)
+                    FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i) \ 256)
                     FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i))
                     For n = 0 To 7
                         FileWriteByte(m_nDev, m_nDatEQLevel(m_nDev, i, n))
-                        FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n) / 256)
+                        FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n) \ 256)
                         FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n))
                         FileWriteByte(m_nDev, m_nDatEQBW(m_nDev, i, n))
                         FileWriteByte(m_nDev, m_nDatEQType(m_nDev, i, n))
@@ -85,7 +85,7 @@ Partial Module Module1
                 For i = 0 To 7
                     For n = 0 To 7
                         FileWriteByte(m_nDev, m_nDatFBXLevel(m_nDev, i, n))
-                        FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n) / 256)
+                        FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n) \ 256)
                         FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n))
                         FileWriteByte(m_nDev, m_nDatFBXBW(m_nDev, i, n))
                         FileWriteByte(m_nDev, m_nDatFBXType(m_nDev, i, n))
@@ -109,7 +109,7 @@ Partial Module Module1
                     Next n
                     For n = 0 To 1
                         FileWriteByte(m_nDev, m_nDatXType(m_nDev, i, n))
-                        FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n) / 256)
+                        FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n) \ 256)
                         FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n))
                         FileWriteByte(m_nDev, m_nDatXSlope(m_nDev, i, n))
                     Next n
@@ -186,11 +186,11 @@ DbgErr: MsgBox("Error in DownloadFileRead, " & Err.Description & "," & CStr(Err.
             For i = 0 To 15
                 FileWriteByte(m_nDev, m_nDatLevel(m_nDev, i))
                 FileWriteByte(m_nDev, m_nDatPolarity(m_nDev, i))
-                FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i) / 256)
+                FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i) \ 256)
                 FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i))
                 For n = 0 To 7
                     FileWriteByte(m_nDev, m_nDatEQLevel(m_nDev, i, n))
-                    FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n) / 256)
+                    FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n) \ 256)
                     FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatEQBW(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatEQType(m_nDev, i, n))
@@ -205,7 +205,7 @@ DbgErr: MsgBox("Error in DownloadFileRead, " & Err.Description & "," & CStr(Err.
                 Next
                 For n = 0 To 1
                     FileWriteByte(m_nDev, m_nDatXType(m_nDev, i, n))
-                    FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n) / 256)
+                    FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n) \ 256)
                     FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatXSlope(m_nDev, i, n))
                 Next
@@ -222,11 +222,11 @@ DbgErr: MsgBox("Error in DownloadFileRead, " & Err.Description & "," & CStr(Err.
             For i = 0 To 15
                 FileWriteByte(m_nDev, m_nDatLevel(m_nDev, i))
                 FileWriteByte(m_nDev, m_nDatPolarity(m_nDev, i))
-                FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i) / 256)
+                FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i) \ 256)
                 FileWriteByte(m_nDev, m_nDatDelay(m_nDev, i))
                 For n = 0 To 7
                     FileWriteByte(m_nDev, m_nDatEQLevel(m_nDev, i, n))
-                    FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n) / 256)
+                    FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n) \ 256)
                     FileWriteByte(m_nDev, m_nDatEQFreq(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatEQBW(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatEQType(m_nDev, i, n))
@@ -242,7 +242,7 @@ DbgErr: MsgBox("Error in DownloadFileRead, " & Err.Description & "," & CStr(Err.
             For i = 0 To 7
                 For n = 0 To 7
                     FileWriteByte(m_nDev, m_nDatFBXLevel(m_nDev, i, n))
-                    FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n) / 256)
+                    FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n) \ 256)
                     FileWriteByte(m_nDev, m_nDatFBXFreq(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatFBXBW(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatFBXType(m_nDev, i, n))
@@ -268,7 +268,7 @@ DbgErr: MsgBox("Error in DownloadFileRead, " & Err.Description & "," & CStr(Err.
                 Next n
                 For n = 0 To 1
                     FileWriteByte(m_nDev, m_nDatXType(m_nDev, i, n))
-                    FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n) / 256)
+                    FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n) \ 256)
                     FileWriteByte(m_nDev, m_nDatXFreq(m_nDev, i, n))
                     FileWriteByte(m_nDev, m_nDatXSlope(m_nDev, i, n))
                 Next n
