@@ -129,6 +129,24 @@ Public Class DeviceTests
             End Sub)
     End Sub
 
+    ' Each online unit's row shows its own firmware version, as its up-sync left it.
+    <Fact>
+    Public Sub DeviceNameShowsEachUnitsVersion()
+        Run(Sub()
+                Dim was As String = FirmwareVersion(1)
+                FirmwareVersion(1) = "2.05"
+                Try
+                    Main().MenuItem8.PerformClick()
+                    Dim f As DeviceName = OpenForm(Of DeviceName)()
+                    Assert.Equal("Version 1.00", f.v1.Text)
+                    Assert.Equal("Version 2.05", f.v2.Text)
+                    f.Close()
+                Finally
+                    FirmwareVersion(1) = was
+                End Try
+            End Sub)
+    End Sub
+
     ' The locks shown come from the device; a lock and a 2-letter password go out, and the password,
     ' padded with spaces, is what the next log-on compares.
     <Fact>

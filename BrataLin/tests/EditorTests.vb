@@ -47,7 +47,8 @@ Public Class EditorTests
             End Sub)
     End Sub
 
-    ' Compressor: COMP on input strip 2, typed threshold and ratio, closed, then COMP on output 1.
+    ' Compressor: COMP on input strip 2, typed threshold and ratio and a release below the range,
+    ' closed, then COMP on output 1.
     <Fact>
     Public Sub CompressorOpensOnTheStripsChannelAndQueuesItsEdits()
         Run(Sub()
@@ -66,6 +67,9 @@ Public Class EditorTests
                 Assert.True(Sent("CMX0", 0, 1, 3))
                 Shows(c.Threshlbl, "-10.0")
                 Shows(c.Ratiolbl, "4")
+                c.Rellbl.Text = "-5"
+                Press(c.Rellbl, Keys.Enter)
+                Assert.Equal(0, DatGet("Int_CMR0", SetTarget(-1, 0, 0, 1, 0)))
                 c.Close()
                 Assert.False(CompOpen)
 

@@ -187,7 +187,8 @@ Public Class FileTests
             End Sub)
     End Sub
 
-    ' View > Data shows in its grid the gains of input 1 and output 2 as typed in the Mixer.
+    ' View > Data shows in its grid the gains of input 1 and output 2 as typed in the Mixer, and
+    ' input 1's release worked out from its 0.3 mS attack to the tenth.
     <Fact>
     Public Sub ViewDataShowsTwoChangedChannels()
         Run(Sub()
@@ -195,15 +196,20 @@ Public Class FileTests
                 Assert.True(WaitFor(Function() Mixerfrm.Visible))
                 Dim gains As TextBox() = {Mixerfrm.MixerStrip1.GainVal, Mixerfrm.MixerOutStrip2.GainVal}
                 Enter(gains(0), "-6") : Enter(gains(1), "-3")
+                Dim comp As ArrayList = SetTarget(-1, 0, 0, 0, 0)
+                Dim nAttack As Integer = DatGet("Int_CMA0", comp), nRelease As Integer = DatGet("Int_CMR0", comp)
+                DatSet("Int_CMA0", comp, 0) : DatSet("Int_CMR0", comp, 0)
                 Main().MenuItem2.PerformClick()
                 Dim v As ViewData = OpenForm(Of ViewData)()
                 Dim g As DataGridView = v.Controls.OfType(Of DataGridView).First()
                 Assert.Equal("Gain", g.Rows(0).Cells(0).Value)
                 Assert.Equal("-6.00", g.Rows(0).Cells(1).Value)
                 Assert.Equal("-3.00", g.Rows(0).Cells(InChCount(m_nDev) + 2).Value)
+                Assert.Equal("0.6mS", g.Rows(5).Cells(1).Value)
                 v.MenuItem3.PerformClick()
                 Assert.Equal("XOVR Typ Lo", g.Rows(0).Cells(0).Value)
                 v.Close()
+                DatSet("Int_CMA0", comp, nAttack) : DatSet("Int_CMR0", comp, nRelease)
                 Enter(gains(0), "0") : Enter(gains(1), "0")
             End Sub)
     End Sub

@@ -115,6 +115,51 @@ Public Class LiveTests
             End Sub)
     End Sub
 
+    ' A command the modules file lacks (DLY0; the delay is DLY3) is left out of its frame with the
+    ' targets queued for it, so the write after it reaches its own channel; a channel given once
+    ' for all of a frame's commands stays with them.
+    <Fact>
+    Public Sub ACommandTheModulesLackIsLeftOutWithItsTargets()
+        Dim stand = LiveLink.Stand
+        Dim Level As Func(Of Integer, Integer) = Function(ch)
+                                                     SyncLock stand
+                                                         Dim v As Integer = -1
+                                                         stand.Store.TryGetValue("LVL0" & ChrW(32) & ChrW(32 + ch) & ChrW(32), v)
+                                                         Return v
+                                                     End SyncLock
+                                                 End Function
+        Dim saved As Dictionary(Of String, Integer)
+        SyncLock stand
+            saved = New Dictionary(Of String, Integer)(stand.Store)
+            For ch As Integer = 3 To 6 : stand.Store("LVL0" & ChrW(32) & ChrW(32 + ch) & ChrW(32)) = 0 : Next
+        End SyncLock
+        Dim was As Integer() = Enumerable.Range(3, 4).Select(Function(ch) DatGet("Int_LVL0", SetTarget(-1, 0, 0, ch, 0))).ToArray()
+        Try
+            Run(Sub()
+                    SendClear()
+                    SendAdd("LVL0", 0, 0, 3, 0, 0, 100)
+                    SendAdd("DLY0", 0, 0, 4, 0, 0, 100)
+                    SendAdd("LVL0", 0, 0, 5, 0, 0, 100)
+                    Send(True)
+                    Assert.True(WaitFor(Function() Level(3) = 100 And Level(5) = 100))
+                    Assert.Equal(0, Level(4))
+                    DatSet("Int_LVL0", SetTarget(-1, 0, 0, 6, 0), 100)
+                    SendClear()
+                    strPortCmd.Add("DLY0") : strPortCmd.Add("LVL0")
+                    nPortDev.Add(0) : nPortIO.Add(0) : nPortCh.Add(6) : nPortAux.Add(0) : nPortCol.Add(0)
+                    Send(True)
+                    Assert.True(WaitFor(Function() Level(6) = 100))
+                End Sub)
+        Finally
+            Run(Sub()
+                    For ch As Integer = 3 To 6 : DatSet("Int_LVL0", SetTarget(-1, 0, 0, ch, 0), was(ch - 3)) : Next
+                End Sub)
+            SyncLock stand
+                stand.Store = saved
+            End SyncLock
+        End Try
+    End Sub
+
     ' While the link is idle the program polls the device's meters, and the open view's
     ' strips take the readings.
     <Fact>

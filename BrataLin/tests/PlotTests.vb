@@ -99,6 +99,27 @@ Public Class PlotTests
             End Sub)
     End Sub
 
+    ' Band 8's gain cell, as the other seven, hands the fader the gain's range and takes its value:
+    ' the fader at its right end gives +15 dB.
+    <Fact>
+    Public Sub Band8GainCellTakesTheFader()
+        Run(Sub()
+                Dim p As Plot = OpenPlot("MixerStrip1", 0)
+                Dim fader As Hfader = Find(p, "HFader1")
+                Try
+                    Fire(Find(p, "d8"), "OnGotFocus", EventArgs.Empty)
+                    Fire(fader.Knob, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                    Fire(fader.Knob, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 5 + fader.Width, 5, 0))
+                    Fire(fader.Knob, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5 + fader.Width, 5, 0))
+                    Assert.Equal(nDatEQLevelMax, DatGet("Int_EQL0", SetTarget(-1, 0, 0, 0, 7)))
+                    Assert.Equal("+15.00 dB", Find(p, "d8").Text)
+                Finally
+                    Click(Find(p, "ResetAll"))
+                    p.Close()
+                End Try
+            End Sub)
+    End Sub
+
     ' Band 3's handle dragged 90 px right and 40 px up: 200 Hz becomes 200 * 10^(90/283) Hz and
     ' 0 dB becomes 40 * 60 / 238 = 10 dB; its cells and the sent frame follow.
     <Fact>
