@@ -274,10 +274,12 @@ Public Class DeviceTests
         End SyncLock
     End Function
 
-    ' An up-sync of device 1 through the program's own UpSync, until it shows what is awaited.
+    ' An up-sync of device 1 through the program's own UpSync, until it is done and shows what is
+    ' awaited, so that no reply of it is left for the next test.
     Private Shared Sub Sync(ByVal shown As Func(Of Boolean))
+        UpsyncDone(0) = False
         UpSync(0)
-        Assert.True(WaitFor(shown))
+        Assert.True(WaitFor(Function() UpsyncDone(0) AndAlso shown()))
     End Sub
 
     ''' <summary>
