@@ -153,7 +153,7 @@ Partial Class Compressor
         Me.Ratiolbl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Ratiolbl.Location = New System.Drawing.Point(202, 224)
         Me.Ratiolbl.Name = "Ratiolbl"
-        Me.Ratiolbl.Size = New System.Drawing.Size(nPlotIntervalX, 20)
+        Me.Ratiolbl.Size = New System.Drawing.Size(48, 20)
         Me.Ratiolbl.TabIndex = 4
         Me.Ratiolbl.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -173,7 +173,7 @@ Partial Class Compressor
         Me.Attacklbl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Attacklbl.Location = New System.Drawing.Point(74, 224)
         Me.Attacklbl.Name = "Attacklbl"
-        Me.Attacklbl.Size = New System.Drawing.Size(nPlotIntervalX, 20)
+        Me.Attacklbl.Size = New System.Drawing.Size(48, 20)
         Me.Attacklbl.TabIndex = 2
         Me.Attacklbl.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -183,7 +183,7 @@ Partial Class Compressor
         Me.Threshlbl.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Threshlbl.Location = New System.Drawing.Point(10, 224)
         Me.Threshlbl.Name = "Threshlbl"
-        Me.Threshlbl.Size = New System.Drawing.Size(nPlotIntervalX, 20)
+        Me.Threshlbl.Size = New System.Drawing.Size(48, 20)
         Me.Threshlbl.TabIndex = 1
         Me.Threshlbl.Tag = "43"
         Me.Threshlbl.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -337,7 +337,7 @@ Partial Class Compressor
         Me.fbypoff.Image = CType(resources.GetObject("fbypoff.Image"), System.Drawing.Image)
         Me.fbypoff.Location = New System.Drawing.Point(152, 92)
         Me.fbypoff.Name = "fbypoff"
-        Me.fbypoff.Size = New System.Drawing.Size(nPlotIntervalX, 16)
+        Me.fbypoff.Size = New System.Drawing.Size(48, 16)
         Me.fbypoff.TabIndex = 157
         Me.fbypoff.TabStop = False
         Me.fbypoff.Visible = False
@@ -987,7 +987,7 @@ Partial Class Compressor
         Me.RatioFad.Location = New System.Drawing.Point(216, 37)
         Me.RatioFad.Name = "RatioFad"
         Me.RatioFad.Size = New System.Drawing.Size(20, 188)
-        Me.RatioFad.TabIndex = nPlotIntervalY
+        Me.RatioFad.TabIndex = 36
         Me.RatioFad.TabStop = False
         Me.RatioFad.Tag = "36"
         '

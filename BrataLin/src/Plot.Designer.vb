@@ -389,7 +389,7 @@ Partial Class Plot
         '
         'Panel2
         '
-        Me.Panel2.Location = New System.Drawing.Point(nBlockY, 260)
+        Me.Panel2.Location = New System.Drawing.Point(52, 260)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(666, 24)
         Me.Panel2.TabIndex = 188
@@ -401,7 +401,7 @@ Partial Class Plot
         Me.Panel1.Controls.Add(Me.Label14)
         Me.Panel1.Location = New System.Drawing.Point(51, 139)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(666, nBlockY)
+        Me.Panel1.Size = New System.Drawing.Size(666, 52)
         Me.Panel1.TabIndex = 187
         '
         'Label5
@@ -439,9 +439,9 @@ Partial Class Plot
         Me.PanelEQ.Controls.Add(Me.Label3)
         Me.PanelEQ.Controls.Add(Me.Label2)
         Me.PanelEQ.Controls.Add(Me.Label1)
-        Me.PanelEQ.Location = New System.Drawing.Point(nBlockY, nBtnWidth)
+        Me.PanelEQ.Location = New System.Drawing.Point(52, 60)
         Me.PanelEQ.Name = "PanelEQ"
-        Me.PanelEQ.Size = New System.Drawing.Size(442, nEQTextLevelX)
+        Me.PanelEQ.Size = New System.Drawing.Size(442, 104)
         Me.PanelEQ.TabIndex = 186
         '
         'Label33
@@ -524,7 +524,7 @@ Partial Class Plot
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(-8, nStrHeaderY)
+        Me.Label2.Location = New System.Drawing.Point(-8, 32)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(56, 16)
         Me.Label2.TabIndex = 108
@@ -551,7 +551,7 @@ Partial Class Plot
         Me.PanelXover.Controls.Add(Me.Label7)
         Me.PanelXover.Location = New System.Drawing.Point(501, 37)
         Me.PanelXover.Name = "PanelXover"
-        Me.PanelXover.Size = New System.Drawing.Size(247, nEQTextLevelX)
+        Me.PanelXover.Size = New System.Drawing.Size(247, 104)
         Me.PanelXover.TabIndex = 185
         '
         'Label12
@@ -566,13 +566,13 @@ Partial Class Plot
         '
         Me.Label11.Location = New System.Drawing.Point(0, 48)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(nStrHeaderY, 16)
+        Me.Label11.Size = New System.Drawing.Size(32, 16)
         Me.Label11.TabIndex = 162
         Me.Label11.Text = "LOW"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(119, nStrHeaderY)
+        Me.Label8.Location = New System.Drawing.Point(119, 32)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(49, 16)
         Me.Label8.TabIndex = 155
@@ -581,7 +581,7 @@ Partial Class Plot
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(80, nStrHeaderY)
+        Me.Label9.Location = New System.Drawing.Point(80, 32)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(48, 16)
         Me.Label9.TabIndex = 154
@@ -590,7 +590,7 @@ Partial Class Plot
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(nStrHeaderY, nStrHeaderY)
+        Me.Label10.Location = New System.Drawing.Point(32, 32)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(48, 16)
         Me.Label10.TabIndex = 153
@@ -602,7 +602,7 @@ Partial Class Plot
         Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label7.Location = New System.Drawing.Point(0, 0)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(nGraphHeightMin, 24)
+        Me.Label7.Size = New System.Drawing.Size(200, 24)
         Me.Label7.TabIndex = 152
         Me.Label7.Text = "CROSSOVER"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -622,7 +622,7 @@ Partial Class Plot
         Me.PanelFBX.Controls.Add(Me.Label68)
         Me.PanelFBX.Controls.Add(Me.Label69)
         Me.PanelFBX.Controls.Add(Me.Label70)
-        Me.PanelFBX.Location = New System.Drawing.Point(nBlockY, 168)
+        Me.PanelFBX.Location = New System.Drawing.Point(52, 168)
         Me.PanelFBX.Name = "PanelFBX"
         Me.PanelFBX.Size = New System.Drawing.Size(666, 88)
         Me.PanelFBX.TabIndex = 184
@@ -633,7 +633,7 @@ Partial Class Plot
         Me.Label74.Location = New System.Drawing.Point(504, 0)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(48, 16)
-        Me.Label74.TabIndex = nFaderWidth
+        Me.Label74.TabIndex = 150
         Me.Label74.Text = "8"
         Me.Label74.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -727,7 +727,7 @@ Partial Class Plot
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(8, nStrHeaderY)
+        Me.Label69.Location = New System.Drawing.Point(8, 32)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(48, 16)
         Me.Label69.TabIndex = 140
@@ -746,7 +746,7 @@ Partial Class Plot
         'Label36
         '
         Me.Label36.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label36.Location = New System.Drawing.Point(4, nGraphHeightMin)
+        Me.Label36.Location = New System.Drawing.Point(4, 200)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(48, 24)
         Me.Label36.TabIndex = 183
@@ -767,7 +767,7 @@ Partial Class Plot
         'Label35
         '
         Me.Label35.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label35.Location = New System.Drawing.Point(4, nEQTextLevelX)
+        Me.Label35.Location = New System.Drawing.Point(4, 104)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(40, 24)
         Me.Label35.TabIndex = 182
@@ -777,7 +777,7 @@ Partial Class Plot
         '
         Me.CLT.BackColor = System.Drawing.SystemColors.GrayText
         Me.CLT.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CLT.Location = New System.Drawing.Point(146, nPlotdBMax)
+        Me.CLT.Location = New System.Drawing.Point(146, 18)
         Me.CLT.Name = "CLT"
         Me.CLT.Size = New System.Drawing.Size(48, 20)
         Me.CLT.TabIndex = 26
@@ -813,7 +813,7 @@ Partial Class Plot
         Me.fbyp6.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp6.Location = New System.Drawing.Point(478, 451)
         Me.fbyp6.Name = "fbyp6"
-        Me.fbyp6.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp6.Size = New System.Drawing.Size(58, 18)
         Me.fbyp6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp6.TabIndex = 146
         Me.fbyp6.TabStop = False
@@ -825,7 +825,7 @@ Partial Class Plot
         Me.fbyp5.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp5.Location = New System.Drawing.Point(414, 451)
         Me.fbyp5.Name = "fbyp5"
-        Me.fbyp5.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp5.Size = New System.Drawing.Size(58, 18)
         Me.fbyp5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp5.TabIndex = 145
         Me.fbyp5.TabStop = False
@@ -837,7 +837,7 @@ Partial Class Plot
         Me.fbyp4.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp4.Location = New System.Drawing.Point(351, 451)
         Me.fbyp4.Name = "fbyp4"
-        Me.fbyp4.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp4.Size = New System.Drawing.Size(58, 18)
         Me.fbyp4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp4.TabIndex = 144
         Me.fbyp4.TabStop = False
@@ -849,7 +849,7 @@ Partial Class Plot
         Me.fbyp3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp3.Location = New System.Drawing.Point(287, 451)
         Me.fbyp3.Name = "fbyp3"
-        Me.fbyp3.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp3.Size = New System.Drawing.Size(58, 18)
         Me.fbyp3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp3.TabIndex = 143
         Me.fbyp3.TabStop = False
@@ -861,7 +861,7 @@ Partial Class Plot
         Me.fbyp2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp2.Location = New System.Drawing.Point(223, 451)
         Me.fbyp2.Name = "fbyp2"
-        Me.fbyp2.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp2.Size = New System.Drawing.Size(58, 18)
         Me.fbyp2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp2.TabIndex = 142
         Me.fbyp2.TabStop = False
@@ -873,7 +873,7 @@ Partial Class Plot
         Me.fbyp1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp1.Location = New System.Drawing.Point(159, 451)
         Me.fbyp1.Name = "fbyp1"
-        Me.fbyp1.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp1.Size = New System.Drawing.Size(58, 18)
         Me.fbyp1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp1.TabIndex = 141
         Me.fbyp1.TabStop = False
@@ -885,7 +885,7 @@ Partial Class Plot
         Me.d6.Location = New System.Drawing.Point(475, 412)
         Me.d6.Name = "d6"
         Me.d6.Size = New System.Drawing.Size(64, 20)
-        Me.d6.TabIndex = nPlotdBMax
+        Me.d6.TabIndex = 18
         Me.d6.Tag = "22"
         Me.d6.Text = "0 dB"
         Me.d6.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1162,7 +1162,7 @@ Partial Class Plot
         Me.t1.Location = New System.Drawing.Point(156, 357)
         Me.t1.Name = "t1"
         Me.t1.Size = New System.Drawing.Size(64, 20)
-        Me.t1.TabIndex = nGraphY
+        Me.t1.TabIndex = 25
         Me.t1.Text = "Param"
         Me.t1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.t1.WordWrap = False
@@ -1189,7 +1189,7 @@ Partial Class Plot
         Me.LockBtn.Name = "LockBtn"
         Me.LockBtn.Size = New System.Drawing.Size(70, 21)
         Me.LockBtn.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.LockBtn.TabIndex = nEQTextFreqX
+        Me.LockBtn.TabIndex = 180
         Me.LockBtn.TabStop = False
         '
         'RstDynBtn
@@ -1332,7 +1332,7 @@ Partial Class Plot
         Me.FBXt1.Location = New System.Drawing.Point(156, 527)
         Me.FBXt1.Name = "FBXt1"
         Me.FBXt1.Size = New System.Drawing.Size(64, 20)
-        Me.FBXt1.TabIndex = nBtnWidth
+        Me.FBXt1.TabIndex = 60
         Me.FBXt1.Text = "Locked"
         Me.FBXt1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.FBXt1.WordWrap = False
@@ -1408,7 +1408,7 @@ Partial Class Plot
         Me.eqbpimg.Image = CType(resources.GetObject("eqbpimg.Image"), System.Drawing.Image)
         Me.eqbpimg.Location = New System.Drawing.Point(38, 525)
         Me.eqbpimg.Name = "eqbpimg"
-        Me.eqbpimg.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.eqbpimg.Size = New System.Drawing.Size(58, 18)
         Me.eqbpimg.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.eqbpimg.TabIndex = 146
         Me.eqbpimg.TabStop = False
@@ -1420,7 +1420,7 @@ Partial Class Plot
         Me.outeq.Image = CType(resources.GetObject("outeq.Image"), System.Drawing.Image)
         Me.outeq.Location = New System.Drawing.Point(36, 281)
         Me.outeq.Name = "outeq"
-        Me.outeq.Size = New System.Drawing.Size(92, nBtnPlotSingleWidth)
+        Me.outeq.Size = New System.Drawing.Size(92, 50)
         Me.outeq.TabIndex = 199
         Me.outeq.TabStop = False
         Me.outeq.Visible = False
@@ -1432,7 +1432,7 @@ Partial Class Plot
         Me.outeqon.Name = "outeqon"
         Me.outeqon.Size = New System.Drawing.Size(65, 22)
         Me.outeqon.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.outeqon.TabIndex = nGraphHeightMin
+        Me.outeqon.TabIndex = 200
         Me.outeqon.TabStop = False
         Me.outeqon.Visible = False
         '
@@ -1443,7 +1443,7 @@ Partial Class Plot
         Me.outeqoff.Name = "outeqoff"
         Me.outeqoff.Size = New System.Drawing.Size(65, 22)
         Me.outeqoff.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.outeqoff.TabIndex = nGraphHeightMin
+        Me.outeqoff.TabIndex = 200
         Me.outeqoff.TabStop = False
         Me.outeqoff.Visible = False
         '
@@ -1467,7 +1467,7 @@ Partial Class Plot
         Me.CLS.Location = New System.Drawing.Point(440, 511)
         Me.CLS.Name = "CLS"
         Me.CLS.Size = New System.Drawing.Size(58, 20)
-        Me.CLS.TabIndex = nBtnPlotSingleWidth
+        Me.CLS.TabIndex = 50
         Me.CLS.Text = "6"
         Me.CLS.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.CLS.WordWrap = False
@@ -1573,7 +1573,7 @@ Partial Class Plot
         Me.fbyp7.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp7.Location = New System.Drawing.Point(541, 451)
         Me.fbyp7.Name = "fbyp7"
-        Me.fbyp7.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp7.Size = New System.Drawing.Size(58, 18)
         Me.fbyp7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp7.TabIndex = 146
         Me.fbyp7.TabStop = False
@@ -1586,7 +1586,7 @@ Partial Class Plot
         Me.t8.Location = New System.Drawing.Point(602, 357)
         Me.t8.Name = "t8"
         Me.t8.Size = New System.Drawing.Size(64, 20)
-        Me.t8.TabIndex = nStrHeaderY
+        Me.t8.TabIndex = 32
         Me.t8.Text = "Param"
         Me.t8.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.t8.WordWrap = False
@@ -1633,7 +1633,7 @@ Partial Class Plot
         Me.fbyp8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.fbyp8.Location = New System.Drawing.Point(605, 451)
         Me.fbyp8.Name = "fbyp8"
-        Me.fbyp8.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.fbyp8.Size = New System.Drawing.Size(58, 18)
         Me.fbyp8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.fbyp8.TabIndex = 146
         Me.fbyp8.TabStop = False
@@ -1655,7 +1655,7 @@ Partial Class Plot
         Me.cmbType1.Location = New System.Drawing.Point(156, 354)
         Me.cmbType1.Name = "cmbType1"
         Me.cmbType1.Size = New System.Drawing.Size(64, 21)
-        Me.cmbType1.TabIndex = nGraphY
+        Me.cmbType1.TabIndex = 25
         '
         'cmbType2
         '
@@ -1718,7 +1718,7 @@ Partial Class Plot
         Me.cmbType8.Location = New System.Drawing.Point(602, 354)
         Me.cmbType8.Name = "cmbType8"
         Me.cmbType8.Size = New System.Drawing.Size(64, 21)
-        Me.cmbType8.TabIndex = nStrHeaderY
+        Me.cmbType8.TabIndex = 32
         '
         'cmbFT1
         '
@@ -1727,7 +1727,7 @@ Partial Class Plot
         Me.cmbFT1.Location = New System.Drawing.Point(156, 523)
         Me.cmbFT1.Name = "cmbFT1"
         Me.cmbFT1.Size = New System.Drawing.Size(64, 21)
-        Me.cmbFT1.TabIndex = nBtnWidth
+        Me.cmbFT1.TabIndex = 60
         '
         'cmbFT2
         '
@@ -2418,7 +2418,7 @@ Partial Class Plot
         'min
         '
         Me.min.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.min.Location = New System.Drawing.Point(163, nXTextTypeX)
+        Me.min.Location = New System.Drawing.Point(163, 472)
         Me.min.Name = "min"
         Me.min.Size = New System.Drawing.Size(58, 20)
         Me.min.TabIndex = 237
@@ -2428,7 +2428,7 @@ Partial Class Plot
         'max
         '
         Me.max.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.max.Location = New System.Drawing.Point(606, nXTextTypeX)
+        Me.max.Location = New System.Drawing.Point(606, 472)
         Me.max.Name = "max"
         Me.max.Size = New System.Drawing.Size(58, 20)
         Me.max.TabIndex = 237
@@ -2440,7 +2440,7 @@ Partial Class Plot
         Me.xmin.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xmin.Location = New System.Drawing.Point(168, 616)
         Me.xmin.Name = "xmin"
-        Me.xmin.Size = New System.Drawing.Size(nBlockY, 20)
+        Me.xmin.Size = New System.Drawing.Size(52, 20)
         Me.xmin.TabIndex = 237
         Me.xmin.Text = "20"
         Me.xmin.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -2451,7 +2451,7 @@ Partial Class Plot
         Me.xmax.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xmax.Location = New System.Drawing.Point(607, 616)
         Me.xmax.Name = "xmax"
-        Me.xmax.Size = New System.Drawing.Size(nBlockY, 20)
+        Me.xmax.Size = New System.Drawing.Size(52, 20)
         Me.xmax.TabIndex = 237
         Me.xmax.Text = "20000"
         Me.xmax.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -2463,7 +2463,7 @@ Partial Class Plot
         Me.Reset1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset1.Location = New System.Drawing.Point(159, 432)
         Me.Reset1.Name = "Reset1"
-        Me.Reset1.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset1.Size = New System.Drawing.Size(58, 18)
         Me.Reset1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset1.TabIndex = 238
         Me.Reset1.TabStop = False
@@ -2475,7 +2475,7 @@ Partial Class Plot
         Me.Reset2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset2.Location = New System.Drawing.Point(223, 432)
         Me.Reset2.Name = "Reset2"
-        Me.Reset2.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset2.Size = New System.Drawing.Size(58, 18)
         Me.Reset2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset2.TabIndex = 238
         Me.Reset2.TabStop = False
@@ -2487,7 +2487,7 @@ Partial Class Plot
         Me.Reset3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset3.Location = New System.Drawing.Point(287, 432)
         Me.Reset3.Name = "Reset3"
-        Me.Reset3.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset3.Size = New System.Drawing.Size(58, 18)
         Me.Reset3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset3.TabIndex = 238
         Me.Reset3.TabStop = False
@@ -2499,7 +2499,7 @@ Partial Class Plot
         Me.Reset4.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset4.Location = New System.Drawing.Point(351, 432)
         Me.Reset4.Name = "Reset4"
-        Me.Reset4.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset4.Size = New System.Drawing.Size(58, 18)
         Me.Reset4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset4.TabIndex = 238
         Me.Reset4.TabStop = False
@@ -2511,7 +2511,7 @@ Partial Class Plot
         Me.Reset5.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset5.Location = New System.Drawing.Point(414, 432)
         Me.Reset5.Name = "Reset5"
-        Me.Reset5.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset5.Size = New System.Drawing.Size(58, 18)
         Me.Reset5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset5.TabIndex = 238
         Me.Reset5.TabStop = False
@@ -2523,7 +2523,7 @@ Partial Class Plot
         Me.Reset7.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset7.Location = New System.Drawing.Point(541, 432)
         Me.Reset7.Name = "Reset7"
-        Me.Reset7.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset7.Size = New System.Drawing.Size(58, 18)
         Me.Reset7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset7.TabIndex = 238
         Me.Reset7.TabStop = False
@@ -2535,7 +2535,7 @@ Partial Class Plot
         Me.Reset6.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset6.Location = New System.Drawing.Point(478, 432)
         Me.Reset6.Name = "Reset6"
-        Me.Reset6.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset6.Size = New System.Drawing.Size(58, 18)
         Me.Reset6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset6.TabIndex = 238
         Me.Reset6.TabStop = False
@@ -2547,7 +2547,7 @@ Partial Class Plot
         Me.Reset8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Reset8.Location = New System.Drawing.Point(605, 432)
         Me.Reset8.Name = "Reset8"
-        Me.Reset8.Size = New System.Drawing.Size(58, nPlotdBMax)
+        Me.Reset8.Size = New System.Drawing.Size(58, 18)
         Me.Reset8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.Reset8.TabIndex = 238
         Me.Reset8.TabStop = False
