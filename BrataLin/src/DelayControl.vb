@@ -16,11 +16,6 @@ Public Class DelayControl
     ''' </summary>
     Dim range As Integer = 1 'alter the timer rate to speed up timing
 
-#Region " Windows Form Designer generated code "
-
-    Dim Value As Integer
-
-#End Region
     Dim ControlDown As Boolean = False 'variable to see if the control key has been pushed to increment a bunch of steps at once
     Dim Polarity As Integer
     Public Event BypassClick(ByVal index As Integer, ByVal BPVal As Integer)
@@ -200,7 +195,6 @@ Public Class DelayControl
     ''' </summary>
     Public Property Index(ByVal Val As Integer) As Object
         Get
-            Value = ChanIndex
             Return ChanIndex
         End Get
         Set(ByVal value As Object)

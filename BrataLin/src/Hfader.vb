@@ -7,7 +7,6 @@ Public Class Hfader
     Dim minimum As Long = 5
     Dim range As Long = 161
 
-    Dim Value As Integer '' compatibilidad con el anterior
     Event valuechange(ByVal index As Integer, ByVal Value As Integer)
     Event MouseUpp()
     Event MouseDownn()

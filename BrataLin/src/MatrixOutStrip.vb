@@ -137,7 +137,6 @@ Inherits System.Windows.Forms.UserControl
     ''' </summary>
     Public Event ChanSelChanged(ByVal Index As Integer, ByVal ChanNum As Integer, ByVal State As Boolean)
 
-    Private Value As Integer
     ''' <summary>
     ''' 0 draws as unmuted; any other value draws as muted. Polarity works the same way, with 0
     ''' drawing the plus image.

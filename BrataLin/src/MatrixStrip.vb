@@ -261,7 +261,6 @@ Public Class MatrixStrip
     Private KnobTickW As Integer = 2
     Private ChanName As String
     Private ChanNumber As Integer
-    Private Value As Integer
     ''' <summary>
     ''' Indices 0 to 7 map to output buttons 1 to 8.
     ''' </summary>

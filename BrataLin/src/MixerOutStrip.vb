@@ -137,7 +137,7 @@ Public Class MixerOutStrip
     Private mouse1 As Boolean
     Private startingX As Integer
     Private startingY As Integer
-    Private OldY, Value, ChannelNumber As Integer
+    Private OldY, ChannelNumber As Integer
     Private maximum As Long = 220
     Private minimum As Long = 0
     Private range As Long = 220
@@ -1006,12 +1006,10 @@ Done:
         End Set
     End Property
     ''' <summary>
-    ''' The argument, not the assigned value, becomes ChanIndex. Reading the property also copies
-    ''' ChanIndex into the Value field.
+    ''' The argument, not the assigned value, becomes ChanIndex.
     ''' </summary>
     Public Property Index(ByVal Val As Integer)
         Get
-            Value = ChanIndex
             Return ChanIndex
         End Get
         Set(ByVal Value)

@@ -209,7 +209,6 @@ Public Class MixerStrip
     Dim startingX As Integer
     Dim startingY As Integer
     Dim OldY As Integer
-    Dim Value As Integer
     Dim ChannelNumber As Integer
     Dim maximum As Long = 220
     Dim minimum As Long = 0
