@@ -234,7 +234,7 @@ ErrorHandler:
     End Function
 
     Public Sub Send(ByVal bWrite As Boolean, ByVal strCmd As ArrayList, ByVal nTargetDev As ArrayList, ByVal nTargetIO As ArrayList, ByVal nTargetCh As ArrayList, ByVal nTargetAux As ArrayList, ByVal nTargetCol As ArrayList, ByVal nTargetDat As ArrayList)
-        Dim bFlg As Boolean, i As Integer, nPl As ArrayList, nPtr As Integer, nModIdx As Integer
+        Dim bFlg As Boolean, i As Integer, nPtr As Integer, nModIdx As Integer
         Dim nDevSCB As Integer, nCSb As Byte, nTemp As Integer
         Dim nRes(1024) As Byte, nDev As Integer, nIO As Integer, nCh As Integer, nCol As Integer, nAux As Integer
         Dim strTemp, strModName, strTxt As String
@@ -247,9 +247,6 @@ ErrorHandler:
         nAux = 0
         nCol = 0
         strModName = ""
-        nPl = New ArrayList
-        ' Taken before the loop below empties nTargetDev.
-        nPl = CopyArray(nTargetDev)
 
         For i = 0 To strCmd.Count - 1
             bFlg = True
