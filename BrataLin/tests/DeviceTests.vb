@@ -264,12 +264,12 @@ Public Class DeviceTests
     End Sub
 
     ' The stand-in's key of one value, as it keeps them.
-    Private Shared Function K(ByVal strCmd As String, ByVal nIO As Integer, ByVal nCh As Integer, ByVal nAux As Integer) As String
+    Friend Shared Function K(ByVal strCmd As String, ByVal nIO As Integer, ByVal nCh As Integer, ByVal nAux As Integer) As String
         Return strCmd & ChrW(nIO + 32) & ChrW(nCh + 32) & ChrW(nAux + 32)
     End Function
 
-    Private Function Stored(ByVal s As Dictionary(Of String, Integer), ByVal strKey As String) As Integer
-        SyncLock stand
+    Friend Shared Function Stored(ByVal s As Dictionary(Of String, Integer), ByVal strKey As String) As Integer
+        SyncLock LiveLink.Stand
             Return If(s.ContainsKey(strKey), s(strKey), -1)
         End SyncLock
     End Function

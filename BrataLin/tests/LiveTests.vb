@@ -121,17 +121,11 @@ Public Class LiveTests
     <Fact>
     Public Sub ACommandTheModulesLackIsLeftOutWithItsTargets()
         Dim stand = LiveLink.Stand
-        Dim Level As Func(Of Integer, Integer) = Function(ch)
-                                                     SyncLock stand
-                                                         Dim v As Integer = -1
-                                                         stand.Store.TryGetValue("LVL0" & ChrW(32) & ChrW(32 + ch) & ChrW(32), v)
-                                                         Return v
-                                                     End SyncLock
-                                                 End Function
+        Dim Level As Func(Of Integer, Integer) = Function(ch) DeviceTests.Stored(stand.Store, DeviceTests.K("LVL0", 0, ch, 0))
         Dim saved As Dictionary(Of String, Integer)
         SyncLock stand
             saved = New Dictionary(Of String, Integer)(stand.Store)
-            For ch As Integer = 3 To 6 : stand.Store("LVL0" & ChrW(32) & ChrW(32 + ch) & ChrW(32)) = 0 : Next
+            For ch As Integer = 3 To 6 : stand.Store(DeviceTests.K("LVL0", 0, ch, 0)) = 0 : Next
         End SyncLock
         Dim was As Integer() = Enumerable.Range(3, 4).Select(Function(ch) DatGet("Int_LVL0", SetTarget(-1, 0, 0, ch, 0))).ToArray()
         Try
