@@ -103,12 +103,11 @@ Public Class Form1
         strXSlopeFIR(16) = "250T/60dB"
         strXSlopeFIR(17) = "250T/80dB"
         strXSlopeFIR(18) = "250T/100dB"
-        strXSlopeFIR(19) = "250T/100dB"
-        strXSlopeFIR(20) = "250T/120dB"
-        strXSlopeFIR(21) = "300T/60dB"
-        strXSlopeFIR(22) = "300T/80dB"
-        strXSlopeFIR(23) = "300T/100dB"
-        strXSlopeFIR(24) = "300T/120dB"
+        strXSlopeFIR(19) = "250T/120dB"
+        strXSlopeFIR(20) = "300T/60dB"
+        strXSlopeFIR(21) = "300T/80dB"
+        strXSlopeFIR(22) = "300T/100dB"
+        strXSlopeFIR(23) = "300T/120dB"
 
         strSetupMenu(0) = "Log On"
         strSetupMenu(1) = "Connection"
@@ -769,7 +768,7 @@ L0:     MsgBox("Error in Connect, " & Err.Description & "," & Err.Number)
         On Error GoTo L0
         ' The mixer opens without a log-on when not in live mode or when the user password
         ' matches. Otherwise a LogOn form is opened for the device in sender.tag.
-        If (m_bLiveMode = False) Or (m_strUserPassword(0) = m_strDevPassword(sender.tag)) Or (m_strUserPassword(0) = "MASTER_PASSWORD") Then
+        If (m_bLiveMode = False) Or (m_strUserPassword(0) = m_strDevPassword(sender.tag)) Then
             If Not MixerOpen(0) Then
                 MixerOpen(0) = True
                 Mixerfrm.Show()
@@ -970,7 +969,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
 
         ' Only the open flags for device 0 are set here. A second request while a screen is open
         ' is refused with a message.
-        If (m_bLiveMode = False) Or (m_strUserPassword(0) = m_strDevPassword(0)) Or (m_strUserPassword(0) = "MASTER_PASSWORD") Then
+        If (m_bLiveMode = False) Or (m_strUserPassword(0) = m_strDevPassword(0)) Then
             'MixerView is a global for the user view preference
             If MixerView Then
                 If Not MixerOpen(0) Then
@@ -1014,7 +1013,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
         MenuItem20.Checked = False
         MenuItem21.Checked = True
         On Error GoTo L0
-        If (m_bLiveMode = False) Or (m_strUserPassword(0) = m_strDevPassword(sender.tag)) Or (m_strUserPassword(0) = "MASTER_PASSWORD") Then
+        If (m_bLiveMode = False) Or (m_strUserPassword(0) = m_strDevPassword(sender.tag)) Then
             If Not MatrixOpen(sender.tag) Then
                 MatrixOpen(sender.tag) = True
             End If
@@ -1150,7 +1149,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
             ProgRecallAck = False
             UploadTimeout = False
             ' Each step waits up to 30 s for its acknowledgement. UploadTimer sets UploadTimeout
-            ' once and then disables itself.
+            ' once and then disables itself. A timeout ends the loop; upload mode still ends below.
             UploadTimer.Interval = 30000
             UploadTimer.Enabled = True
             ' Either flag ends the wait. The acknowledge flag is set elsewhere while DoEvents
@@ -1161,7 +1160,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
             UploadTimer.Enabled = False
             If UploadTimeout Then
                 MsgBox("Error Uploading Program-Timeout")
-                Exit Sub
+                Exit For
             End If
             UpSync(m_nDev)
             UpsyncAck = False
@@ -1177,7 +1176,7 @@ L0:     MsgBox("Error in Dev1Click, " & Err.Description & "," & Err.Number)
                 XmlDatSave(m_nDev)
             Else
                 MsgBox("Error Uploading Program-Timeout")
-                Exit Sub
+                Exit For
             End If
         Next
         SendProgUpload(m_nDev, 0)
