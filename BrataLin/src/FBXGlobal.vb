@@ -177,8 +177,9 @@ Public Class FBXGlobal
         Dim Temp1Str As String
         Dim Temp As Integer
 
-        ' If a read or a SelectedIndex assignment fails, the rest is skipped. Updating then stays
-        ' True and the flags stay set, so the next tick tries again.
+        ' If a read or a SelectedIndex assignment fails, the rest is skipped. Updating is cleared
+        ' and the flags stay set, or the full reload is asked for again, so the next tick tries
+        ' again.
         On Error GoTo L0
 
         pendingFlags = UpdateScreen(m_nDev)
@@ -227,6 +228,8 @@ Public Class FBXGlobal
 
         Exit Sub
 L0:
+        Updating = False
+        UpsyncLoadedGlobal(m_nDev) = False
     End Sub
 
     Private Sub cmbThresh_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbThresh.SelectedIndexChanged
