@@ -137,9 +137,10 @@ Partial Module Module1
                 ' write name
                 ' strip out path name
                 n1 = 1
+                nDat = 0
                 strT = m_strListProgram(nProg)
-                ' Leaves nDat at the position of the last backslash so that only the text after it
-                ' is written as the name.
+                ' Leaves nDat at the position of the last backslash (0 without one) so that only the
+                ' text after it is written as the name.
                 Do While InStr(n1, strT, "\") > 0
                     nDat = InStr(n1, strT, "\")
                     n1 = nDat + 1
