@@ -1001,6 +1001,7 @@ Public Class NewMatrix
                         MeterVals(j) = DatGet(sstr, iIndex) + 1
                         sval = sval & Mid$(" ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789abcdefghijklmnopqrstuvwxyz-<>?,./~!@#$%^&*()=+':", MeterVals(j), 1)
                     Next
+                    iIndex(idxCLUSTER) = 0
                     ' A blank name falls back to a default label; x = 10 gives "Out 3".
                     If Trim(sval) = "" Then
                         If x < 8 Then
@@ -1313,9 +1314,9 @@ ErrorHandler:
             GainOpen = True
             Chan = 0
 
-            Dim Newform As New Gainfrm
-            Newform.Tag = m_nDev
-            Newform.Show()
+            NewMDIChildGainfrm = New Gainfrm
+            NewMDIChildGainfrm.Tag = m_nDev
+            NewMDIChildGainfrm.Show()
         End If
     End Sub
 
