@@ -140,9 +140,11 @@ Public Class GainMatrix
             graphics.DrawString("-20 dB", font, fntbrush, 33, 154)
             graphics.DrawString("-30 dB", font, fntbrush, 33, 182)
             graphics.DrawString("-40 dB", font, fntbrush, 33, 210)
+            font.Dispose()
+            fntbrush.Dispose()
+            graphics.Dispose()
         Next
         PenGrey.Dispose()
-        graphics.Dispose()
     End Sub
 
     ''' <summary>

@@ -297,9 +297,11 @@ Public Class Gainfrm
             group1.DrawString("-30 dB", ArialFont, Brush1, 33, 56 + 114)
             group1.DrawString("-40 dB", ArialFont, Brush1, 33, 56 + 152)
             group1.DrawString(" OFF", ArialFont, Brush1, 33, 56 + 169)
+            ArialFont.Dispose()
+            Brush1.Dispose()
+            group1.Dispose()
         Next v
         DrawMark.Dispose()
-        group1.Dispose()
     End Sub
     Private Sub Gainfrm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         GainOpen = False
