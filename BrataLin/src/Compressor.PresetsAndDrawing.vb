@@ -224,7 +224,8 @@ Partial Public Class Compressor
 
         If Not CompOpen Then Exit Sub
         Dim Temp As Integer
-        Dim attackMs As Single
+        ' Kept from the last attack read, for a tick that brings only the release.
+        Static attackMs As Single
         Dim tempR As Integer
         Dim tempT As Integer
         Dim UpdatedFlags As Int64
