@@ -5,6 +5,8 @@
 Public Class Prefs
     Dim ButtonOn As Color = Color.LightGreen
     Dim ButtonOff As Color = Color.Silver
+    ' The last temperature accepted, in Celsius, which an out-of-range entry restores.
+    Dim LastTemp As Single
 
     Private Sub Prefs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Top = MDITop
@@ -43,6 +45,7 @@ Public Class Prefs
         Else
             TextBox1.Text = ((m_nTemp * 9 / 5) + 32)
         End If
+        LastTemp = m_nTemp
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -114,20 +117,21 @@ Public Class Prefs
     Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         Dim Validate As Integer
         If (e.KeyChar = ChrW(13)) Then
-            ' CInt rounds to a whole degree, so 22.6 is kept as 23.
-            Validate = CInt(TextBox1.Text)
+            ' CInt rounds to a whole degree, so 22.6 is kept as 23. Val reads empty or non-numeric
+            ' text as 0.
+            Validate = CInt(Val(TextBox1.Text))
             If (m_nUnitTemp = 0) Then
                 ' The Celsius range of 0 to 50 and the Fahrenheit range of 32 to 122 are the same
                 ' span, since 50 C is 122 F.
                 If (Validate < 0 Or Validate > 50) Then
                     MsgBox("Temperature out of range")
-                    TextBox1.Text = (m_nTemp)
+                    TextBox1.Text = (LastTemp)
                     Exit Sub
                 End If
             Else
                 If (Validate < 32 Or Validate > 122) Then
                     MsgBox("Temperature out of range")
-                    TextBox1.Text = (m_nTemp)
+                    TextBox1.Text = ((LastTemp * 9 / 5) + 32)
                     Exit Sub
                 End If
             End If
@@ -136,6 +140,7 @@ Public Class Prefs
             Else
                 m_nTemp = ((Validate - 32) * 5 / 9)
             End If
+            LastTemp = m_nTemp
         End If
     End Sub
 
