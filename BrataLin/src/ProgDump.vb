@@ -44,6 +44,7 @@ Public Class ProgDump
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         Dim i As Integer
         Dim Index As Integer
+        Dim Deadline As Date
         i = MsgBox("This will overwrite all programs in your Navigator. Are you sure?", MsgBoxStyle.YesNo, "Navigator")
         ' 6 is the value of MsgBoxResult.Yes.
         If i = MsgBoxResult.Yes Then
@@ -68,7 +69,9 @@ Public Class ProgDump
                 If Not DumpString = Nothing Then
                     SendAll(m_nDev, False)
                     DownsyncAck = False
-                    While Not DownsyncAck
+                    ' Each program gets 30 s for both acknowledgements, as a step of Upload All does.
+                    Deadline = Now.AddSeconds(30)
+                    While Not DownsyncAck And Now < Deadline
                         Application.DoEvents()
                     End While
                     ' The flag is cleared before the name and store commands go out, so an
@@ -76,17 +79,24 @@ Public Class ProgDump
                     ProgStoreAck = False
                     SendProgNameDump(DumpString)
                     SendProgStore(m_nDev, Index)
-                    While Not ProgStoreAck
+                    While Not ProgStoreAck And Now < Deadline
                         Application.DoEvents()
                     End While
+                    If Not ProgStoreAck Then
+                        MsgBox("Error Downloading Program-Timeout")
+                        Exit For
+                    End If
                 End If
             Next
             ProgramDump = False
             SendProgDownload(m_nDev, 0)
             UpSync(m_nDev)
             ResetAllDone = True
-            progress.Value = 30
-            lblProgress.Text = "Program Download Complete"
+            ' Index ends at 0 only when the loop ran through every slot.
+            If Index = 0 Then
+                progress.Value = 30
+                lblProgress.Text = "Program Download Complete"
+            End If
         End If
     End Sub
     Public Sub SendProgNameDump(ByVal Name As String)
