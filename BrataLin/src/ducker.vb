@@ -447,19 +447,15 @@ Public Class Ducker
             GainEdit = 0
             UpdateDucker()
         ElseIf e.KeyValue = 13 Then
-            ' Val reads only the leading number, so "-10 dB" gives (-10 + 40) * 4 = 120, and an
-            ' empty box gives 160.
-            Num = ((Val(sender.text) + 40) * 4)
+            ' The typed number goes to the box's own entry, the one the arrow keys step. Val reads
+            ' only the leading number, so "12 mS" gives 12, and an empty box gives 0.
+            Num = Val(sender.text)
             a(1) = m_nDev
-            If Module1.Chan < 8 Then
-                a(2) = 0
-            Else
-                a(2) = 1
-            End If
-            a(3) = Chan - 1
-            a(4) = 0
-            Param = "Int_LVL0"
-            DatSet(93, a, Num)
+            a(2) = 0
+            a(3) = 0
+            a(4) = Chan
+            Param = "Int_%DGO"
+            DatSet(156, a, Num)
             GainEdit = 0
             TempFader.REFRESH()
             UpsyncLoadedMatrix(m_nDev) = False
