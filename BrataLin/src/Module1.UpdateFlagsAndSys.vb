@@ -521,7 +521,8 @@ Partial Module Module1
             Dim j As Integer
             Dim i As Integer
             Dim str As String
-            str = System.Convert.ToString(nNum)
+            ' Fixed-point with a "." in every culture, so no exponent or comma reaches the cut below.
+            str = nNum.ToString("F15", System.Globalization.CultureInfo.InvariantCulture)
             i = str.IndexOf(".")
             ' With no decimals requested, everything from the point on is cut: 2.9 gives "2".
             If nDecimal = 0 Then
@@ -541,7 +542,7 @@ Partial Module Module1
                     str = str.Insert(str.Length, "0")
                 Next
                 ' Truncates rather than rounds. Examples: 3.14159 with 2 decimals gives "3.14",
-                ' and 5 gives "5." padded to "5.00".
+                ' and 5 gives "5.00".
                 str = str.Substring(0, i + nDecimal + 1)
             End If
             Return str
