@@ -180,6 +180,11 @@ Public Class DeviceTests
                 Assert.True(WaitFor(Function() f.TextBox1.Text = "30 dB"))
                 FaderTests.Drag(f.Fader2, 40)
                 Assert.True(WaitFor(Function() Stored(stand.Store, K("%DGO", 0, 0, 2)) > 0))
+                ' A number typed into a box leaves the inputs' levels alone.
+                Dim nLevel As Integer = DatGet("Int_LVL0", SetTarget(-1, 0, 0, 1, 0))
+                f.TextBox2.Text = "45"
+                Fire(f.TextBox2, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                Assert.Equal(nLevel, DatGet("Int_LVL0", SetTarget(-1, 0, 0, 1, 0)))
                 f.Button2.PerformClick()
             End Sub)
     End Sub

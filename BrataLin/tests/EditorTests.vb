@@ -70,6 +70,14 @@ Public Class EditorTests
                 c.Rellbl.Text = "-5"
                 Press(c.Rellbl, Keys.Enter)
                 Assert.Equal(0, DatGet("Int_CMR0", SetTarget(-1, 0, 0, 1, 0)))
+                ' A device report of the release alone shows it with the attack read before.
+                UpsyncLoadedCompressor(0) = False
+                Assert.True(WaitFor(Function() UpsyncLoadedCompressor(0)))
+                Wait(200)
+                Dim strRelease As String = c.RelX.Text
+                SetUpdate("CMR0")
+                Assert.True(WaitFor(Function() (UpdateComp(0) And &H20000) = 0))
+                Assert.Equal(strRelease, c.RelX.Text)
                 c.Close()
                 Assert.False(CompOpen)
 
@@ -387,6 +395,26 @@ Public Class EditorTests
                           p.Close()
                       End Sub))
         Assert.Contains("Message box", ex.Message)
+        ' Refused entries, in Celsius, in Fahrenheit and empty, show the last accepted temperature.
+        Run(Sub()
+                Dim p As Prefs = OpenPrefs()
+                p.TextBox1.Text = "25"
+                Key(p.TextBox1, ChrW(13))
+                p.TextBox1.Text = "60"
+                Key(p.TextBox1, ChrW(13))
+                Assert.Equal("25", p.TextBox1.Text)
+                Click(p.Button6)
+                p.TextBox1.Text = "200"
+                Key(p.TextBox1, ChrW(13))
+                Assert.Equal("77", p.TextBox1.Text)
+                p.TextBox1.Text = ""
+                Key(p.TextBox1, ChrW(13))
+                Assert.Equal("77", p.TextBox1.Text)
+                Assert.Equal(25.0, CDbl(m_nTemp), 3)
+                Assert.Equal(3, TakeBoxes())
+                Click(p.Button7)
+                p.Close()
+            End Sub)
     End Sub
 
     ' Opening the editors the way their buttons do, and driving their controls.

@@ -109,6 +109,16 @@ Public Class LiveTests
                 l.Button1.PerformClick()
                 Assert.Null(OpenForm(Of LogOn)())
                 Assert.True(MatrixOpen(1))
+                ' A built-in master password opens nothing: LogOn asks for the device's own.
+                m_strDevPassword(0) = "CD34"
+                m_strUserPassword(0) = "MASTER_PASSWORD"
+                Main().LaunchScreen()
+                l = OpenForm(Of LogOn)()
+                Assert.NotNull(l)
+                l.TextBox1.Text = "CD34"
+                l.Button1.PerformClick()
+                m_strDevPassword(0) = Nothing
+                TakeBoxes()
                 m_strUserPassword(0) = ""
                 LiveLink.Stand2.Password = Codes("", nPasswordLen)
                 Main().MenuDev1.PerformClick()

@@ -319,10 +319,13 @@ Public Class ViewTests
                 Assert.Equal("MUT0 1 1 0 = " & (1 - muted), LastSent())
                 Press(x.MatrixStrip7, 110, 10)
                 Assert.Equal("POL0 0 6 0 = 1", LastSent())
+                DatSet("Int_DLY3", At(0, 6), 96)
                 Naming(Sub() Press(x.MatrixStrip7, 40, 45), "Gtr")
                 Wait(300)
                 Assert.Equal(1 - muted, x.MatrixOutStrip2.GetMuteValue)
                 Assert.Equal("Gtr   ", Field(x.MatrixStrip7, "ChanName"))
+                ' The refresh after the name shows the channel's own delay (1 ms on this model).
+                Assert.Equal("1.000" & vbCrLf & "  mS", Field(x.MatrixStrip7, "ButtonText")(3))
                 Press(x.MatrixStrip7, 110, 10)
                 Assert.Equal(0, DatGet("Int_POL0", At(0, 6)))
             End Sub)
