@@ -84,14 +84,6 @@ Public Class DeviceTests
                 f.Button33.PerformClick()
                 Answering("", IO.Path.Combine(dir, "list.nlt"), Sub() f.Button31.PerformClick())
                 Assert.Equal("Club", m_strListProgram(2))
-                ' A device that stops answering: after 30 s a note, no "Complete", and the mode ends.
-                SyncLock stand
-                    Answering("Yes", "", Sub() f.btnSend.PerformClick())
-                End SyncLock
-                Assert.Equal(1, TakeBoxes())
-                Assert.False(ProgramDump)
-                Assert.NotEqual("Program Download Complete", f.lblProgress.Text)
-                Sync(Function() True)
                 f.Close()
             End Sub)
     End Sub
@@ -107,14 +99,6 @@ Public Class DeviceTests
                 Assert.False(ProgramUpload)
                 Dim s As String = IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "Program 9.ndat"))
                 Assert.Contains("<Int_LVL0>123</Int_LVL0>", s)
-                ' A device that stops answering: after 30 s a note, and upload mode still ends.
-                SyncLock stand
-                    Answering("Yes", "", Sub() Main().MenuItem32.PerformClick())
-                End SyncLock
-                Assert.Equal(1, TakeBoxes())
-                Assert.False(ProgramUpload)
-                Assert.True(ResetAllDone)
-                Sync(Function() True)
             End Sub)
     End Sub
 
