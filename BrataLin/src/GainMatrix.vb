@@ -493,8 +493,7 @@ Public Class GainMatrix
             UpsyncLoadedMatrix(m_nDev) = False
         ElseIf e.KeyValue = 13 Then
             ' Enter converts the typed dB back to raw as (dB + 40) * 4, so "-6 dB" gives 136. Val
-            ' reads only the leading number and ignores the " dB" suffix, and text with no number
-            ' reads as 0, which sends 160 (0 dB).
+            ' reads only the leading number and ignores the " dB" suffix.
             J = (Val(sender.text) + 40) * 4
             TempArr.Item(idxDEVICE) = m_nDev
             If Chan < 8 Then
@@ -505,6 +504,8 @@ Public Class GainMatrix
             TempArr.Item(idxCHANNEL) = XFader - 1
             TempArr.Item(idxCLUSTER) = 0
             Dim TempName As String = "Int_LVL0"
+            ' Text with no number keeps the stored level.
+            If Not System.Text.RegularExpressions.Regex.IsMatch(sender.text, "^\s*[-+]?\.?\d") Then J = DatGet(TempName, TempArr)
             DatSet(93, TempArr, J)
             GainEdit = 0
             TempFader.REFRESH()

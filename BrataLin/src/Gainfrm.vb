@@ -97,8 +97,7 @@ Public Class Gainfrm
             UpsyncLoadedGain(m_nDev) = False
         ElseIf e.KeyValue = Keys.Enter Then
             Dim ngain As Integer
-            ' Val reads only the leading number, so "-12 dB" gives (-12 + 40.25) * 4 = 113. Text
-            ' with no number, such as "OFF", reads as 0 and gives 161, which is 0 dB.
+            ' Val reads only the leading number, so "-12 dB" gives (-12 + 40.25) * 4 = 113.
             ngain = CInt((Val(sender.text) + 40.25) * 4)
             If ngain = 0 Then TempValue.Text = "OFF"
             Dim work3 As Integer
@@ -110,6 +109,8 @@ Public Class Gainfrm
             target(idxCHANNEL) = Chan Mod 8
             target(idxCLUSTER) = ninput - 1
             Dim symbol As String = "Int_MIX0"
+            ' Text with no number, such as "OFF", keeps the stored gain.
+            If Not System.Text.RegularExpressions.Regex.IsMatch(sender.text, "^\s*[-+]?\.?\d") Then ngain = DatGet(symbol, target)
             GainEdit = 0
             DatSet(ninput + 31, target, ngain)
             UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 2048

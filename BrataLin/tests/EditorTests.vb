@@ -139,7 +139,7 @@ Public Class EditorTests
             End Sub)
     End Sub
 
-    ' A gain typed below the scale is stored as OFF.
+    ' A gain typed below the scale is stored as OFF, and Enter on that OFF keeps it off.
     <Fact>
     Public Sub GainfrmGainTypedBelowTheScaleTurnsTheInputOff()
         Run(Sub()
@@ -150,13 +150,15 @@ Public Class EditorTests
                 Press(g.Gain7, Keys.Enter)
                 Assert.Equal(0, DatGet("Int_MIX0", SetTarget(-1, 0, 1, 0, 6)))
                 Shows(g.Gain7, "OFF")
+                Press(g.Gain7, Keys.Enter)
+                Assert.Equal(0, DatGet("Int_MIX0", SetTarget(-1, 0, 1, 0, 6)))
                 g.Close()
             End Sub)
     End Sub
 
     ' GainMatrix from the Matrix view: F8 shows the inputs' levels, a typed gain, a mute and a
-    ' polarity are queued; F9 reopens it on the outputs, named as outputs, where a gain typed past
-    ' +15 dB is stored at the top of the level's range.
+    ' polarity are queued, and text with no number keeps the level; F9 reopens it on the outputs,
+    ' named as outputs, where a gain typed past +15 dB is stored at the top of the level's range.
     <Fact>
     Public Sub GainMatrixShowsTheSidesLevelsAndQueuesItsEdits()
         Run(Sub()
@@ -172,6 +174,9 @@ Public Class EditorTests
                     g.Gain5.Text = "-6"
                     Press(g.Gain5, Keys.Enter)
                     Assert.True(Sent("LVL0", 0, 4, 136))
+                    g.Gain5.Text = "abc"
+                    Press(g.Gain5, Keys.Enter)
+                    Assert.Equal(136, DatGet("Int_LVL0", SetTarget(-1, 0, 0, 4, 0)))
                     DatSet("Int_MUT0", SetTarget(-1, 0, 0, 3, 0), 0)
                     Click(g.mute4)
                     Assert.True(Sent("MUT0", 0, 3, 1))

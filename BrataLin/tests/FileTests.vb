@@ -187,8 +187,9 @@ Public Class FileTests
             End Sub)
     End Sub
 
-    ' View > Data shows in its grid the gains of input 1 and output 2 as typed in the Mixer, and
-    ' input 1's release worked out from its 0.3 mS attack to the tenth.
+    ' View > Data shows in its grid the gains of input 1 and output 2 as typed in the Mixer (text
+    ' with no number typed after them changes nothing), and input 1's release worked out from its
+    ' 0.3 mS attack to the tenth.
     <Fact>
     Public Sub ViewDataShowsTwoChangedChannels()
         Run(Sub()
@@ -196,6 +197,7 @@ Public Class FileTests
                 Assert.True(WaitFor(Function() Mixerfrm.Visible))
                 Dim gains As TextBox() = {Mixerfrm.MixerStrip1.GainVal, Mixerfrm.MixerOutStrip2.GainVal}
                 Enter(gains(0), "-6") : Enter(gains(1), "-3")
+                Enter(gains(0), "abc") : Enter(gains(1), "abc")
                 Dim comp As ArrayList = SetTarget(-1, 0, 0, 0, 0)
                 Dim nAttack As Integer = DatGet("Int_CMA0", comp), nRelease As Integer = DatGet("Int_CMR0", comp)
                 DatSet("Int_CMA0", comp, 0) : DatSet("Int_CMR0", comp, 0)
