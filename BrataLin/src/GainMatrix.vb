@@ -505,7 +505,7 @@ Public Class GainMatrix
             TempArr.Item(idxCLUSTER) = 0
             Dim TempName As String = "Int_LVL0"
             ' Text with no number keeps the stored level.
-            If Not System.Text.RegularExpressions.Regex.IsMatch(sender.text, "^\s*[-+]?\.?\d") Then J = DatGet(TempName, TempArr)
+            If Not StartsWithNumber(sender.text) Then J = DatGet(TempName, TempArr)
             DatSet(93, TempArr, J)
             GainEdit = 0
             TempFader.REFRESH()

@@ -110,7 +110,7 @@ Public Class Gainfrm
             target(idxCLUSTER) = ninput - 1
             Dim symbol As String = "Int_MIX0"
             ' Text with no number, such as "OFF", keeps the stored gain.
-            If Not System.Text.RegularExpressions.Regex.IsMatch(sender.text, "^\s*[-+]?\.?\d") Then ngain = DatGet(symbol, target)
+            If Not StartsWithNumber(sender.text) Then ngain = DatGet(symbol, target)
             GainEdit = 0
             DatSet(ninput + 31, target, ngain)
             UpdateScreen(m_nDev) = UpdateScreen(m_nDev) Or 2048

@@ -1168,7 +1168,7 @@ Done:
         ElseIf e.KeyValue = 13 Then
             Dim NewValue2 As Single
             ' Text with no number sends nothing and shows the gain again.
-            If Not System.Text.RegularExpressions.Regex.IsMatch(sender.text, "^\s*[-+]?\.?\d") Then GainVal.Text = OutText : Exit Sub
+            If Not StartsWithNumber(sender.text) Then GainVal.Text = OutText : Exit Sub
             NewValue2 = (Val(sender.text) + 40) * 4
             RaiseEvent valuechange(ChanIndex, NewValue2)
         ElseIf e.KeyValue = 17 Then

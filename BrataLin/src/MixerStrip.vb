@@ -1369,7 +1369,7 @@ endoflist:
         ElseIf e.KeyValue = 13 Then 'enter
             ' Enter sends the typed value without clamping to 0 to 220: "0" gives 160, "-40" gives
             ' 0. Text with no number sends nothing and shows the gain again.
-            If Not System.Text.RegularExpressions.Regex.IsMatch(sender.text, "^\s*[-+]?\.?\d") Then GainVal.Text = OutText : Exit Sub
+            If Not StartsWithNumber(sender.text) Then GainVal.Text = OutText : Exit Sub
             Dim OutVal As Integer = CInt((Val(sender.text) + 40#) * 4)
 
             RaiseEvent valuechange(ChanIndex, OutVal)

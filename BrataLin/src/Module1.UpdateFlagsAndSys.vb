@@ -199,6 +199,14 @@ Partial Module Module1
 
 #End Region
 
+    ''' <summary>
+    ''' True when the text starts with a number that Val reads, e.g. "-6 dB" or ".5"; False for
+    ''' "OFF", empty text or letters, which Val reads as 0.
+    ''' </summary>
+    Public Function StartsWithNumber(ByVal strText As String) As Boolean
+        Return System.Text.RegularExpressions.Regex.IsMatch(strText, "^\s*[-+]?\.?\d")
+    End Function
+
     Public Class SerialErrorReceivedEventArgs
         Inherits EventArgs
     End Class
